@@ -48,7 +48,7 @@ Module Mod_HTTP
                 Case hostiderror006
                     Return "云猫已欠费"
             End Select
-        ElseIf Language = _Language.简体中文 Then
+        ElseIf Language = _Language.繁体中文 Then
             Select Case errorKeyStr
                 Case hostiderror001
                     Return "設備不在綫"

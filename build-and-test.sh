@@ -1,0 +1,29 @@
+#!/usr/bin/env bash
+# Builds the solution and runs every test under one Xvfb; prints "N passed, N failed".
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build HGM.slnx -c Debug -nologo -v q || exit 1
+n=$((90 + RANDOM % 100))
+Xvfb :$n -nolisten tcp >/dev/null 2>&1 &
+xpid=$!
+for i in $(seq 50); do xdpyinfo -display :$n >/dev/null 2>&1 && break; sleep 0.2; done
+export DISPLAY=:$n
+rm -rf TestResults
+rc=0
+for p in tests/*/*.vbproj; do
+  timeout 1200 dotnet test "$p" --no-build -nologo --logger "trx" --results-directory TestResults || rc=1
+done
+kill $xpid 2>/dev/null
+python3 - <<'PY'
+import glob, re
+p = f = 0
+for t in glob.glob("TestResults/*.trx"):
+    s = open(t, encoding="utf-8").read()
+    m = re.search(r'<Counters [^>]*', s)
+    if m:
+        p += int(re.search(r'passed="(\d+)"', m.group(0)).group(1))
+        f += int(re.search(r'failed="(\d+)"', m.group(0)).group(1))
+print(f"{p} passed, {f} failed")
+PY
+exit $rc

@@ -1,0 +1,2 @@
+' Forms created in parallel hang or crash Mono.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
