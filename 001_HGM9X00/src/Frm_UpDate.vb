@@ -131,6 +131,9 @@ Public Class Frm_UpDate
         If Define.Click_OnLineUpdate = False Then
             Common.ReadInitValue()
         End If
+        httpURL_XML = Define.InitValue(8)
+        httpURL_Exe = Define.InitValue(9)
+        httpIP_Ping = Define.InitValue(10)
         Linguister()
         CheckForUpdate()
     End Sub
@@ -186,6 +189,7 @@ Public Class Frm_UpDate
         Else
             Define.InitValue(6) = "1"
         End If
+        Common.SaveInitValue()
     End Sub
     
     Private Sub CheckForUpdate()

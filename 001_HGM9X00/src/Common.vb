@@ -1,0 +1,52 @@
+''' <summary>
+''' HGM9X00's own helpers: the settings file and the texts in the current language.
+''' </summary>
+Module Common
+
+    ''' <summary>The settings file beside the exe, one "name=value" line per InitValue entry.</summary>
+    Public SettingsFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "HGM9X00.ini")
+    ''' <summary>The names of InitValue's entries in the settings file, in index order.</summary>
+    Private ReadOnly InitNames() As String = {"Model", "Language", "IP", "Port", "Cloud_Flag", "CloudServer_URL", "Remind", "YunMaoID", "Update_XML", "Update_Package", "Update_Ping"}
+
+    ''' <summary>
+    ''' Reads the settings file into InitValue, sets NorleNix.Common.Language to match InitValue(1)
+    ''' and hands the link its settings.
+    ''' </summary>
+    Public Sub ReadInitValue()
+        If IO.File.Exists(SettingsFile) Then
+            For Each line As String In IO.File.ReadAllLines(SettingsFile)
+                Dim p As Integer = line.IndexOf("="c)
+                If p > 0 Then
+                    Dim i As Integer = Array.IndexOf(InitNames, line.Substring(0, p).Trim)
+                    If i >= 0 Then InitValue(i) = line.Substring(p + 1).Trim
+                End If
+            Next
+        End If
+        NorleNix.Common.Language = CType(Val(InitValue(1)), NorleNix.Common._Language)
+        InitValue(1) = CStr(CInt(NorleNix.Common.Language))
+        Link_IP = InitValue(2)
+        Link_Port = CUShort(Val(InitValue(3)))
+        Link_SetCloud(InitValue(4) = "1", InitValue(5), InitValue(7))
+    End Sub
+
+    ''' <summary>Writes InitValue back to the settings file, e.g. after the reminder was turned off.</summary>
+    Public Sub SaveInitValue()
+        Dim lines(InitNames.Length - 1) As String
+        For i As Integer = 0 To InitNames.Length - 1
+            lines(i) = InitNames(i) & "=" & InitValue(i)
+        Next
+        IO.File.WriteAllLines(SettingsFile, lines)
+    End Sub
+
+    ''' <summary>The text of x in the current language.</summary>
+    Public Function Info(ByVal x As ParaSet.info_Text) As String
+        If InitValue(1) = "0" Then
+            Return info_Text_C(x)
+        ElseIf InitValue(1) = "2" Then
+            Return info_Text_TW(x)
+        Else
+            Return info_Text_E(x)
+        End If
+    End Function
+
+End Module

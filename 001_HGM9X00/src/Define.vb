@@ -1,0 +1,96 @@
+''' <summary>
+''' The program-wide state of HGM9X00: the settings, the live registers, the configuration as read
+''' from the controller and as being edited, and the requests to the link (Mod_Communication).
+''' </summary>
+Module Define
+
+    ''' <summary>
+    ''' The settings (Common.ReadInitValue): (0) model name such as "HGM9520", (1) language code,
+    ''' 0 简体中文, 1 English, 2 繁體中文, (2) controller address, (3) controller port, (4) Cloud_Flag
+    ''' "1" / "0", (5) cloud server address, (6) update reminder "1" / "0", (7) cloud modem ID,
+    ''' (8) update XML address, (9) update package address stem, (10) update ping host.
+    ''' </summary>
+    Public InitValue(10) As String
+    ''' <summary>True when the user asked for the update check from FrmMain.</summary>
+    Public Click_OnLineUpdate As Boolean
+    ''' <summary>
+    ''' True: a page that sees its Enabled change reloads from IndataConfig; False: it saves into it.
+    ''' </summary>
+    Public ReadWriteFlag As Boolean
+
+    ''' <summary>The live registers; 170 is the model code, e.g. 9520.</summary>
+    Public RealTimeData(213) As UShort
+    ''' <summary>The readings of the eight AIN8 expansion sensors.</summary>
+    Public RealTimeData_AIN8(7) As UShort
+    ''' <summary>
+    ''' The configuration as read from the controller. AIN8 names end at 3305; the names of inputs
+    ''' 1 to 13 follow from Config_InputName.
+    ''' </summary>
+    Public ModConfig(3439) As UShort
+    ''' <summary>
+    ''' The configuration being edited. Pages store list indices, track bar values, Long values and
+    ''' 1 / 0 in it.
+    ''' </summary>
+    Public IndataConfig(3439) As Long
+    ''' <summary>The controller does not answer.</summary>
+    Public Com_Err As Boolean
+    ''' <summary>The controller answers, but not with a valid reply.</summary>
+    Public ComData_Err As Boolean
+
+    ''' <summary>Requests to the link; it clears each flag when the job is done.</summary>
+    Public Structure _ComCmd
+        ''' <summary>Read the configuration into ModConfig.</summary>
+        Dim RModeConfig As Boolean
+        ''' <summary>Read the configuration into ModConfig, IndataConfig and Config_string, and reload the pages.</summary>
+        Dim ReadConfig As Boolean
+        ''' <summary>Save the pages into IndataConfig and write it to the controller.</summary>
+        Dim WriteConfig As Boolean
+    End Structure
+    Public ComCmd As _ComCmd
+
+    ''' <summary>The names as the pages edit them.</summary>
+    Public Structure _Config_string
+        Dim 开关量输入口1显示字符串 As String
+        Dim 开关量输入口2显示字符串 As String
+        Dim 开关量输入口3显示字符串 As String
+        Dim 开关量输入口4显示字符串 As String
+        Dim 开关量输入口5显示字符串 As String
+        Dim 开关量输入口6显示字符串 As String
+        Dim 开关量输入口7显示字符串 As String
+        Dim 开关量输入口8显示字符串 As String
+        Dim 开关量输入口9显示字符串 As String
+        Dim 开关量输入口10显示字符串 As String
+        Dim 开关量输入口11显示字符串 As String
+        Dim 开关量输入口12显示字符串 As String
+        Dim 开关量输入口13显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器1显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器2显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器3显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器4显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器5显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器6显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器7显示字符串 As String
+        Dim 扩展AIN8模块可编程传感器8显示字符串 As String
+    End Structure
+    Public Config_string As _Config_string
+
+    ''' <summary>
+    ''' The characters a name can hold beyond single bytes, taken end to end: character n of the
+    ''' three tables is stored as the two bytes 250 + n \ 256 and n Mod 256.
+    ''' </summary>
+    Public StrWord As String = "温度压力液位油水燃气进排出口冷却机发电市开关量输入传感器备用转速频率电压流功率启动停止故障报警紧急自定义空滤燃油箱泵风扇加热润滑"
+    Public OtherStrWord As String = "（）：，、－＋％℃"
+    Public LabelStrWord As String = "一二三四五六七八九十高低左右前后上下"
+
+    ''' <summary>Register of RealTimeData(0); the live block is read in two requests.</summary>
+    Public Const RealTimeData_Addr As UShort = 0
+    ''' <summary>Register of RealTimeData_AIN8(0).</summary>
+    Public Const RealTimeData_AIN8_Addr As UShort = 300
+    ''' <summary>Register of ModConfig(0); the whole configuration follows in order.</summary>
+    Public Const ModConfig_Addr As UShort = 1000
+    ''' <summary>ModConfig index of the name of input 1; each name is 10 words.</summary>
+    Public Const Config_InputName As Integer = 3310
+    ''' <summary>ModConfig index of the name of AIN8 sensor 1; each name is 10 words.</summary>
+    Public Const Config_AIN8Name As Integer = 2880
+
+End Module
