@@ -1,0 +1,67 @@
+''' <summary>Mod_Link through the cloud modem stand-in, which relays to the controller stand-in.</summary>
+Public Class CloudLinkTests
+    Implements IDisposable
+
+    Private ReadOnly ctl As New Controller("HGM9520")
+    Private ReadOnly cloud As New CloudService(ctl, "10001")
+    Private ReadOnly url As String
+
+    Public Sub New()
+        ctl.Start()
+        url = "http://127.0.0.1:" & cloud.Start() & "/"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Link_SetCloud(False, "", "")
+        Link_Disconnect()
+        cloud.Stop()
+        ctl.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub Read_ThroughTheCloud_GivesTheSameRegistersAsTCP()
+        Link_SetCloud(False, "", "")
+        Link_IP = "127.0.0.1"
+        Link_Port = CUShort(ctl.Port)
+        Assert.True(Link_Connect())
+        Dim byTCP As UShort() = Nothing
+        Assert.True(Link_Read(0, 4, byTCP))
+        Link_Disconnect()
+        Link_SetCloud(True, url, "10001")
+        Dim byCloud As UShort() = Nothing
+        Assert.True(Link_Read(0, 4, byCloud))
+        Assert.Equal(ctl.Registers.Take(4).ToArray(), byCloud)
+        Assert.Equal(byTCP, byCloud)
+    End Sub
+
+    <Fact>
+    Public Sub Read_UnknownModem_GivesTheErrorInTheCurrentLanguage()
+        NorleNix.Common.Language = NorleNix.Common._Language.English
+        Link_SetCloud(True, url, "20002")
+        Dim values As UShort() = Nothing
+        Assert.False(Link_Read(0, 4, values))
+        Assert.Equal("Modem is not registered ", Link_ErrorText)
+        NorleNix.Common.Language = NorleNix.Common._Language.繁体中文
+        Assert.False(Link_Read(0, 4, values))
+        Assert.Equal("雲猫未注册", Link_ErrorText)
+    End Sub
+
+    <Fact>
+    Public Sub Read_LockedByAnotherClient_FailsUntilUnlock()
+        NorleNix.Common.Language = NorleNix.Common._Language.English
+        Link_SetCloud(True, url, "10001")
+        Dim values As UShort() = Nothing
+        GuidStr = "client A"
+        Assert.True(Link_Read(0, 4, values))
+        GuidStr = "client B"
+        Assert.False(Link_Read(0, 4, values))
+        Assert.Equal("Locking by other devices...", Link_ErrorText)
+        Unlock_Cloud()
+        Dim t As Long = Environment.TickCount
+        While Not Link_Read(0, 4, values) AndAlso Environment.TickCount - t < 3000
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.Equal("", Link_ErrorText)
+    End Sub
+
+End Class
