@@ -83,9 +83,9 @@ Module Define
     Public LabelStrWord As String = "一二三四五六七八九十高低左右前后上下"
 
     ''' <summary>Register of RealTimeData(0); the live block is read in two requests.</summary>
-    Public Const RealTimeData_Addr As UShort = 0
+    Public Const RealTimeData_Addr As UShort = 200
     ''' <summary>Register of RealTimeData_AIN8(0).</summary>
-    Public Const RealTimeData_AIN8_Addr As UShort = 300
+    Public Const RealTimeData_AIN8_Addr As UShort = 420
     ''' <summary>Register of ModConfig(0); the whole configuration follows in order.</summary>
     Public Const ModConfig_Addr As UShort = 1000
     ''' <summary>ModConfig index of the name of input 1; each name is 10 words.</summary>

@@ -4,8 +4,12 @@
 ''' </summary>
 Public Class FrmMain
 
+    ''' <summary>Label2's texts: not connected, connected, no answer, bad answer.</summary>
+    Private StatusText(3) As String
+
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
+        Timer1.Enabled = True
     End Sub
 
     ''' <summary>
@@ -16,10 +20,28 @@ Public Class FrmMain
         TreeView1.Nodes.Clear()
         If InitValue(1) = "0" Then
             Me.Text = "HGM9X00 配置监控软件"
+            Button1.Text = "连接"
+            Button2.Text = "断开"
+            Button3.Text = "读取配置"
+            Button4.Text = "写入配置"
+            Button5.Text = "检测更新"
+            StatusText = {"未连接", "已连接 ", "通信失败", "数据错误"}
         ElseIf InitValue(1) = "2" Then
             Me.Text = "HGM9X00 配置監控軟件"
+            Button1.Text = "連接"
+            Button2.Text = "斷開"
+            Button3.Text = "讀取配置"
+            Button4.Text = "寫入配置"
+            Button5.Text = "檢測更新"
+            StatusText = {"未連接", "已連接 ", "通信失敗", "數據錯誤"}
         Else
             Me.Text = "HGM9X00 Configuration and Monitoring"
+            Button1.Text = "Connect"
+            Button2.Text = "Disconnect"
+            Button3.Text = "Read config"
+            Button4.Text = "Write config"
+            Button5.Text = "Check update"
+            StatusText = {"Not connected", "Connected ", "No answer", "Bad answer"}
         End If
         ' One AddPage a page, e.g. AddPage("Frm_X", "简体", "繁體", "English")
     End Sub
@@ -58,6 +80,17 @@ Public Class FrmMain
         page.Show()
     End Sub
 
+    ''' <summary>
+    ''' Each open page reloads from IndataConfig (ReadWriteFlag True) or saves into it (False) when its
+    ''' Enabled changes; it is changed twice so the page stays usable.
+    ''' </summary>
+    Public Sub TogglePages()
+        For Each f As Form In OpenPages()
+            f.Enabled = Not f.Enabled
+            f.Enabled = Not f.Enabled
+        Next
+    End Sub
+
     ''' <summary>The pages open in Panel1.</summary>
     Public Function OpenPages() As List(Of Form)
         Dim l As New List(Of Form)
@@ -66,5 +99,44 @@ Public Class FrmMain
         Next
         Return l
     End Function
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Mod_Communication.ComTick()
+        If Not ComConnected Then
+            Label2.Text = StatusText(0)
+        ElseIf Com_Err Then
+            Label2.Text = StatusText(2)
+        ElseIf ComData_Err Then
+            Label2.Text = StatusText(3)
+        Else
+            Label2.Text = StatusText(1) & MonitoringControl.ConName
+        End If
+    End Sub
+
+    ''' <summary>Connect, by TCP or by the cloud as the settings say.</summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ComConnect()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ComDisconnect()
+    End Sub
+
+    ''' <summary>Read the configuration; the open pages reload when it has come.</summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ComCmd.ReadConfig = True
+    End Sub
+
+    ''' <summary>Write the configuration; the open pages save into IndataConfig first.</summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        ComCmd.WriteConfig = True
+    End Sub
+
+    ''' <summary>The update check on demand: the dialog stays open and reports the outcome.</summary>
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Define.Click_OnLineUpdate = True
+        Dim f As New Frm_UpDate
+        f.ShowDialog(Me)
+    End Sub
 
 End Class
