@@ -251,6 +251,18 @@ Public Class ModbusTCP
             ReadSuccess = False
             CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
         Else
+            ' A receive that ends with no bytes is the controller closing the connection, not a
+            ' reply: the socket is closed so that Connected turns False.
+            Dim n As Integer = 0
+            Try
+                n = CType(result.AsyncState, Socket).EndReceive(result)
+            Catch ex As Exception
+            End Try
+            If n = 0 Then
+                CType(result.AsyncState, Socket).Close()
+                CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
+                Exit Sub
+            End If
             ReDim ReadData(DataByteLen - 1)
             Array.Copy(tcpSyncClBuffer, StartByte, ReadData, 0, ReadData.Length)
             ReadSuccess = True
