@@ -1,5 +1,5 @@
-''' <summary>Mod_Link through the cloud modem stand-in, which relays to the controller stand-in.</summary>
-Public Class CloudLinkTests
+''' <summary>Mod_Link by TCP and through the cloud modem stand-in, which relays to the controller stand-in.</summary>
+Public Class LinkTests
     Implements IDisposable
 
     Private ReadOnly ctl As New Controller("HGM9520")
@@ -18,12 +18,16 @@ Public Class CloudLinkTests
         ctl.Stop()
     End Sub
 
-    <Fact>
-    Public Sub Read_ThroughTheCloud_GivesTheSameRegistersAsTCP()
+    Private Sub ConnectByTCP()
         Link_SetCloud(False, "", "")
         Link_IP = "127.0.0.1"
         Link_Port = CUShort(ctl.Port)
         Assert.True(Link_Connect())
+    End Sub
+
+    <Fact>
+    Public Sub Read_ThroughTheCloud_GivesTheSameRegistersAsTCP()
+        ConnectByTCP()
         Dim byTCP As UShort() = Nothing
         Assert.True(Link_Read(0, 4, byTCP))
         Link_Disconnect()
@@ -32,6 +36,22 @@ Public Class CloudLinkTests
         Assert.True(Link_Read(0, 4, byCloud))
         Assert.Equal(ctl.Registers.Take(4).ToArray(), byCloud)
         Assert.Equal(byTCP, byCloud)
+    End Sub
+
+    <Fact>
+    Public Sub Read_ControllerGone_FailsUntilItIsBack()
+        ConnectByTCP()
+        ctl.Stop()
+        Dim values As UShort() = Nothing
+        Assert.False(Link_Read(0, 4, values))
+        Dim back As New Controller("HGM9520")
+        back.Start(ctl.Port)
+        Dim t As Long = Environment.TickCount
+        While Not Link_Read(0, 4, values) AndAlso Environment.TickCount - t < 5000
+            Threading.Thread.Sleep(20)
+        End While
+        back.Stop()
+        Assert.Equal(back.Registers.Take(4).ToArray(), values)
     End Sub
 
     <Fact>
