@@ -247,13 +247,7 @@ Public Class ModbusTCP
     ''' it, and callers poll that flag.
     ''' </summary>
     Private Sub OnReceive(ByVal result As IAsyncResult)
-        ' No bytes means the controller closed the connection: that is no reply.
-        Dim received As Integer = 0
-        Try
-            received = CType(result.AsyncState, Socket).EndReceive(result)
-        Catch ex As Exception
-        End Try
-        If Not result.IsCompleted OrElse received = 0 Then
+        If Not result.IsCompleted Then
             ReadSuccess = False
             CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
         Else
