@@ -118,6 +118,11 @@ Public Class FrmMain
         ComConnect()
     End Sub
 
+    ''' <summary>Closing unlocks the cloud modem for the next start.</summary>
+    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If ComConnected Then ComDisconnect()
+    End Sub
+
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ComDisconnect()
     End Sub

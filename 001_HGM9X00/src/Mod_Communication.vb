@@ -77,7 +77,10 @@ Module Mod_Communication
     Public Function WriteConfig() As Boolean
         Dim names As Object = Config_string
         For n As Integer = 0 To 20
-            Dim w As UShort() = EncodeName(CStr(GetType(_Config_string).GetField(NameField(n)).GetValue(names)))
+            ' A name that was neither read nor edited (Nothing) keeps the words read with it.
+            Dim name As String = GetType(_Config_string).GetField(NameField(n)).GetValue(names)
+            If name Is Nothing Then Continue For
+            Dim w As UShort() = EncodeName(name)
             For i As Integer = 0 To 9
                 IndataConfig(NameWord(n) + i) = w(i)
             Next
