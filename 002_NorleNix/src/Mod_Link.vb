@@ -116,8 +116,6 @@ Public Module Mod_Link
         End While
         If Not Link_TCP.ReadSuccess OrElse Not Link_TCP.Connected Then
             Link_ErrorText = "Time out"
-            ' No reply: the socket may be dead while it still counts as connected, so connect anew.
-            Link_TCP.DisConnect()
             Return Nothing
         End If
         Return Link_TCP.ReadData
