@@ -49,4 +49,18 @@ Module Common
         End If
     End Function
 
+    ''' <summary>
+    ''' The time text of Sec × multiple seconds, e.g. 59 "59s", 90 "1min 30s", 120 "2min", 3661
+    ''' "1h 1min 1s"; with multiple 0.1, 25 gives "2.5s".
+    ''' </summary>
+    Public Function DisTime(ByVal Sec As UInteger, Optional ByVal multiple As Decimal = 1) As String
+        Dim result As Decimal = multiple * Sec
+        If result < 60 Then Return result & "s"
+        Dim str As String = ""
+        If result >= 3600 Then str = (Int(result) \ 3600) & "h "
+        If (Int(result) Mod 3600) \ 60 > 0 Then str &= ((Int(result) Mod 3600) \ 60) & "min "
+        If result Mod 60 > 0 Then str &= (result Mod 60) & "s"
+        Return str.Trim
+    End Function
+
 End Module

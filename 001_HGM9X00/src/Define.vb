@@ -93,4 +93,38 @@ Module Define
     ''' <summary>ModConfig index of the name of AIN8 sensor 1; each name is 10 words.</summary>
     Public Const Config_AIN8Name As Integer = 2880
 
+    ''' <summary>
+    ''' The words of inputs 9 to 13 as offsets from IndataConfig(504): each input has a 15-word
+    ''' block, input n from 15 (n - 1): function, active type, active range, action, delay (0.1 s).
+    ''' </summary>
+    Public Enum HGM7200_Config_Input
+        开关量输入口9设置 = 120
+        开关量输入口9有效类型 = 121
+        开关量输入口9有效范围 = 122
+        开关量输入口9有效动作 = 123
+        开关量输入口9输入延时 = 124
+        开关量输入口10设置 = 135
+        开关量输入口10有效类型 = 136
+        开关量输入口10有效范围 = 137
+        开关量输入口10有效动作 = 138
+        开关量输入口10输入延时 = 139
+        开关量输入口11设置 = 150
+        开关量输入口11有效类型 = 151
+        开关量输入口11有效范围 = 152
+        开关量输入口11有效动作 = 153
+        开关量输入口11输入延时 = 154
+        开关量输入口12设置 = 165
+        开关量输入口12有效类型 = 166
+        开关量输入口12有效范围 = 167
+        开关量输入口12有效动作 = 168
+        开关量输入口12输入延时 = 169
+        开关量输入口13设置 = 180
+        开关量输入口13有效类型 = 181
+        开关量输入口13有效范围 = 182
+        开关量输入口13有效动作 = 183
+        开关量输入口13输入延时 = 184
+    End Enum
+    ''' <summary>Cleared when Frm_Input_9500 opens.</summary>
+    Public InputFlag As Boolean
+
 End Module

@@ -29,4 +29,19 @@ Module ParaSet
         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "",
         "Enter display text", "Enter display text (up to 10 characters)"}
 
+    ''' <summary>A digital input's active type: contact closed or open.</summary>
+    Public InputAv_C() As String = {"闭合有效", "断开有效"}
+    Public InputAv_TW() As String = {"閉合有效", "斷開有效"}
+    Public InputAv_E() As String = {"Closed to activate", "Open to activate"}
+
+    ''' <summary>A digital input's active range: from when on the input is watched.</summary>
+    Public InputRanage_C() As String = {"从安全运行开始", "从起动开始", "一直", "从不"}
+    Public InputRanage_TW() As String = {"從安全運行開始", "從起動開始", "一直", "從不"}
+    Public InputRanage_E() As String = {"From safety on", "From crank", "Always", "Never"}
+
+    ''' <summary>What an active input or sensor alarm does; entry 0 is the warning.</summary>
+    Public Action_C() As String = {"警告", "停机", "跳闸停机", "跳闸", "指示"}
+    Public Action_TW() As String = {"警告", "停機", "跳閘停機", "跳閘", "指示"}
+    Public Action_E() As String = {"Warning", "Shutdown", "Trip and stop", "Trip", "Indication"}
+
 End Module
