@@ -44,6 +44,7 @@ Public Class FrmMain
             StatusText = {"Not connected", "Connected ", "No answer", "Bad answer"}
         End If
         ' One AddPage a page, e.g. AddPage("Frm_X", "简体", "繁體", "English")
+        AddPage("Frm_Input_9500", "开关量输入口 9-13", "開關量輸入口 9-13", "Digital inputs 9-13")
     End Sub
 
     ''' <summary>Adds the node name to the tree, with the text of the settings' language.</summary>
@@ -62,6 +63,7 @@ Public Class FrmMain
         Label1.Text = e.Node.Text
         ' One Case a page, e.g. Case "Frm_X" : OpenPage(New Frm_X)
         Select Case e.Node.Name
+            Case "Frm_Input_9500" : OpenPage(New Frm_Input_9500)
         End Select
     End Sub
 

@@ -369,57 +369,58 @@ Friend Class Frm_Input_9500
 
     ''' <summary>
     ''' This also runs when ReadValue sets the index, not only on a user choice. JC_ITEM goes first
-    ''' and may restore the previous index.
+    ''' and may restore the previous index. An unused input (function 0) shows only its function and
+    ''' active type.
     ''' </summary>
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         Call JC_ITEM(ComboBox2)
-        Label1.Visible = False
-        Label19.Visible = False
-        TrackBar1.Visible = False
-        ComboBox1.Visible = False
-        ComboBox4.Visible = False       '有效范围
-        ComboBox5.Visible = False
-        Label18.Visible = False
+        Label1.Visible = ComboBox2.SelectedIndex > 0
+        Label19.Visible = ComboBox2.SelectedIndex > 0
+        TrackBar1.Visible = ComboBox2.SelectedIndex > 0
+        ComboBox1.Visible = ComboBox2.SelectedIndex > 0
+        ComboBox4.Visible = ComboBox2.SelectedIndex > 0       '有效范围
+        ComboBox5.Visible = ComboBox2.SelectedIndex > 0
+        Label18.Visible = ComboBox2.SelectedIndex > 0
     End Sub
     Private Sub ComboBox7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
         Call JC_ITEM(ComboBox7)
-        Label2.Visible = False
-        Label3.Visible = False
-        TrackBar2.Visible = False
-        ComboBox6.Visible = False
-        ComboBox9.Visible = False     '有效范围
-        ComboBox10.Visible = False
-        Label20.Visible = False
+        Label2.Visible = ComboBox7.SelectedIndex > 0
+        Label3.Visible = ComboBox7.SelectedIndex > 0
+        TrackBar2.Visible = ComboBox7.SelectedIndex > 0
+        ComboBox6.Visible = ComboBox7.SelectedIndex > 0
+        ComboBox9.Visible = ComboBox7.SelectedIndex > 0     '有效范围
+        ComboBox10.Visible = ComboBox7.SelectedIndex > 0
+        Label20.Visible = ComboBox7.SelectedIndex > 0
     End Sub
     Private Sub ComboBox12_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox12.SelectedIndexChanged
         Call JC_ITEM(ComboBox12)
-        Label4.Visible = False
-        Label5.Visible = False
-        TrackBar3.Visible = False
-        ComboBox11.Visible = False
-        ComboBox14.Visible = False       '有效范围
-        ComboBox15.Visible = False
-        Label21.Visible = False
+        Label4.Visible = ComboBox12.SelectedIndex > 0
+        Label5.Visible = ComboBox12.SelectedIndex > 0
+        TrackBar3.Visible = ComboBox12.SelectedIndex > 0
+        ComboBox11.Visible = ComboBox12.SelectedIndex > 0
+        ComboBox14.Visible = ComboBox12.SelectedIndex > 0       '有效范围
+        ComboBox15.Visible = ComboBox12.SelectedIndex > 0
+        Label21.Visible = ComboBox12.SelectedIndex > 0
     End Sub
     Private Sub ComboBox17_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox17.SelectedIndexChanged
         Call JC_ITEM(ComboBox17)
-        Label6.Visible = False
-        Label7.Visible = False
-        TrackBar4.Visible = False
-        ComboBox16.Visible = False
-        ComboBox19.Visible = False        '有效范围
-        ComboBox20.Visible = False
-        Label22.Visible = False
+        Label6.Visible = ComboBox17.SelectedIndex > 0
+        Label7.Visible = ComboBox17.SelectedIndex > 0
+        TrackBar4.Visible = ComboBox17.SelectedIndex > 0
+        ComboBox16.Visible = ComboBox17.SelectedIndex > 0
+        ComboBox19.Visible = ComboBox17.SelectedIndex > 0        '有效范围
+        ComboBox20.Visible = ComboBox17.SelectedIndex > 0
+        Label22.Visible = ComboBox17.SelectedIndex > 0
     End Sub
     Private Sub ComboBox22_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox22.SelectedIndexChanged
         Call JC_ITEM(ComboBox22)
-        Label8.Visible = False
-        Label9.Visible = False
-        TrackBar5.Visible = False
-        ComboBox21.Visible = False
-        ComboBox24.Visible = False         '有效范围
-        ComboBox25.Visible = False
-        Label23.Visible = False
+        Label8.Visible = ComboBox22.SelectedIndex > 0
+        Label9.Visible = ComboBox22.SelectedIndex > 0
+        TrackBar5.Visible = ComboBox22.SelectedIndex > 0
+        ComboBox21.Visible = ComboBox22.SelectedIndex > 0
+        ComboBox24.Visible = ComboBox22.SelectedIndex > 0         '有效范围
+        ComboBox25.Visible = ComboBox22.SelectedIndex > 0
+        Label23.Visible = ComboBox22.SelectedIndex > 0
     End Sub
 
     Private Sub JC_ITEM(ByVal ComBox1 As ComboBox)
@@ -458,8 +459,8 @@ Friend Class Frm_Input_9500
         For j As Byte = 0 To ComBox2.Length - 1
             If i <> j Then
                 If ComBox1.SelectedIndex = ComBox2(j).SelectedIndex AndAlso ComBox1.SelectedIndex > 0 Then
-                    ' The number shown is j + 1, the position 1 to 5 on this screen.
-                    MsgBox(Info(ParaSet.info_Text.同样的设置已经存在输入口) + " " + CStr(j + 1), MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.警告))
+                    ' Position j on this screen is input j + 9.
+                    MsgBox(Info(ParaSet.info_Text.同样的设置已经存在输入口) + " " + CStr(j + 9), MsgBoxStyle.Exclamation, Info(ParaSet.info_Text.警告))
                     ComBox1.SelectedIndex = CInt(ComBox1.Tag)
                     Exit Sub
                 End If
