@@ -25,8 +25,8 @@ Public Class Controller
 
     ''' <summary>
     ''' Lines "address = value ..." (decimal or &amp;H hex; several values fill the registers that
-    ''' follow), "coil address = 1", "live address = counter", "live address = wander centre span";
-    ''' '#' starts a comment.
+    ''' follow), "coil address = 1", "live address = counter [wrap]" (back to 0 at wrap),
+    ''' "live address = wander centre span"; '#' starts a comment.
     ''' </summary>
     Private Sub LoadImage(ByVal imageFile As String)
         For Each raw As String In File.ReadAllLines(imageFile)
@@ -53,7 +53,8 @@ Public Class Controller
         SyncLock Registers
             For Each kv As KeyValuePair(Of Integer, String()) In live
                 If kv.Value(0) = "counter" Then
-                    Registers(kv.Key) = CUShort((Registers(kv.Key) + 1) And &HFFFF)
+                    Dim wrap As Integer = If(kv.Value.Length > 1, CInt(Val(kv.Value(1))), 65536)
+                    Registers(kv.Key) = CUShort((Registers(kv.Key) + 1) Mod wrap)
                 ElseIf kv.Value(0) = "wander" Then
                     Dim span As Integer = CInt(Val(kv.Value(2)))
                     Registers(kv.Key) = CUShort((CInt(Val(kv.Value(1))) + rnd.Next(-span, span + 1)) And &HFFFF)

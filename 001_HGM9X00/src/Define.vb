@@ -45,6 +45,10 @@ Module Define
         Dim ReadConfig As Boolean
         ''' <summary>Save the pages into IndataConfig and write it to the controller.</summary>
         Dim WriteConfig As Boolean
+        ''' <summary>Switch the output of bit RemoteOutBit in RealTimeData(37) on or off (RemoteOutOn).</summary>
+        Dim RemoteOut As Boolean
+        Dim RemoteOutBit As Integer
+        Dim RemoteOutOn As Boolean
     End Structure
     Public ComCmd As _ComCmd
 

@@ -45,6 +45,7 @@ Public Class FrmMain
         End If
         ' One AddPage a page, e.g. AddPage("Frm_X", "简体", "繁體", "English")
         AddPage("Frm_Input_9500", "开关量输入口 9-13", "開關量輸入口 9-13", "Digital inputs 9-13")
+        AddPage("Frm_实时1", "实时监控", "實時監控", "Live monitor")
     End Sub
 
     ''' <summary>Adds the node name to the tree, with the text of the settings' language.</summary>
@@ -64,6 +65,7 @@ Public Class FrmMain
         ' One Case a page, e.g. Case "Frm_X" : OpenPage(New Frm_X)
         Select Case e.Node.Name
             Case "Frm_Input_9500" : OpenPage(New Frm_Input_9500)
+            Case "Frm_实时1" : OpenPage(New Frm_实时1)
         End Select
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class Frm_实时1
 	''' either communication flag is set, it blanks every reading, turns the lamps off and returns
 	''' early.
 	''' </summary>
-	Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
 		
 		
 		

@@ -46,12 +46,14 @@ Partial Public Class Frm_实时1
     Friend WithEvents PictureBox22 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Dim MainsACSystem As UInt16
+    Dim GensACSystem As UInt16
 
     ''' <summary>
     ''' Initializes the actions and alarm names before InputOutput runs, then shows GroupBox4 only
     ''' for the four HGM95x0 models.
     ''' </summary>
-    Private Sub Frm_实时1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frm_实时1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComCmd.RModeConfig = True
         TmrDisplay.Enabled = True
         GroupBox11.Enabled = False
@@ -356,4 +358,49 @@ Partial Public Class Frm_实时1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Output n's pair, Button(2n − 1) on and Button(2n) off: the link switches its bit of
+    ''' RealTimeData(37) in the controller.
+    ''' </summary>
+    Private Sub RelayButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click, Button9.Click, Button10.Click, Button11.Click, Button12.Click
+        Dim k As Integer = Array.IndexOf(New Button() {Button1, Button2, Button3, Button4, Button5, Button6, Button7, Button8, Button9, Button10, Button11, Button12}, sender)
+        ComCmd.RemoteOutBit = [Enum].Parse(GetType(JianKong38), "可编程输出口" & CStr(k \ 2 + 1) & "状态")
+        ComCmd.RemoteOutOn = (k Mod 2 = 0)
+        ComCmd.RemoteOut = True
+    End Sub
+
+    ''' <summary>
+    ''' Lists the alarms that are set in the alarm words RealTimeData(1) to (4), each with its kind
+    ''' (Initial_Value.HGM_Action); none while the controller does not answer.
+    ''' </summary>
+    Private Sub AlarmsDisplay()
+        ListBox1.BeginUpdate()
+        ListBox1.Items.Clear()
+        If Not (ComData_Err Or Com_Err) Then
+            For k As Integer = 0 To 3
+                For b As Integer = 0 To 15
+                    If BitDataN(1 + k, b) Then ListBox1.Items.Add(HGM_Action(k) & ": " & AlarmNames(b))
+                Next
+            Next
+        End If
+        ListBox1.EndUpdate()
+    End Sub
+
+    ''' <summary>GroupBox4 follows the model the controller reports.</summary>
+    Private Sub ControlTypeVisible()
+        GroupBox4.Visible = (ConName = "HGM9510" Or ConName = "HGM9520" Or ConName = "HGM9530" Or ConName = "HGM9540")
+    End Sub
+
+    ''' <summary>Captions programmable sensor 1 or 2 (Label30 / Label31, as name ends) in the settings' language.</summary>
+    Private Sub SensorName(ByVal name As String)
+        Dim n As Integer = CInt(Strings.Right(name, 1))
+        Dim s As String = SharedFun.GetLanString(0, {name}, {"可編程傳感器" & n}, {"Programmable sensor " & n})
+        If n = 1 Then
+            Label30.Text = s
+        Else
+            Label31.Text = s
+        End If
+    End Sub
+
 End Class
+

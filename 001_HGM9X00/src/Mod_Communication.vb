@@ -46,6 +46,11 @@ Module Mod_Communication
             FrmMain.TogglePages()
             WriteConfig()
         End If
+        If ComCmd.RemoteOut Then
+            ' The output word is written back with the one bit changed; the controller switches the output.
+            ComCmd.RemoteOut = False
+            WriteBlock(RealTimeData_Addr + 37, {SharedFun.BitSet(ComCmd.RemoteOutOn, RealTimeData(37), ComCmd.RemoteOutBit)})
+        End If
     End Sub
 
     ''' <summary>

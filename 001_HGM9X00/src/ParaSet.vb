@@ -44,4 +44,19 @@ Module ParaSet
     Public Action_TW() As String = {"警告", "停機", "跳閘停機", "跳閘", "指示"}
     Public Action_E() As String = {"Warning", "Shutdown", "Trip and stop", "Trip", "Indication"}
 
+    ''' <summary>The engine's state by RealTimeData(142).</summary>
+    Public EngState_C() As String = {"待机", "预热", "燃油输出", "启动", "启动间隔", "安全运行", "开机怠速", "升速暖机", "等待带载", "正常运行", "高速散热", "停机怠速", "得电停机", "等待停稳", "停机失败"}
+    Public EngState_TW() As String = {"待機", "預熱", "燃油輸出", "啟動", "啟動間隔", "安全運行", "開機怠速", "升速暖機", "等待帶載", "正常運行", "高速散熱", "停機怠速", "得電停機", "等待停穩", "停機失敗"}
+    Public EngState_E() As String = {"Standby", "Preheat", "Fuel output", "Cranking", "Crank rest", "Safety on", "Start idle", "Warming up", "Waiting for load", "Normal running", "Cooling", "Stop idle", "Energise to stop", "Wait for stop", "Fail to stop"}
+
+    ''' <summary>The remote start's state by RealTimeData(144).</summary>
+    Public RemoteStartState_C() As String = {"无远程启动", "远程启动延时", "远程启动", "远程停机延时"}
+    Public RemoteStartState_TW() As String = {"無遠程啟動", "遠程啟動延時", "遠程啟動", "遠程停機延時"}
+    Public RemoteStartState_E() As String = {"No remote start", "Remote start delay", "Remote start", "Remote stop delay"}
+
+    ''' <summary>The mains' state by RealTimeData(148).</summary>
+    Public MainState_C() As String = {"市电正常", "市电异常延时", "市电异常", "市电恢复延时"}
+    Public MainState_TW() As String = {"市電正常", "市電異常延時", "市電異常", "市電恢復延時"}
+    Public MainState_E() As String = {"Mains normal", "Mains abnormal delay", "Mains abnormal", "Mains return delay"}
+
 End Module
