@@ -1193,7 +1193,7 @@ Partial Class Frm_实时1
         '
         Me.Label132.Name = "Label132"
         Me.Label132.Location = New System.Drawing.Point(90, 18)
-        Me.Label132.Size = New System.Drawing.Size(160, 18)
+        Me.Label132.Size = New System.Drawing.Size(150, 18)
         Me.Label132.ForeColor = System.Drawing.Color.Blue
         '
         'Label126
@@ -1207,7 +1207,7 @@ Partial Class Frm_实时1
         '
         Me.Label133.Name = "Label133"
         Me.Label133.Location = New System.Drawing.Point(90, 38)
-        Me.Label133.Size = New System.Drawing.Size(160, 18)
+        Me.Label133.Size = New System.Drawing.Size(150, 18)
         Me.Label133.ForeColor = System.Drawing.Color.Blue
         '
         'Label46
@@ -1221,7 +1221,7 @@ Partial Class Frm_实时1
         '
         Me.Label134.Name = "Label134"
         Me.Label134.Location = New System.Drawing.Point(90, 58)
-        Me.Label134.Size = New System.Drawing.Size(160, 18)
+        Me.Label134.Size = New System.Drawing.Size(150, 18)
         Me.Label134.ForeColor = System.Drawing.Color.Blue
         '
         'Label142
@@ -1235,7 +1235,7 @@ Partial Class Frm_实时1
         '
         Me.Label135.Name = "Label135"
         Me.Label135.Location = New System.Drawing.Point(90, 78)
-        Me.Label135.Size = New System.Drawing.Size(160, 18)
+        Me.Label135.Size = New System.Drawing.Size(150, 18)
         Me.Label135.ForeColor = System.Drawing.Color.Blue
         '
         'Label47
@@ -1249,7 +1249,7 @@ Partial Class Frm_实时1
         '
         Me.Label136.Name = "Label136"
         Me.Label136.Location = New System.Drawing.Point(90, 98)
-        Me.Label136.Size = New System.Drawing.Size(160, 18)
+        Me.Label136.Size = New System.Drawing.Size(150, 18)
         Me.Label136.ForeColor = System.Drawing.Color.Blue
         '
         'Label103
@@ -1263,7 +1263,7 @@ Partial Class Frm_实时1
         '
         Me.Label137.Name = "Label137"
         Me.Label137.Location = New System.Drawing.Point(90, 118)
-        Me.Label137.Size = New System.Drawing.Size(160, 18)
+        Me.Label137.Size = New System.Drawing.Size(150, 18)
         Me.Label137.ForeColor = System.Drawing.Color.Blue
         '
         'Label76
@@ -1277,7 +1277,7 @@ Partial Class Frm_实时1
         '
         Me.Label138.Name = "Label138"
         Me.Label138.Location = New System.Drawing.Point(90, 138)
-        Me.Label138.Size = New System.Drawing.Size(160, 18)
+        Me.Label138.Size = New System.Drawing.Size(150, 18)
         Me.Label138.ForeColor = System.Drawing.Color.Blue
         '
         'Label131
@@ -1291,7 +1291,7 @@ Partial Class Frm_实时1
         '
         Me.Label139.Name = "Label139"
         Me.Label139.Location = New System.Drawing.Point(90, 158)
-        Me.Label139.Size = New System.Drawing.Size(160, 18)
+        Me.Label139.Size = New System.Drawing.Size(150, 18)
         Me.Label139.ForeColor = System.Drawing.Color.Blue
         '
         'GroupBox6
@@ -1327,7 +1327,7 @@ Partial Class Frm_实时1
         '
         Me.Label91.Name = "Label91"
         Me.Label91.Location = New System.Drawing.Point(90, 18)
-        Me.Label91.Size = New System.Drawing.Size(160, 18)
+        Me.Label91.Size = New System.Drawing.Size(150, 18)
         Me.Label91.ForeColor = System.Drawing.Color.Blue
         '
         'Label78
@@ -1341,7 +1341,7 @@ Partial Class Frm_实时1
         '
         Me.Label92.Name = "Label92"
         Me.Label92.Location = New System.Drawing.Point(90, 38)
-        Me.Label92.Size = New System.Drawing.Size(160, 18)
+        Me.Label92.Size = New System.Drawing.Size(150, 18)
         Me.Label92.ForeColor = System.Drawing.Color.Blue
         '
         'Label79
@@ -1355,7 +1355,7 @@ Partial Class Frm_实时1
         '
         Me.Label96.Name = "Label96"
         Me.Label96.Location = New System.Drawing.Point(90, 58)
-        Me.Label96.Size = New System.Drawing.Size(160, 18)
+        Me.Label96.Size = New System.Drawing.Size(150, 18)
         Me.Label96.ForeColor = System.Drawing.Color.Blue
         '
         'Label80
@@ -1369,7 +1369,7 @@ Partial Class Frm_实时1
         '
         Me.Label97.Name = "Label97"
         Me.Label97.Location = New System.Drawing.Point(90, 78)
-        Me.Label97.Size = New System.Drawing.Size(160, 18)
+        Me.Label97.Size = New System.Drawing.Size(150, 18)
         Me.Label97.ForeColor = System.Drawing.Color.Blue
         '
         'Label81
@@ -1383,7 +1383,7 @@ Partial Class Frm_实时1
         '
         Me.Label99.Name = "Label99"
         Me.Label99.Location = New System.Drawing.Point(90, 98)
-        Me.Label99.Size = New System.Drawing.Size(160, 18)
+        Me.Label99.Size = New System.Drawing.Size(150, 18)
         Me.Label99.ForeColor = System.Drawing.Color.Blue
         '
         'Label83
@@ -1397,7 +1397,7 @@ Partial Class Frm_实时1
         '
         Me.Label118.Name = "Label118"
         Me.Label118.Location = New System.Drawing.Point(90, 118)
-        Me.Label118.Size = New System.Drawing.Size(160, 18)
+        Me.Label118.Size = New System.Drawing.Size(150, 18)
         Me.Label118.ForeColor = System.Drawing.Color.Blue
         '
         'Label84
@@ -1411,7 +1411,7 @@ Partial Class Frm_实时1
         '
         Me.Label120.Name = "Label120"
         Me.Label120.Location = New System.Drawing.Point(90, 138)
-        Me.Label120.Size = New System.Drawing.Size(160, 18)
+        Me.Label120.Size = New System.Drawing.Size(150, 18)
         Me.Label120.ForeColor = System.Drawing.Color.Blue
         '
         'GroupBox9
@@ -1452,7 +1452,7 @@ Partial Class Frm_实时1
         '
         Me.Label88.Name = "Label88"
         Me.Label88.Location = New System.Drawing.Point(30, 19)
-        Me.Label88.Size = New System.Drawing.Size(100, 18)
+        Me.Label88.Size = New System.Drawing.Size(90, 18)
         Me.Label88.Text = "停机模式"
         '
         'PictureBox29
@@ -1465,7 +1465,7 @@ Partial Class Frm_实时1
         '
         Me.Label89.Name = "Label89"
         Me.Label89.Location = New System.Drawing.Point(30, 39)
-        Me.Label89.Size = New System.Drawing.Size(100, 18)
+        Me.Label89.Size = New System.Drawing.Size(90, 18)
         Me.Label89.Text = "手动模式"
         '
         'PictureBox27
@@ -1478,7 +1478,7 @@ Partial Class Frm_实时1
         '
         Me.Label93.Name = "Label93"
         Me.Label93.Location = New System.Drawing.Point(30, 59)
-        Me.Label93.Size = New System.Drawing.Size(100, 18)
+        Me.Label93.Size = New System.Drawing.Size(90, 18)
         Me.Label93.Text = "自动模式"
         '
         'PictureBox26
@@ -1491,7 +1491,7 @@ Partial Class Frm_实时1
         '
         Me.Label94.Name = "Label94"
         Me.Label94.Location = New System.Drawing.Point(30, 79)
-        Me.Label94.Size = New System.Drawing.Size(100, 18)
+        Me.Label94.Size = New System.Drawing.Size(90, 18)
         Me.Label94.Text = "试机模式"
         '
         'PictureBox34
@@ -1504,7 +1504,7 @@ Partial Class Frm_实时1
         '
         Me.Label95.Name = "Label95"
         Me.Label95.Location = New System.Drawing.Point(30, 99)
-        Me.Label95.Size = New System.Drawing.Size(100, 18)
+        Me.Label95.Size = New System.Drawing.Size(90, 18)
         Me.Label95.Text = "公共报警"
         '
         'PictureBox30
@@ -1517,7 +1517,7 @@ Partial Class Frm_实时1
         '
         Me.Label98.Name = "Label98"
         Me.Label98.Location = New System.Drawing.Point(152, 19)
-        Me.Label98.Size = New System.Drawing.Size(100, 18)
+        Me.Label98.Size = New System.Drawing.Size(90, 18)
         Me.Label98.Text = "发电正常"
         '
         'PictureBox31
@@ -1530,7 +1530,7 @@ Partial Class Frm_实时1
         '
         Me.Label100.Name = "Label100"
         Me.Label100.Location = New System.Drawing.Point(152, 39)
-        Me.Label100.Size = New System.Drawing.Size(100, 18)
+        Me.Label100.Size = New System.Drawing.Size(90, 18)
         Me.Label100.Text = "发电合闸"
         '
         'PictureBox32
@@ -1543,7 +1543,7 @@ Partial Class Frm_实时1
         '
         Me.Label101.Name = "Label101"
         Me.Label101.Location = New System.Drawing.Point(152, 59)
-        Me.Label101.Size = New System.Drawing.Size(100, 18)
+        Me.Label101.Size = New System.Drawing.Size(90, 18)
         Me.Label101.Text = "市电合闸"
         '
         'PictureBox33
@@ -1556,7 +1556,7 @@ Partial Class Frm_实时1
         '
         Me.Label102.Name = "Label102"
         Me.Label102.Location = New System.Drawing.Point(152, 79)
-        Me.Label102.Size = New System.Drawing.Size(100, 18)
+        Me.Label102.Size = New System.Drawing.Size(90, 18)
         Me.Label102.Text = "市电正常"
         '
         'PictureBox35
@@ -1569,7 +1569,7 @@ Partial Class Frm_实时1
         '
         Me.Label104.Name = "Label104"
         Me.Label104.Location = New System.Drawing.Point(152, 99)
-        Me.Label104.Size = New System.Drawing.Size(100, 18)
+        Me.Label104.Size = New System.Drawing.Size(90, 18)
         Me.Label104.Text = "发电运行"
         '
         'GroupBox10

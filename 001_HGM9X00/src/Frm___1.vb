@@ -374,16 +374,18 @@ Partial Public Class Frm_实时1
     ''' (Initial_Value.HGM_Action); none while the controller does not answer.
     ''' </summary>
     Private Sub AlarmsDisplay()
-        ListBox1.BeginUpdate()
-        ListBox1.Items.Clear()
+        Dim l As New List(Of String)
         If Not (ComData_Err Or Com_Err) Then
             For k As Integer = 0 To 3
                 For b As Integer = 0 To 15
-                    If BitDataN(1 + k, b) Then ListBox1.Items.Add(HGM_Action(k) & ": " & AlarmNames(b))
+                    If BitDataN(1 + k, b) Then l.Add(HGM_Action(k) & ": " & AlarmNames(b))
                 Next
             Next
         End If
-        ListBox1.EndUpdate()
+        ' The list is refilled only when it changes, so the user's place in it stays.
+        If String.Join(vbLf, l) = String.Join(vbLf, ListBox1.Items.Cast(Of String)()) Then Exit Sub
+        ListBox1.Items.Clear()
+        ListBox1.Items.AddRange(l.ToArray())
     End Sub
 
     ''' <summary>GroupBox4 follows the model the controller reports.</summary>

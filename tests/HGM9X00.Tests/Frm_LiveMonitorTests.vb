@@ -37,8 +37,10 @@ Public Class Frm_LiveMonitorTests
             RealTimeData(117) = 250
             RealTimeData(35) = 2
             RealTimeData(37) = 1
+            RealTimeData(1) = 1
             ModConfig(700) = 26
             Tick(f)
+            Assert.Equal(1, f.ListBox1.Items.Count)
             Assert.Equal("250kPa,2.50bar,36.25psi", f.Label1.Text)
             Assert.True(Lit(f.Panel2.Controls(0)))
             Assert.True(Lit(f.PictureBox24))
@@ -53,6 +55,7 @@ Public Class Frm_LiveMonitorTests
             Assert.False(Lit(f.PictureBox24))
             Assert.False(f.Button1.Visible)
             Assert.Equal("Input 1", f.Label56.Text)
+            Assert.Equal(0, f.ListBox1.Items.Count)
             Com_Err = False
         End Using
     End Sub
