@@ -131,4 +131,18 @@ Module Define
     ''' <summary>Cleared when Frm_Input_9500 opens.</summary>
     Public InputFlag As Boolean
 
+    ''' <summary>
+    ''' RealTimeData index of the HGM9560's first electrical word (Frm_电量显示9560). From it, in order
+    ''' (signed; 7FFF and 7FFE are "++++" and "####"):
+    '''  +0 to +5 mains UA, UB, UC, UAB, UBC, UCA (V); +6 mains frequency (0.01 Hz);
+    '''  +7 to +12 generator UA, UB, UC, UAB, UBC, UCA (V); +13 generator frequency (0.01 Hz);
+    '''  +14 to +16 load current A, B, C (0.1 A); +17 to +19 active power A, B, C (0.1 kW);
+    '''  +20 to +22 reactive power A, B, C (0.1 kvar); +23 to +25 apparent power A, B, C (0.1 kVA);
+    '''  +26 to +28 power factor A, B, C (0.01); +29 total active power (0.1 kW); +30 total reactive
+    '''  power (0.1 kvar); +31 total apparent power (0.1 kVA); +32 total power factor (0.01).
+    ''' The energies are the live monitor's words (Frm_实时1): RealTimeData(156, 157) kWh and
+    ''' (158, 159) kvarh, in 0.1, low word first.
+    ''' </summary>
+    Public Const RT_电量9560 As Integer = 44
+
 End Module

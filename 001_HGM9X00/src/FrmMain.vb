@@ -46,6 +46,7 @@ Public Class FrmMain
         ' One AddPage a page, e.g. AddPage("Frm_X", "简体", "繁體", "English")
         AddPage("Frm_Input_9500", "开关量输入口 9-13", "開關量輸入口 9-13", "Digital inputs 9-13")
         AddPage("Frm_实时1", "实时监控", "實時監控", "Live monitor")
+        AddPage("Frm_电量显示9560", "HGM9560 电量显示", "HGM9560 電量顯示", "HGM9560 electrical values")
     End Sub
 
     ''' <summary>Adds the node name to the tree, with the text of the settings' language.</summary>
@@ -66,6 +67,7 @@ Public Class FrmMain
         Select Case e.Node.Name
             Case "Frm_Input_9500" : OpenPage(New Frm_Input_9500)
             Case "Frm_实时1" : OpenPage(New Frm_实时1)
+            Case "Frm_电量显示9560" : OpenPage(New Frm_电量显示9560)
         End Select
     End Sub
 

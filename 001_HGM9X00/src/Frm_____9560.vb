@@ -225,6 +225,144 @@ Partial Public Class Frm_电量显示9560
 
     End Sub
 
+    ''' <summary>
+    ''' Reads the configuration (for the AC systems), names the captions, shows the voltages the AC
+    ''' systems have, and starts the display.
+    ''' </summary>
+    Private Sub Frm_电量显示9560_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ComCmd.RModeConfig = True
+        Linguister()
+        ACSystemVisible()
+        TmrDisplay.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' The captions in the settings' language; the units and the phase headers stay as the designer
+    ''' set them.
+    ''' </summary>
+    Private Sub Linguister()
+        Dim t As String()
+        If InitValue(1) = "0" Then
+            t = {"市电", "发电", "总功率", "电能", "负载", "A相电压", "B相电压", "C相电压", "AB线电压", "BC线电压", "CA线电压", "频率",
+                 "总有功功率", "总无功功率", "总视在功率", "总功率因数", "有功电能", "无功电能", "相", "电流", "有功功率", "无功功率", "视在功率", "功率因数"}
+        ElseIf InitValue(1) = "2" Then
+            t = {"市電", "發電", "總功率", "電能", "負載", "A相電壓", "B相電壓", "C相電壓", "AB線電壓", "BC線電壓", "CA線電壓", "頻率",
+                 "總有功功率", "總無功功率", "總視在功率", "總功率因數", "有功電能", "無功電能", "相", "電流", "有功功率", "無功功率", "視在功率", "功率因數"}
+        Else
+            t = {"Mains", "Generator", "Total power", "Energy", "Load", "Phase A voltage", "Phase B voltage", "Phase C voltage", "Line AB voltage", "Line BC voltage", "Line CA voltage", "Frequency",
+                 "Active power", "Reactive power", "Apparent power", "Power factor", "Active energy", "Reactive energy", "Phase", "Current", "Active power", "Reactive power", "Apparent power", "Power factor"}
+        End If
+        Dim c As Control() = {GroupBox3, GroupBox1, GroupBox4, GroupBox5, GroupBox2}
+        For i As Integer = 0 To 4
+            c(i).Text = t(i)
+        Next
+        Dim m As Label(,) = MainsRows()
+        Dim g As Label(,) = GensRows()
+        For i As Integer = 0 To 6
+            m(i, 0).Text = t(5 + i)
+            g(i, 0).Text = t(5 + i)
+        Next
+        c = {Lbl_Txt1, Lbl_Txt2, Lbl_Txt3, Lbl_Txt5, Lbl_Txt4, Lbl_Txt6, Label53, Label57, Label58, Label59, Label60, Label61}
+        For i As Integer = 0 To c.Length - 1
+            c(i).Text = t(12 + i)
+        Next
+    End Sub
+
+    ''' <summary>Caption, value and unit of the mains' UA, UB, UC, UAB, UBC, UCA and frequency.</summary>
+    Private Function MainsRows() As Label(,)
+        Return {{Label1, Label8, Label15}, {Label2, Label9, Label16}, {Label3, Label10, Label17}, {Label4, Label11, Label18},
+                {Label5, Label12, Label19}, {Label6, Label13, Label20}, {Label7, Label14, Label21}}
+    End Function
+
+    ''' <summary>The same rows of the generator.</summary>
+    Private Function GensRows() As Label(,)
+        Return {{Label22, Label29, Label46}, {Label23, Label30, Label47}, {Label24, Label31, Label48}, {Label25, Label42, Label49},
+                {Label26, Label43, Label50}, {Label27, Label44, Label51}, {Label28, Label45, Label52}}
+    End Function
+
+    ''' <summary>
+    ''' The AC systems from the configuration, as the live monitor reads them: the mains from
+    ''' ModConfig(0), the generator from ModConfig(77). A voltage the AC system lacks is hidden.
+    ''' </summary>
+    Private Sub ACSystemVisible()
+        MainsACSystem = ModConfig(0)
+        GensACSystem = ModConfig(77)
+        Dim m As Label(,) = MainsRows()
+        Dim g As Label(,) = GensRows()
+        For i As Integer = 0 To 5
+            For j As Integer = 0 To 2
+                m(i, j).Visible = VoltageShown(MainsACSystem, i)
+                g(i, j).Visible = VoltageShown(GensACSystem, i)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Whether voltage i (0 to 5: UA, UB, UC, UAB, UBC, UCA) exists in AC system sys: 0 three-phase
+    ''' four-wire, all six; 1 three-phase three-wire, the line voltages; 2 two-phase three-wire, UA,
+    ''' UB and UAB; 3 single-phase two-wire, UA alone.
+    ''' </summary>
+    Private Function VoltageShown(ByVal sys As UInt16, ByVal i As Integer) As Boolean
+        If sys = 1 Then
+            Return i >= 3
+        ElseIf sys = 2 Then
+            Return i = 0 Or i = 1 Or i = 3
+        ElseIf sys = 3 Then
+            Return i = 0
+        Else
+            Return True
+        End If
+    End Function
+
+    ''' <summary>
+    ''' The value labels of the words from RealTimeData(RT_电量9560) on, in Define's order; Points
+    ''' holds the decimals of each (GetMonitorValue's Point).
+    ''' </summary>
+    Private Function ValueLabels() As Label()
+        Return {Label8, Label9, Label10, Label11, Label12, Label13, Label14,
+                Label29, Label30, Label31, Label42, Label43, Label44, Label45,
+                Label62, Label63, Label64, Label65, Label66, Label67, Label68, Label69, Label70,
+                Label71, Label73, Label74, Label75, Label76, Label77,
+                label32, label34, label36, Lbl_Val5}
+    End Function
+    Private ReadOnly Points() As Integer = {-1, -1, -1, -1, -1, -1, 2, -1, -1, -1, -1, -1, -1, 2,
+        1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 2, 2, 2, 1, 1, 1, 2}
+
+    ''' <summary>
+    ''' Shows the electrical words of RealTimeData every tick; 7FFF and 7FFE show as "++++" and
+    ''' "####". If either communication flag is set, every value shows "- - -" instead.
+    ''' </summary>
+    Private Sub TmrDisplay_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrDisplay.Tick
+        Dim i As Integer
+        Dim v As Label() = ValueLabels()
+
+        ACSystemVisible()
+
+        If ComData_Err Or Com_Err Then
+            For i = 0 To v.Length - 1
+                v(i).Text = "- - -"
+            Next i
+            label38.Text = "- - -"
+            label40.Text = "- - -"
+            Exit Sub
+        End If
+
+        For i = 0 To v.Length - 1
+            v(i).Text = SharedFun.GetMonitorValue(RealTimeData(RT_电量9560 + i), Points(i))
+        Next i
+        ' The energies as the live monitor reads them: two words each, the high word after the low
+        ' word, in 0.1 kWh and 0.1 kvarh.
+        label38.Text = Energy(RealTimeData(157), RealTimeData(156))
+        label40.Text = Energy(RealTimeData(159), RealTimeData(158))
+    End Sub
+
+    ''' <summary>A two-word total in tenths, e.g. 12345 gives "1234.5"; the sentinels stay "++++" and "####".</summary>
+    Private Function Energy(ByVal high As UInt16, ByVal low As UInt16) As String
+        Dim s As String = SharedFun.CU16toInt32(high, low)
+        If s = "++++" Or s = "####" Then Return s
+        Return Format(CInt(s) / 10, "0.0")
+    End Function
+
     'Form 重写 Dispose，以清理组件列表。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
