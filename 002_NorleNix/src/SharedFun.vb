@@ -23,7 +23,7 @@ Public Class SharedFun
     End Function
 
     ''' <summary>
-    ''' The same as GetMonitorValue, but unsigned: &amp;HFFF6 with Point 1 gives "6553.4".
+    ''' The same as GetMonitorValue, but unsigned: &amp;HFFF6 with Point 1 gives "6552.6".
     ''' </summary>
     Shared Function GetMonitorValueU(ByVal monitorValue As UInt16, Optional ByVal Point As Integer = -1, Optional ByVal OnlyValue As Boolean = False) As String
 
@@ -235,7 +235,7 @@ Public Class SharedFun
                 Return CStr(tempValue) ' 整数部分
             End If
         ElseIf point = 1 Then
-            tempValue = CLng(SourceNum * 100) \ 10 / 10
+            tempValue = (CLng(SourceNum * 100) \ 10) / 10
             If Flag = Add_Cut.进位 Then
 
                 If (SourceNum - tempValue) > 0 Then
@@ -248,7 +248,7 @@ Public Class SharedFun
             End If
 
         ElseIf point = 2 Then
-            tempValue = CLng(SourceNum * 1000) \ 10 / 100
+            tempValue = (CLng(SourceNum * 1000) \ 10) / 100
             If Flag = Add_Cut.进位 Then
                 If (SourceNum - tempValue) > 0 Then
                     Return Format(tempValue + 0.01, "0.00")
