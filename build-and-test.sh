@@ -4,11 +4,14 @@ set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build HGM.slnx -c Debug -nologo -v q || exit 1
-n=$((90 + RANDOM % 100))
-Xvfb :$n -nolisten tcp >/dev/null 2>&1 &
+# Xvfb picks a free display itself and writes its number once it accepts connections, so runs side by side
+# never share (and then lose) one server.
+dfile=$(mktemp)
+Xvfb -displayfd 3 -nolisten tcp 3>"$dfile" >/dev/null 2>&1 &
 xpid=$!
-for i in $(seq 50); do xdpyinfo -display :$n >/dev/null 2>&1 && break; sleep 0.2; done
-export DISPLAY=:$n
+for i in $(seq 100); do [ -s "$dfile" ] && break; sleep 0.2; done
+export DISPLAY=:$(head -n1 "$dfile")
+rm -f "$dfile"
 rm -rf TestResults
 rc=0
 for p in tests/*/*.vbproj; do
