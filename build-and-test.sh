@@ -15,7 +15,7 @@ rm -f "$dfile"
 rm -rf TestResults
 rc=0
 for p in tests/*/*.vbproj; do
-  timeout 1200 dotnet test "$p" --no-build -nologo --logger "trx" --results-directory TestResults || rc=1
+  timeout 1200 dotnet test "$p" --no-build -nologo --logger "trx;LogFileName=$(basename "$p" .vbproj).trx" --results-directory TestResults || rc=1
 done
 kill $xpid 2>/dev/null
 python3 - <<'PY'
