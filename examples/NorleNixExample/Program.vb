@@ -1,12 +1,34 @@
 ''' <summary>
 ''' Shows NorleNix as a caller uses it: SharedFun's texts for a few register values, then the LCD
-''' picture editor opened on a picture, with what it gave back.
+''' picture editor opened on a picture, with what it gave back. With the controller stand-in
+''' running (port 5020, or the first argument), it first reads a few of its registers by Modbus TCP.
 ''' </summary>
 Module Program
 
     <STAThread>
-    Sub Main()
+    Sub Main(ByVal args As String())
         Common.Language = Common._Language.English
+
+        ' Registers 317 (oil pressure, kPa), 318 and 319 (water temperature, °C) of the controller.
+        Dim tcp As New ModbusTCP("127.0.0.1", If(args.Length > 0, CUShort(args(0)), CUShort(5020)))
+        tcp.Connect()
+        Dim t As Long = Environment.TickCount
+        While Not tcp.Connected AndAlso Environment.TickCount - t < 1000
+            Threading.Thread.Sleep(10)
+        End While
+        If tcp.Connected Then
+            tcp.WriteAsyncData(317, 3, 3)
+            While Not tcp.ReadSuccess AndAlso Environment.TickCount - t < 2000
+                Threading.Thread.Sleep(10)
+            End While
+        End If
+        If tcp.ReadSuccess Then
+            Console.WriteLine("Controller oil pressure: " & SharedFun.GetPressValue(SharedFun.CU8toUInt16(tcp.ReadData(0), tcp.ReadData(1))))
+            Console.WriteLine("Controller water temperature: " & SharedFun.GetTempValue(SharedFun.CU8toUInt16(tcp.ReadData(4), tcp.ReadData(5))))
+        Else
+            Console.WriteLine("No controller on 127.0.0.1 (start stubs' StandIns.exe to read live values)")
+        End If
+        tcp.DisConnect()
 
         Console.WriteLine("Voltage register 2305, one decimal: " & SharedFun.GetMonitorValue(2305, 1))
         Console.WriteLine("Current register &HFFF6, one decimal: " & SharedFun.GetMonitorValue(&HFFF6, 1))
