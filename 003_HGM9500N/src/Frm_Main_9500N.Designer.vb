@@ -25,6 +25,7 @@ Partial Class Frm_Main_9500N
         Me.Btn_Disconnect = New System.Windows.Forms.Button()
         Me.Lbl_State = New System.Windows.Forms.Label()
         Me.Btn_Calibrate = New System.Windows.Forms.Button()
+        Me.Btn_PLC = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Tmr_Com
@@ -56,6 +57,12 @@ Partial Class Frm_Main_9500N
         Me.Btn_Calibrate.Name = "Btn_Calibrate"
         Me.Btn_Calibrate.Size = New System.Drawing.Size(230, 30)
         '
+        'Btn_PLC
+        '
+        Me.Btn_PLC.Location = New System.Drawing.Point(12, 96)
+        Me.Btn_PLC.Name = "Btn_PLC"
+        Me.Btn_PLC.Size = New System.Drawing.Size(230, 30)
+        '
         'Frm_Main_9500N
         '
         Me.ClientSize = New System.Drawing.Size(380, 140)
@@ -63,6 +70,7 @@ Partial Class Frm_Main_9500N
         Me.Controls.Add(Me.Btn_Disconnect)
         Me.Controls.Add(Me.Lbl_State)
         Me.Controls.Add(Me.Btn_Calibrate)
+        Me.Controls.Add(Me.Btn_PLC)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "Frm_Main_9500N"
@@ -76,4 +84,5 @@ Partial Class Frm_Main_9500N
     Friend WithEvents Btn_Disconnect As System.Windows.Forms.Button
     Friend WithEvents Lbl_State As System.Windows.Forms.Label
     Friend WithEvents Btn_Calibrate As System.Windows.Forms.Button
+    Friend WithEvents Btn_PLC As System.Windows.Forms.Button
 End Class

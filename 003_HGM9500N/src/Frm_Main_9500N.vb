@@ -56,6 +56,10 @@ Public Class Frm_Main_9500N
         ShowPage(New Frm_Calibrate_VoltCurrent)
     End Sub
 
+    Private Sub Btn_PLC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_PLC.Click
+        ShowPage(New Frm_PLC)
+    End Sub
+
     ''' <summary>One page at a time: the one shown is fr.</summary>
     Private Sub ShowPage(ByVal f As Form)
         If fr IsNot Nothing Then fr.Close()
@@ -77,14 +81,17 @@ Public Class Frm_Main_9500N
             Btn_Connect.Text = "连接"
             Btn_Disconnect.Text = "断开"
             Btn_Calibrate.Text = "电压电流校准"
+            Btn_PLC.Text = "PLC编辑"
         ElseIf Language = _Language.ENGLISH Then    '英语
             Btn_Connect.Text = "Connect"
             Btn_Disconnect.Text = "Disconnect"
             Btn_Calibrate.Text = "Calibration"
+            Btn_PLC.Text = "PLC editor"
         Else
             Btn_Connect.Text = "連接"
             Btn_Disconnect.Text = "斷開"
             Btn_Calibrate.Text = "電壓電流校準"
+            Btn_PLC.Text = "PLC編輯"
         End If
         ShowState()
     End Sub

@@ -440,19 +440,8 @@ Public Class Frm_PLC
             End If
 
             If e.Effect = DragDropEffects.Copy Or e.Effect = DragDropEffects.Move Then
-                Dim PNL As New Panel
-                PNL.AutoSize = True
-
-                PNL.AllowDrop = True
-                PNL.Margin = New Padding(0)
-
-                AddHandler PNL.MouseClick, AddressOf Panels_Click
-                AddHandler PNL.DragOver, AddressOf FLPMain_DragOver
-                AddHandler PNL.DragDrop, AddressOf FLPMain_DragDrop
-                AddHandler PNL.DragLeave, AddressOf FLPMain_DragLeave
-                Dim frminfo As New PLC_Information
-                frminfo.ParentPNL = PNL
-                PNL.Tag = frminfo
+                Dim PNL As Panel = NewRung()
+                Dim frminfo As PLC_Information = PNL.Tag
 
                 If FLPMain.Controls.Count = 0 Then
                     FLPMain.Controls.Add(PNL)
@@ -1056,7 +1045,7 @@ Public Class Frm_PLC
             ' keeps its previous value while PLC_Logic_Data has already been partly rewritten.
             PLC_Count = j + 1S
         Catch ex As Exception
-            If j > 690 Then
+            If j >= 690 Then
                 MsgBox("More than 690")
             Else : MsgBox(ex.ToString)
             End If
@@ -1081,6 +1070,219 @@ Public Class Frm_PLC
         End If
     End Sub
 
+#Region "拖动起点与插入位置"
+    ''' <summary>
+    ''' 0: a drop goes before WillInsertOBJ, 1: after it. Set together with the marker.
+    ''' </summary>
+    Dim InsertLocation As Integer
+
+    ''' <summary>
+    ''' Remembers a drag-size rectangle around the point pressed; the MouseMove handlers start a drag
+    ''' only once the cursor leaves it.
+    ''' </summary>
+    Private Sub PLC_FlagTest_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Dim dragSize As Size = SystemInformation.DragSize
+        dragBoxFromMouseDown = New Rectangle(New Point(e.X - dragSize.Width \ 2, e.Y - dragSize.Height \ 2), dragSize)
+    End Sub
+    Private Sub PLC_OUT_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        PLC_FlagTest_MouseDown(sender, e)
+    End Sub
+    Private Sub PLC_NewLabel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        PLC_FlagTest_MouseDown(sender, e)
+    End Sub
+    Private Sub PLC_NewVariable_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        PLC_FlagTest_MouseDown(sender, e)
+    End Sub
+    Public Sub PLC_Block_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        PLC_FlagTest_MouseDown(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the insertion marker on the upper (where = 0) or lower (1) edge of a control of FLPMain.
+    ''' </summary>
+    Private Sub SetPicLineLocation(ByVal target As Control, ByVal where As Integer)
+        InsertLocation = where
+        PicLine.Location = New Point(FLPMain.Left + target.Left, Math.Max(0, FLPMain.Top + target.Top + where * target.Height - PicLine.Height \ 2))
+        PicLine.Visible = True
+        PicLine.BringToFront()
+    End Sub
+
+    Private Sub SetFLPMainVerticalScrollBottom(ByVal target As Control)
+        If target IsNot Nothing Then FLPMain.ScrollControlIntoView(target)
+    End Sub
+
+    ''' <summary>
+    ''' Marks the rung clicked by its background.
+    ''' </summary>
+    Private Sub SetGridBackground(ByVal sender As Object)
+        For Each c As Control In FLPMain.Controls
+            If TypeOf c Is Panel Then c.BackColor = If(c Is sender, Color.LightSteelBlue, FLPMain.BackColor)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A new, empty rung: its panel takes drops like the editor and holds its PLC_Information in Tag.
+    ''' </summary>
+    Private Function NewRung() As Panel
+        Dim PNL As New Panel
+        PNL.AutoSize = True
+        PNL.AllowDrop = True
+        PNL.Margin = New Padding(0)
+        AddHandler PNL.MouseClick, AddressOf Panels_Click
+        AddHandler PNL.DragOver, AddressOf FLPMain_DragOver
+        AddHandler PNL.DragDrop, AddressOf FLPMain_DragDrop
+        AddHandler PNL.DragLeave, AddressOf FLPMain_DragLeave
+        Dim frminfo As New PLC_Information
+        frminfo.ParentPNL = PNL
+        PNL.Tag = frminfo
+        Return PNL
+    End Function
+
+    ''' <summary>
+    ''' Adds a label or variable block at the end of the editor, with the handlers the drag and drop
+    ''' code gives it.
+    ''' </summary>
+    Private Sub AddBlock(ByVal block As Control, ByVal grip As PictureBox)
+        grip.Tag = block
+        AddHandler grip.MouseDown, AddressOf PLC_Block_MouseDown
+        AddHandler grip.MouseMove, AddressOf PLC_Block_MouseMove
+        AddHandler grip.MouseUp, AddressOf PLC_Block_MouseUp
+        block.Margin = New Padding(0)
+        block.AllowDrop = True
+        AddHandler block.DragOver, AddressOf FLPMain_DragOver
+        AddHandler block.DragDrop, AddressOf FLPMain_DragDrop
+        AddHandler block.DragLeave, AddressOf FLPMain_DragLeave
+        FLPMain.Controls.Add(block)
+    End Sub
+
+    Private Shared Function Word32(ByVal data(,) As Byte, ByVal row As Integer, ByVal col As Integer) As UInteger
+        Return CUInt(data(row, col)) Or (CUInt(data(row, col + 1)) << 8) Or (CUInt(data(row, col + 2)) << 16) Or (CUInt(data(row, col + 3)) << 24)
+    End Function
+
+    ''' <summary>
+    ''' The inverse of WriteValue: rebuilds the editor from rows of data, up to rows rows (-1: PLC_Count)
+    ''' or the end row. A rung's contact rows are postfix (see PLC_Condition_Node.LaddertoI): each
+    ''' contact is pushed, each join takes the last two trees; its outputs follow, and the row of byte
+    ''' 3 = 9 closes it.
+    ''' </summary>
+    Public Sub DrawLadder(ByVal data(,) As Byte, ByVal rows As Integer)
+        If rows < 0 Then rows = PLC_Count
+        rows = Math.Min(rows, data.GetLength(0))
+        Dim old As New List(Of Control)
+        For Each c As Control In FLPMain.Controls
+            old.Add(c)
+        Next
+        FLPMain.Controls.Clear()
+        For Each c As Control In old
+            c.Dispose()
+        Next
+        PLC_Information.InfoList.Clear()
+        PLC_Condition_Node.CurrentNode = Nothing
+        PLC_OUT_Node.CurrentOUT = Nothing
+
+        Dim stack As New List(Of PLC_Condition_Node)
+        Dim outs As New List(Of PLC_OUT_Node)
+        Dim i As Integer = 0
+        FLPMain.SuspendLayout()
+        While i < rows AndAlso data(i, 2) <> 3
+            If data(i, 2) = 0 Then
+                ' A label: byte 3 rows of six characters, high byte first.
+                Dim lbl As New PLC_Label
+                Dim s As String = ""
+                Dim k As Integer = Math.Max(1, CInt(data(i, 3)))
+                For r As Integer = i To Math.Min(i + k, rows) - 1
+                    For cc As Integer = 0 To 5
+                        s &= ChrW((CInt(data(r, 4 + cc * 2)) << 8) Or data(r, 5 + cc * 2))
+                    Next
+                Next
+                i += k - 1
+                lbl.LblText = s.TrimEnd()
+                AddBlock(lbl, lbl.PicMove)
+            ElseIf data(i, 2) = 2 Then
+                Dim pv As New PLC_Variable
+                Dim x As UInteger = Word32(data, i, 6), y As UInteger = Word32(data, i, 12)
+                pv.VarIndex = data(i, 4)
+                pv.VarXType = data(i, 5)
+                pv.VarOperate = data(i, 10)
+                pv.VarYType = data(i, 11)
+                ' Only the field of the operand's type is encoded again, so each takes the operand.
+                pv.VarXVarIndex = x And &HFFUI
+                pv.VarXConstValue = x
+                pv.VarXMeasureIndex = x And &HFFFFUI
+                pv.VarXParameterAddress = x And &HFFFFUI
+                pv.VarXCommRTIndex = x And &HFFFFUI
+                pv.VarYVarIndex = y And &HFFUI
+                pv.VarYConstValue = y
+                pv.VarYMeasureIndex = y And &HFFFFUI
+                pv.VarYParameterAddress = y And &HFFFFUI
+                pv.VarYCommRTIndex = y And &HFFFFUI
+                pv.SetCaption()
+                AddBlock(pv, pv.PicMove)
+            ElseIf data(i, 3) = 0 Then
+                Dim n As New PLC_Condition_Node
+                n.NodeConditionType = data(i, 4)
+                n.NodePolarity = data(i, 5)
+                n.NodeIndex = CInt(data(i, 6)) Or (CInt(data(i, 7)) << 8)
+                n.NodeCompare = data(i, 8)
+                n.NodeValue = BitConverter.ToInt32(New Byte() {data(i, 9), data(i, 10), data(i, 11), data(i, 12)}, 0)
+                n.SetCaption()
+                stack.Add(n)
+            ElseIf data(i, 3) = 1 Or data(i, 3) = 2 Then
+                Dim inner As New PLC_Condition_Node
+                inner.NodeJoin = data(i, 3)
+                inner.LeftNode = stack(stack.Count - 2)
+                inner.RightNode = stack(stack.Count - 1)
+                inner.LeftNode.ParentNode = inner
+                inner.RightNode.ParentNode = inner
+                stack.RemoveRange(stack.Count - 2, 2)
+                stack.Add(inner)
+            ElseIf data(i, 3) = 8 Then
+                ' An output: byte 4 its group, byte 5 its number, byte 7 the operation in the group.
+                Dim o As New PLC_OUT_Node
+                Select Case data(i, 4)
+                    Case 0
+                        o.OUTType = Enum_OutType.SetFlag + data(i, 7)
+                        o.FlagValue = data(i, 5)
+                    Case 1
+                        o.OUTType = Enum_OutType.IncrementCounter + data(i, 7)
+                        o.CounterValue = data(i, 5)
+                    Case 2
+                        o.OUTType = Enum_OutType.TimerDelay
+                        o.TimerValue = data(i, 5)
+                    Case 3
+                        o.OUTType = Enum_OutType.TriggerFunction
+                        o.FunValue = data(i, 5)
+                    Case 4
+                        o.OUTType = Enum_OutType.ResetAlarm
+                        o.AlarmValue = CInt(data(i, 5)) Or (CInt(data(i, 6)) << 8)
+                    Case 5
+                        o.OUTType = Enum_OutType.CycleTimer
+                        o.TimerValue = data(i, 5)
+                    Case 6
+                        o.OUTType = Enum_OutType.Parameter
+                        o.ParaAddress = CInt(data(i, 5)) Or (CInt(data(i, 6)) << 8)
+                        o.ParaValue = CInt(data(i, 8)) Or (CInt(data(i, 9)) << 8)
+                    Case 7
+                        o.OUTType = Enum_OutType.CommRT
+                        o.CounterValue = data(i, 5)
+                End Select
+                o.SetCaption()
+                outs.Add(o)
+            ElseIf data(i, 3) = 9 And stack.Count > 0 Then
+                Dim PNL As Panel = NewRung()
+                Dim frminfo As PLC_Information = PNL.Tag
+                FLPMain.Controls.Add(PNL)
+                frminfo.InsertToInfoList(PLC_Information.InfoList.Count)
+                frminfo.PLC_OUT_NodeList.AddRange(outs)
+                stack(0).MiddleTreeToLadder(stack(0), PNL)
+                stack.Clear()
+                outs = New List(Of PLC_OUT_Node)
+            End If
+            i += 1
+        End While
+        FLPMain.ResumeLayout()
+    End Sub
+#End Region
     Private Sub ToolStripButton22_Click(sender As System.Object, e As System.EventArgs) Handles TSBCounter.Click
         Frm_PLC_Counter.ShowDialog()
         Frm_PLC_Counter.Close()
