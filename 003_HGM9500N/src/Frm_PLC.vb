@@ -18,13 +18,15 @@ Public Class Frm_PLC
     End Sub
 
     ''' <summary>
-    ''' With ReadValueFlag set, re-enabling the form redraws the ladder from PLC_Logic_Data. With it
-    ''' clear, any change of Enabled writes the editor back into PLC_Logic_Data.
+    ''' With ReadValueFlag set, re-enabling the form redraws the ladder from PLC_Logic_Data once, and
+    ''' clears the flag, so that later changes of Enabled (a modal dialog, under Mono) keep the edits.
+    ''' With it clear, any change of Enabled writes the editor back into PLC_Logic_Data.
     ''' </summary>
     Private Sub Frm_PLC_EnabledChanged(sender As Object, e As System.EventArgs) Handles Me.EnabledChanged
         If Define_9500N.ReadValueFlag = True Then
             If Me.Enabled = True Then
                 DrawLadder(PLC_Logic_Data, -1)
+                Define_9500N.ReadValueFlag = False
             End If
         Else
             Call WriteValue()
