@@ -47,6 +47,7 @@ Public Class FrmMain
         AddPage("Frm_Input_9500", "开关量输入口 9-13", "開關量輸入口 9-13", "Digital inputs 9-13")
         AddPage("Frm_实时1", "实时监控", "實時監控", "Live monitor")
         AddPage("Frm_电量显示9560", "HGM9560 电量显示", "HGM9560 電量顯示", "HGM9560 electrical values")
+        AddPage("Frm_StateDelay", "延时设置", "延時設置", "Timers")
     End Sub
 
     ''' <summary>Adds the node name to the tree, with the text of the settings' language.</summary>
@@ -68,6 +69,7 @@ Public Class FrmMain
             Case "Frm_Input_9500" : OpenPage(New Frm_Input_9500)
             Case "Frm_实时1" : OpenPage(New Frm_实时1)
             Case "Frm_电量显示9560" : OpenPage(New Frm_电量显示9560)
+            Case "Frm_StateDelay" : OpenPage(New Frm_StateDelay)
         End Select
     End Sub
 
