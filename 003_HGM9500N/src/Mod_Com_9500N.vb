@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The 9500N's link to the controller, through NorleNix's Mod_Link: the main window's timer calls
-''' Com_Work, which serves the commands the pages ask for in ComCmd and keeps the link's state.
+''' Com_Work, which serves the commands the pages ask for in ComCmd (calibration factors, the PLC
+''' program) and keeps the link's state.
 ''' </summary>
 Module Mod_Com_9500N
 
@@ -24,8 +25,8 @@ Module Mod_Com_9500N
     Public fr As Form
 
     ''' <summary>
-    ''' One turn of the link: a pending factor write, else the module's identity and, while the
-    ''' calibration page asks for it, the 23 live readings and their factors.
+    ''' One turn of the link: a pending factor write, PLC write or PLC read, else the module's
+    ''' identity and, while the calibration page asks for it, the 23 live readings and their factors.
     ''' </summary>
     Public Sub Com_Work()
         Dim ok As Boolean
@@ -36,6 +37,30 @@ Module Mod_Com_9500N
             Next
             ok = Link_Write(CUShort(ComCmd.WriteJZData), v)
             ComCmd.WriteJZData = 0
+        ElseIf ComCmd.WritePLC Then
+            ' The row count, then each 16-byte row as 8 registers, high byte first.
+            Dim v(PLC_Count * 8) As UShort
+            v(0) = CUShort(PLC_Count)
+            For i As Integer = 0 To PLC_Count * 16 - 1
+                v(1 + i \ 2) = v(1 + i \ 2) Or CUShort(PLC_Logic_Data(i \ 16, i Mod 16)) << If(i Mod 2 = 0, 8, 0)
+            Next
+            ok = WriteRegisters(Addr_PLC, v)
+            ComCmd.WritePLC = False
+        ElseIf ComCmd.ReadPLC Then
+            Dim n As UShort() = Nothing, rows As UShort() = Nothing
+            ok = Link_Read(Addr_PLC, 1, n) AndAlso n(0) <= 690 AndAlso ReadRegisters(Addr_PLC + 1UI, n(0) * 8, rows)
+            If ok Then
+                PLC_Logic_Data = New Byte(689, 15) {}
+                PLC_Count = n(0)
+                For i As Integer = 0 To PLC_Count * 16 - 1
+                    PLC_Logic_Data(i \ 16, i Mod 16) = CByte(If(i Mod 2 = 0, rows(i \ 2) >> 8, rows(i \ 2) And &HFF))
+                Next
+                ' The editor redraws from PLC_Logic_Data when it is enabled again with the flag set.
+                ReadValueFlag = True
+                fr.Enabled = False
+                fr.Enabled = True
+            End If
+            ComCmd.ReadPLC = False
         Else
             Dim w As UShort() = Nothing
             ok = Link_Read(Addr_ModuleInfo, 5, w)
@@ -56,5 +81,26 @@ Module Mod_Com_9500N
         ComData_Err = Link_DataError
         Com_Err = Not ok AndAlso Not ComData_Err
     End Sub
+
+    ''' <summary>Writes values from start, at most 120 registers a request.</summary>
+    Private Function WriteRegisters(ByVal start As UInteger, ByVal values As UShort()) As Boolean
+        For p As Integer = 0 To values.Length - 1 Step 120
+            Dim part(Math.Min(120, values.Length - p) - 1) As UShort
+            Array.Copy(values, p, part, 0, part.Length)
+            If Not Link_Write(CUShort(start + p), part) Then Return False
+        Next
+        Return True
+    End Function
+
+    ''' <summary>Reads count registers from start, at most 120 a request.</summary>
+    Private Function ReadRegisters(ByVal start As UInteger, ByVal count As Integer, ByRef values As UShort()) As Boolean
+        ReDim values(count - 1)
+        For p As Integer = 0 To count - 1 Step 120
+            Dim part As UShort() = Nothing
+            If Not Link_Read(CUShort(start + p), CUShort(Math.Min(120, count - p)), part) Then Return False
+            Array.Copy(part, 0, values, p, part.Length)
+        Next
+        Return True
+    End Function
 
 End Module

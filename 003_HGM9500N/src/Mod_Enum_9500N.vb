@@ -28,4 +28,7 @@ Module Mod_Enum_9500N
     Public Const Addr_Config_Content3 As UInteger = 2800
     Public Const Addr_Config_Sync As UInteger = 2900
 
+    ''' <summary>The PLC program: its row count, then 8 registers a row (up to 690 rows).</summary>
+    Public Const Addr_PLC As UInteger = 20000
+
 End Module

@@ -102,6 +102,33 @@ Public Class CalibrateTests
     End Sub
 
     <Fact>
+    Public Sub PlcProgram_WrittenToTheController_ReadsBackForTheEditor()
+        PLC_Logic_Data = New Byte(689, 15) {}
+        For i As Integer = 0 To 31
+            PLC_Logic_Data(i \ 16, i Mod 16) = CByte(i + 1)
+        Next
+        PLC_Count = 2
+        ComCmd.WritePLC = True
+        Com_Work()
+        Assert.False(ComCmd.WritePLC)
+        Assert.Equal(2US, ctl.Registers(Addr_PLC))
+        Assert.Equal(&H102US, ctl.Registers(Addr_PLC + 1))
+        Assert.Equal(&H1F20US, ctl.Registers(Addr_PLC + 16))
+        PLC_Logic_Data = New Byte(689, 15) {}
+        PLC_Count = 0
+        fr = New Form
+        ComCmd.ReadPLC = True
+        Com_Work()
+        Assert.False(ComCmd.ReadPLC)
+        Assert.Equal(2, PLC_Count)
+        Assert.Equal(1, PLC_Logic_Data(0, 0))
+        Assert.Equal(32, PLC_Logic_Data(1, 15))
+        Assert.True(ReadValueFlag)
+        ReadValueFlag = False
+        fr = Nothing
+    End Sub
+
+    <Fact>
     Public Sub MainWindow_Connects_AndOpensTheCalibrationPageAsFr()
         Dim port As UShort = Link_Port
         Link_Disconnect()
