@@ -36,6 +36,8 @@ Module Mod_Communication
             If ReadConfig() Then
                 ReadWriteFlag = True
                 FrmMain.TogglePages()
+                ' A modal dialog toggles a page's Enabled too under Mono: from then on that keeps the edits.
+                ReadWriteFlag = False
             Else
                 MsgBox(Info(info_Text.读取配置数据错误), MsgBoxStyle.Exclamation, Info(info_Text.错误))
             End If

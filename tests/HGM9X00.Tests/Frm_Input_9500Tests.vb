@@ -15,9 +15,9 @@ Public Class Frm_Input_9500Tests
         Link_IP = "127.0.0.1"
         Link_Port = CUShort(ctl.Start())
         Assert.True(ComConnect())
-        Assert.True(ReadConfig())
         Config_string = New _Config_string
-        ReadWriteFlag = True
+        ComCmd.ReadConfig = True
+        ComTick()
         page = New Frm_Input_9500
         page.Show()
         Application.DoEvents()
@@ -87,11 +87,13 @@ Public Class Frm_Input_9500Tests
     End Sub
 
     <Fact>
-    Public Sub UsedFunction_IsRefused_NamingTheInputThatHasIt()
+    Public Sub UsedFunction_IsRefused_NamingTheInputThatHasIt_AndOtherEditsStay()
+        page.ComboBox24.SelectedIndex = 3
         Assert.Equal(Info(info_Text.同样的设置已经存在输入口) & " 10", MessageOf(Sub() page.ComboBox22.SelectedIndex = 18))
         Assert.Equal(25, page.ComboBox22.SelectedIndex)
         Assert.Equal(Info(info_Text.同样的设置已经存在输入口) & " 1", MessageOf(Sub() page.ComboBox22.SelectedIndex = 3))
         Assert.Equal(25, page.ComboBox22.SelectedIndex)
+        Assert.Equal(3, page.ComboBox24.SelectedIndex)
     End Sub
 
 End Class
