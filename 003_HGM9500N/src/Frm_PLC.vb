@@ -1319,6 +1319,7 @@ Public Class Frm_PLC
 
     Private Sub TSBFun_Click(sender As System.Object, e As System.EventArgs) Handles TSBFun.Click
         Frm_PLC_Function.ShowDialog()
+        Frm_PLC_Function.Close()
     End Sub
 
     ''' <summary>

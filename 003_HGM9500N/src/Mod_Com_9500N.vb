@@ -38,23 +38,36 @@ Module Mod_Com_9500N
             ok = Link_Write(CUShort(ComCmd.WriteJZData), v)
             ComCmd.WriteJZData = 0
         ElseIf ComCmd.WritePLC Then
-            ' The row count, then each 16-byte row as 8 registers, high byte first.
+            ' The row count, then each 16-byte row as 8 registers, high byte first; then the
+            ' timer, counter, function, communication, cycle timer and custom display data.
             Dim v(PLC_Count * 8) As UShort
             v(0) = CUShort(PLC_Count)
             For i As Integer = 0 To PLC_Count * 16 - 1
                 v(1 + i \ 2) = v(1 + i \ 2) Or CUShort(PLC_Logic_Data(i \ 16, i Mod 16)) << If(i Mod 2 = 0, 8, 0)
             Next
-            ok = WriteRegisters(Addr_PLC, v)
+            ok = WriteRegisters(Addr_PLC, v) AndAlso WriteRegisters(Addr_PLC_Timer, PLC_Timer_Data) AndAlso
+                WriteRegisters(Addr_PLC_Counter, PLC_Counter_Data) AndAlso WriteRegisters(Addr_PLC_Function, PLC_Function_Data) AndAlso
+                WriteRegisters(Addr_PLC_CommRT, PLC_CommRT_Data) AndAlso WriteRegisters(Addr_PLC_CycleTimer, ToRegisters(PLC_CycleTimer_Data)) AndAlso
+                WriteRegisters(Addr_PLC_CustomDis, ToRegisters(PLC_CustomDis_Data))
             ComCmd.WritePLC = False
         ElseIf ComCmd.ReadPLC Then
-            Dim n As UShort() = Nothing, rows As UShort() = Nothing
-            ok = Link_Read(Addr_PLC, 1, n) AndAlso n(0) <= 690 AndAlso ReadRegisters(Addr_PLC + 1UI, n(0) * 8, rows)
+            Dim n As UShort() = Nothing, rows As UShort() = Nothing, t As UShort() = Nothing, c As UShort() = Nothing, f As UShort() = Nothing, r As UShort() = Nothing, cycle As UShort() = Nothing, custom As UShort() = Nothing
+            ok = Link_Read(Addr_PLC, 1, n) AndAlso n(0) <= 690 AndAlso ReadRegisters(Addr_PLC + 1UI, n(0) * 8, rows) AndAlso
+                ReadRegisters(Addr_PLC_Timer, 20, t) AndAlso ReadRegisters(Addr_PLC_Counter, 20, c) AndAlso ReadRegisters(Addr_PLC_Function, 20, f) AndAlso
+                ReadRegisters(Addr_PLC_CommRT, 20, r) AndAlso ReadRegisters(Addr_PLC_CycleTimer, PLC_CycleTimer_Data.Length \ 2, cycle) AndAlso
+                ReadRegisters(Addr_PLC_CustomDis, PLC_CustomDis_Data.Length \ 2, custom)
             If ok Then
                 PLC_Logic_Data = New Byte(689, 15) {}
                 PLC_Count = n(0)
                 For i As Integer = 0 To PLC_Count * 16 - 1
                     PLC_Logic_Data(i \ 16, i Mod 16) = CByte(If(i Mod 2 = 0, rows(i \ 2) >> 8, rows(i \ 2) And &HFF))
                 Next
+                PLC_Timer_Data = t
+                PLC_Counter_Data = c
+                PLC_Function_Data = f
+                PLC_CommRT_Data = r
+                FromRegisters(cycle, PLC_CycleTimer_Data)
+                FromRegisters(custom, PLC_CustomDis_Data)
                 ' The editor redraws from PLC_Logic_Data when it is enabled again with the flag set.
                 ReadValueFlag = True
                 fr.Enabled = False
@@ -102,5 +115,20 @@ Module Mod_Com_9500N
         Next
         Return True
     End Function
+
+    ''' <summary>Bytes two to a register, high byte first, as the ladder's rows.</summary>
+    Private Function ToRegisters(ByVal b As Byte()) As UShort()
+        Dim w(b.Length \ 2 - 1) As UShort
+        For i As Integer = 0 To b.Length - 1
+            w(i \ 2) = w(i \ 2) Or CUShort(b(i)) << If(i Mod 2 = 0, 8, 0)
+        Next
+        Return w
+    End Function
+
+    Private Sub FromRegisters(ByVal w As UShort(), ByVal b As Byte())
+        For i As Integer = 0 To b.Length - 1
+            b(i) = CByte(If(i Mod 2 = 0, w(i \ 2) >> 8, w(i \ 2) And &HFF))
+        Next
+    End Sub
 
 End Module

@@ -30,5 +30,17 @@ Module Mod_Enum_9500N
 
     ''' <summary>The PLC program: its row count, then 8 registers a row (up to 690 rows).</summary>
     Public Const Addr_PLC As UInteger = 20000
+    ''' <summary>
+    ''' The PLC program's data, after its 690 rows (to 25520): the 20 words each of timers,
+    ''' counters, functions and communication values, the cycle timers' 80 bytes (40 registers)
+    ''' and the custom displays' 1680 bytes (840 registers, to 26559), two bytes a register, high
+    ''' byte first as the rows.
+    ''' </summary>
+    Public Const Addr_PLC_Timer As UInteger = 25600
+    Public Const Addr_PLC_Counter As UInteger = 25620
+    Public Const Addr_PLC_Function As UInteger = 25640
+    Public Const Addr_PLC_CommRT As UInteger = 25660
+    Public Const Addr_PLC_CycleTimer As UInteger = 25680
+    Public Const Addr_PLC_CustomDis As UInteger = 25720
 
 End Module

@@ -204,10 +204,32 @@ Public Module PLC_Define
     Public Str_CommRT As String() = {"R1", "R2", "R3", "R4", "R5", "R6", "R7", "R8", "R9", "R10", "R11", "R12", "R13", "R14", "R15", "R16", "R17", "R18", "R19", "R20"}
 
     ''' <summary>
-    ''' Alarm numbers and texts of the seven groups Frm_PLC_OUT offers: shutdown, trip and stop, trip,
-    ''' safety stop, safety trip, block, warning.
+    ''' The alarms of the seven groups Frm_PLC_OUT offers: shutdown, trip and stop, trip, safety
+    ''' stop, safety trip, block, warning.
     ''' </summary>
-    Public PLCAlarmStr As Dictionary(Of Integer, String)() = {New Dictionary(Of Integer, String), New Dictionary(Of Integer, String), New Dictionary(Of Integer, String), New Dictionary(Of Integer, String), New Dictionary(Of Integer, String), New Dictionary(Of Integer, String), New Dictionary(Of Integer, String)}
+    Public Str_Alarm_C As String()() = {New String() {"紧急停机", "超速", "低油压", "高水温", "启动失败"}, New String() {"发电过压", "发电欠压", "发电过频", "发电欠频"}, New String() {"过电流", "逆功率", "过功率"}, New String() {"接地故障", "失磁"}, New String() {"市电失败", "同步失败"}, New String() {"合闸失败", "分闸失败"}, New String() {"低燃油位", "充电失败", "电池欠压", "维护到期"}}
+    Public Str_Alarm_TW As String()() = {New String() {"緊急停機", "超速", "低油壓", "高水溫", "啟動失敗"}, New String() {"發電過壓", "發電欠壓", "發電過頻", "發電欠頻"}, New String() {"過電流", "逆功率", "過功率"}, New String() {"接地故障", "失磁"}, New String() {"市電失敗", "同步失敗"}, New String() {"合閘失敗", "分閘失敗"}, New String() {"低燃油位", "充電失敗", "電池欠壓", "維護到期"}}
+    Public Str_Alarm_E As String()() = {New String() {"Emergency stop", "Over speed", "Low oil pressure", "High water temperature", "Fail to start"}, New String() {"Gen over voltage", "Gen under voltage", "Gen over frequency", "Gen under frequency"}, New String() {"Over current", "Reverse power", "Over power"}, New String() {"Earth fault", "Loss of excitation"}, New String() {"Mains failure", "Fail to synchronise"}, New String() {"Fail to close", "Fail to open"}, New String() {"Low fuel level", "Charge failure", "Battery under voltage", "Maintenance due"}}
+
+    ''' <summary>
+    ''' Alarm numbers and texts of the seven groups, in the current language: alarm i (from 0) of
+    ''' group g (from 0) is number g * 100 + i + 1.
+    ''' </summary>
+    Public ReadOnly Property PLCAlarmStr As Dictionary(Of Integer, String)()
+        Get
+            Dim texts As String()() = Str_Alarm_E
+            If Language = _Language.CN Then texts = Str_Alarm_C
+            If Language = _Language.TW Then texts = Str_Alarm_TW
+            Dim groups(texts.Length - 1) As Dictionary(Of Integer, String)
+            For g As Integer = 0 To texts.Length - 1
+                groups(g) = New Dictionary(Of Integer, String)
+                For i As Integer = 0 To texts(g).Length - 1
+                    groups(g).Add(g * 100 + i + 1, texts(g)(i))
+                Next
+            Next
+            Return groups
+        End Get
+    End Property
 
     ''' <summary>
     ''' The text of an alarm number, or the number itself when no group holds it.
@@ -218,6 +240,81 @@ Public Module PLC_Define
         Next
         Return CStr(alarmNo)
     End Function
+
+    ''' <summary>
+    ''' Data types of a custom display (Frm_PLC_CustomDis), the order of UC_PLC_CustomDis.Counts.
+    ''' </summary>
+    Public CustomDis_C As String() = {"变量", "计数器", "定时器", "通信量"}
+    Public CustomDis_TW As String() = {"變數", "計數器", "定時器", "通信量"}
+    Public CustomDis_E As String() = {"Variable", "Counter", "Timer", "Comm. value"}
+
+    ''' <summary>
+    ''' What each of the 20 functions does when an output triggers it (PLC_Function_Data).
+    ''' </summary>
+    Public Str_Function_C As String() = {"无", "远程启动", "远程停机", "自动模式", "手动模式", "合发电开关", "分发电开关", "合市电开关", "分市电开关", "报警复位", "灯测试", "禁止停机"}
+    Public Str_Function_TW As String() = {"無", "遠程啟動", "遠程停機", "自動模式", "手動模式", "合發電開關", "分發電開關", "合市電開關", "分市電開關", "報警復位", "燈測試", "禁止停機"}
+    Public Str_Function_E As String() = {"None", "Remote start", "Remote stop", "Auto mode", "Manual mode", "Close gen switch", "Open gen switch", "Close mains switch", "Open mains switch", "Reset alarms", "Lamp test", "Inhibit shutdown"}
+
+    ''' <summary>
+    ''' Texts in the PLC data are GB2312 bytes.
+    ''' </summary>
+    Private ReadOnly TextEncoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(936)
+
+    ''' <summary>
+    ''' The text held in count bytes of data from start on, up to the first 0 (padding spaces
+    ''' included).
+    ''' </summary>
+    Public Function stringFromConfig_PLC(ByVal start As Integer, ByVal data As Byte(), ByVal count As Integer) As String
+        Dim n As Integer = 0
+        While n < count AndAlso data(start + n) <> 0
+            n += 1
+        End While
+        Return TextEncoding.GetString(data, start, n)
+    End Function
+
+    ''' <summary>
+    ''' Writes text into count bytes of data from start on: cut after the last whole character
+    ''' that fits, padded with spaces.
+    ''' </summary>
+    Public Sub string2Config_PLC(ByVal text As String, ByVal start As Integer, ByVal data As Byte(), ByVal count As Integer)
+        Dim b As Byte() = TextEncoding.GetBytes(text)
+        While b.Length > count
+            text = text.Substring(0, text.Length - 1)
+            b = TextEncoding.GetBytes(text)
+        End While
+        For i As Integer = 0 To count - 1
+            data(start + i) = If(i < b.Length, b(i), CByte(32))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lays out the 20 rows of a PLC data dialog in two columns of ten: a label (name and number)
+    ''' and its control.
+    ''' </summary>
+    Public Sub AddRows(ByVal panel As TableLayoutPanel, ByVal name As String, ByVal controls As Control())
+        panel.Controls.Clear()
+        For i As Integer = 0 To controls.Length - 1
+            panel.Controls.Add(New Label With {.Text = name & (i + 1), .AutoSize = True, .Anchor = AnchorStyles.Left}, (i \ 10) * 2, i Mod 10)
+            panel.Controls.Add(controls(i), (i \ 10) * 2 + 1, i Mod 10)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Editors of a dialog's words (0 to 65535), showing data.
+    ''' </summary>
+    Public Function WordEditors(ByVal data As UShort()) As NumericUpDown()
+        Dim nums(data.Length - 1) As NumericUpDown
+        For i As Integer = 0 To data.Length - 1
+            nums(i) = New NumericUpDown With {.Maximum = 65535, .Value = data(i)}
+        Next
+        Return nums
+    End Function
+
+    Public Sub SaveWords(ByVal nums As NumericUpDown(), ByVal data As UShort())
+        For i As Integer = 0 To data.Length - 1
+            data(i) = nums(i).Value
+        Next
+    End Sub
 
     ''' <summary>
     ''' The list of a three-language table in the current language.
