@@ -145,4 +145,31 @@ Module Define
     ''' </summary>
     Public Const RT_电量9560 As Integer = 44
 
+    ''' <summary>The eight programmable sensors of the AIN8 expansion module; the value is the sensor number minus 1.</summary>
+    Public Enum FlexibleSensor_Num8
+        扩展AIN8模块可编程传感器1
+        扩展AIN8模块可编程传感器2
+        扩展AIN8模块可编程传感器3
+        扩展AIN8模块可编程传感器4
+        扩展AIN8模块可编程传感器5
+        扩展AIN8模块可编程传感器6
+        扩展AIN8模块可编程传感器7
+        扩展AIN8模块可编程传感器8
+    End Enum
+    ''' <summary>The sensor Frm_EXPSensorAIN8 edits; its block is IndataConfig(2600 + 35 * FlexSensor8).</summary>
+    Public FlexSensor8 As FlexibleSensor_Num8
+
+    ''' <summary>Frm_curve8's title, set by the page that opens it.</summary>
+    Public Curve_Caption As String
+    ''' <summary>Frm_curve8's value unit: 0 temperature (°C), 1 pressure (kPa), 3 fuel (m³/h).</summary>
+    Public Curve_Type As Integer
+    ''' <summary>The opening page's curve list: index 0 no curve, 1 the user curve, others built in, by name.</summary>
+    Public Curve_CommBox As ComboBox
+    ''' <summary>
+    ''' The user curve of AIN8 sensor n, in its block's spare words: point k (0 to 7) at
+    ''' IndataConfig(2600 + 35 n + Curve_UserPoints + 2 k) (resistance, Ω), its value (signed) in
+    ''' the word after it.
+    ''' </summary>
+    Public Const Curve_UserPoints As Integer = 19
+
 End Module

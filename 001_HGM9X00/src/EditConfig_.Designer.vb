@@ -32,37 +32,37 @@ Namespace UserControl
             '
             Me.Label1.Location = New System.Drawing.Point(0, 6)
             Me.Label1.Name = "Label1"
-            Me.Label1.Size = New System.Drawing.Size(90, 18)
+            Me.Label1.Size = New System.Drawing.Size(80, 18)
             Me.Label1.TabIndex = 0
             '
             'NumericUpDown1
             '
-            Me.NumericUpDown1.Location = New System.Drawing.Point(90, 3)
+            Me.NumericUpDown1.Location = New System.Drawing.Point(80, 3)
             Me.NumericUpDown1.Name = "NumericUpDown1"
             Me.NumericUpDown1.Size = New System.Drawing.Size(60, 20)
             Me.NumericUpDown1.TabIndex = 1
             '
             'Label2
             '
-            Me.Label2.Location = New System.Drawing.Point(152, 6)
+            Me.Label2.Location = New System.Drawing.Point(142, 6)
             Me.Label2.Name = "Label2"
-            Me.Label2.Size = New System.Drawing.Size(34, 18)
+            Me.Label2.Size = New System.Drawing.Size(32, 18)
             Me.Label2.TabIndex = 2
             '
             'TrackBar1
             '
             Me.TrackBar1.AutoSize = False
             Me.TrackBar1.LargeChange = 1
-            Me.TrackBar1.Location = New System.Drawing.Point(188, 2)
+            Me.TrackBar1.Location = New System.Drawing.Point(186, 2)
             Me.TrackBar1.Name = "TrackBar1"
-            Me.TrackBar1.Size = New System.Drawing.Size(100, 24)
+            Me.TrackBar1.Size = New System.Drawing.Size(84, 24)
             Me.TrackBar1.TabIndex = 3
             Me.TrackBar1.TickStyle = System.Windows.Forms.TickStyle.None
             '
             'Label3
             '
             Me.Label3.ForeColor = System.Drawing.Color.Sienna
-            Me.Label3.Location = New System.Drawing.Point(290, 6)
+            Me.Label3.Location = New System.Drawing.Point(272, 6)
             Me.Label3.Name = "Label3"
             Me.Label3.Size = New System.Drawing.Size(92, 18)
             Me.Label3.TabIndex = 4
@@ -76,7 +76,7 @@ Namespace UserControl
             Me.Controls.Add(Me.Label3)
             Me.ForeColor = System.Drawing.Color.Black
             Me.Name = "EditConfig_"
-            Me.Size = New System.Drawing.Size(392, 28)
+            Me.Size = New System.Drawing.Size(374, 28)
             CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
             CType(Me.TrackBar1, System.ComponentModel.ISupportInitialize).EndInit()
             Me.ResumeLayout(False)

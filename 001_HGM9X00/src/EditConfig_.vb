@@ -17,7 +17,7 @@ Namespace UserControl
         Public Event CValueChange(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''' <summary>The designer's places of the number box and the range text, before the right moves.</summary>
-        Private Const NumLeft As Integer = 90, RangeLeft As Integer = 290
+        Private Const NumLeft As Integer = 80, RangeLeft As Integer = 272
         Private m_Value As Long
         Private m_Scale As Long = 1
         Private m_NumRightMove As Long

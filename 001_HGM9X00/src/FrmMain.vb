@@ -48,6 +48,10 @@ Public Class FrmMain
         AddPage("Frm_实时1", "实时监控", "實時監控", "Live monitor")
         AddPage("Frm_电量显示9560", "HGM9560 电量显示", "HGM9560 電量顯示", "HGM9560 electrical values")
         AddPage("Frm_StateDelay", "延时设置", "延時設置", "Timers")
+        AddPage("Frm_AIN8_Minitor", "AIN8模块监测", "AIN8模塊監測", "AIN8 module readings")
+        For n As Integer = 1 To 8
+            AddPage("Frm_EXPSensorAIN8" & n, "AIN8可编程传感器" & n, "AIN8可編程傳感器" & n, "AIN8 sensor " & n)
+        Next
     End Sub
 
     ''' <summary>Adds the node name to the tree, with the text of the settings' language.</summary>
@@ -70,6 +74,17 @@ Public Class FrmMain
             Case "Frm_实时1" : OpenPage(New Frm_实时1)
             Case "Frm_电量显示9560" : OpenPage(New Frm_电量显示9560)
             Case "Frm_StateDelay" : OpenPage(New Frm_StateDelay)
+            Case "Frm_AIN8_Minitor"
+                ' The page reads the sensors' types and names from ModConfig.
+                ComCmd.RModeConfig = True
+                OpenPage(New Frm_AIN8_Minitor)
+            Case "Frm_EXPSensorAIN81", "Frm_EXPSensorAIN82", "Frm_EXPSensorAIN83", "Frm_EXPSensorAIN84", "Frm_EXPSensorAIN85", "Frm_EXPSensorAIN86", "Frm_EXPSensorAIN87", "Frm_EXPSensorAIN88"
+                ' The page on show saves into the block of the sensor it shows before FlexSensor8 moves on.
+                For Each f As Form In OpenPages()
+                    f.Close()
+                Next
+                FlexSensor8 = CInt(Strings.Right(e.Node.Name, 1)) - 1
+                OpenPage(New Frm_EXPSensorAIN8)
         End Select
     End Sub
 

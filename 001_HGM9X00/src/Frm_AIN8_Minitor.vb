@@ -263,7 +263,7 @@ Public Class Frm_AIN8_Minitor
     ''' index into the character tables StrWord, OtherStrWord and LabelStrWord, taken end to end.
     ''' Other bytes are appended as plain characters.
     ''' </summary>
-    Private Function GetSensorName(ByVal WordIndex As UShort) As String
+    Public Shared Function GetSensorName(ByVal WordIndex As UShort) As String
         Dim i As Byte
         Dim tempH As UShort
         Dim tempL As UShort

@@ -708,12 +708,12 @@ Public Class Frm_EXPSensorAIN8
                 EditConfig_11.CRange = "(0-" & Format(EditConfig_11.CTrackMax / 10, "0.0") & ")℃"
                 EditConfig_9.CRange = "(0-" & Format(EditConfig_9.CTrackMax / 10, "0.0") & ")℃"
             Case 1
-                EditConfig_2.CRange = "(0-" & Format(EditConfig_2.CTrackMax / 10, "0.0") & ")kPa"
-                EditConfig_5.CRange = "(0-" & Format(EditConfig_5.CTrackMax / 10, "0.0") & ")kPa"
-                EditConfig_7.CRange = "(0-" & Format(EditConfig_7.CTrackMax / 10, "0.0") & ")kPa"
-                EditConfig_8.CRange = "(0-" & Format(EditConfig_8.CTrackMax / 10, "0.0") & ")kPa"
-                EditConfig_11.CRange = "(0-" & Format(EditConfig_11.CTrackMax / 10, "0.0") & ")kPa"
-                EditConfig_9.CRange = "(0-" & Format(EditConfig_9.CTrackMax / 10, "0.0") & ")kPa"
+                EditConfig_2.CRange = "(0-" & EditConfig_2.CTrackMax & ")kPa"
+                EditConfig_5.CRange = "(0-" & EditConfig_5.CTrackMax & ")kPa"
+                EditConfig_7.CRange = "(0-" & EditConfig_7.CTrackMax & ")kPa"
+                EditConfig_8.CRange = "(0-" & EditConfig_8.CTrackMax & ")kPa"
+                EditConfig_11.CRange = "(0-" & EditConfig_11.CTrackMax & ")kPa"
+                EditConfig_9.CRange = "(0-" & EditConfig_9.CTrackMax & ")kPa"
             Case 3
                 EditConfig_2.CRange = "(0-" & Format(EditConfig_2.CTrackMax / 10, "0.0") & ")m³/h"
                 EditConfig_5.CRange = "(0-" & Format(EditConfig_5.CTrackMax / 10, "0.0") & ")m³/h"
@@ -745,6 +745,11 @@ Public Class Frm_EXPSensorAIN8
                 ' range.
                 NumericUpDown11.Value = tb.Value
         End Select
+    End Sub
+
+    ''' <summary>A value typed in the number box moves TrackBar8, which is what WriteValue stores.</summary>
+    Private Sub NumericUpDown11_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown11.ValueChanged
+        TrackBar8.Value = NumericUpDown11.Value
     End Sub
     ''' <summary>
     ''' Formats a value of the given sensor type with its conversions. For example, 100 as

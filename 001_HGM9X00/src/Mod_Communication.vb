@@ -66,14 +66,20 @@ Module Mod_Communication
     End Function
 
     ''' <summary>
-    ''' Reads the configuration into ModConfig and IndataConfig. The names are decoded into
-    ''' Config_string by the pages' rule (Frm_AIN8_Minitor.GetSensorName) once that page is built.
+    ''' Reads the configuration into ModConfig and IndataConfig, and the names, decoded by
+    ''' Frm_AIN8_Minitor.GetSensorName, into Config_string.
     ''' </summary>
     Public Function ReadConfig() As Boolean
         If Not ReadBlock(ModConfig_Addr, ModConfig) Then Return False
         For i As Integer = 0 To ModConfig.Length - 1
             IndataConfig(i) = ModConfig(i)
         Next
+        ' ValueType, not Object: Visual Basic hands a method a copy of a structure boxed in an Object.
+        Dim names As ValueType = Config_string
+        For n As Integer = 0 To 20
+            GetType(_Config_string).GetField(NameField(n)).SetValue(names, Trim(Frm_AIN8_Minitor.GetSensorName(NameWord(n))))
+        Next
+        Config_string = names
         Return True
     End Function
 

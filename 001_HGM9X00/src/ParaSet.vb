@@ -59,4 +59,27 @@ Module ParaSet
     Public MainState_TW() As String = {"市電正常", "市電異常延時", "市電異常", "市電恢復延時"}
     Public MainState_E() As String = {"Mains normal", "Mains abnormal delay", "Mains abnormal", "Mains return delay"}
 
+    ''' <summary>An AIN8 sensor's type (Frm_EXPSensorAIN8): 0 not used, 1 pressure, 2 temperature, 3 flow.</summary>
+    Public AIN8SensorType_C() As String = {"未使用", "压力传感器", "温度传感器", "流量传感器"}
+    Public AIN8SensorType_TW() As String = {"未使用", "壓力傳感器", "溫度傳感器", "流量傳感器"}
+    Public AIN8SensorType_E() As String = {"Not used", "Pressure sensor", "Temperature sensor", "Flow sensor"}
+    ''' <summary>The same for HGM9310MPU(CAN) and HGM9320MPU(CAN), where type 3 is the fuel sensor.</summary>
+    Public AIN8SensorType93_C() As String = {"未使用", "压力传感器", "温度传感器", "燃油流量传感器"}
+    Public AIN8SensorType93_TW() As String = {"未使用", "壓力傳感器", "溫度傳感器", "燃油流量傳感器"}
+    Public AIN8SensorType93_E() As String = {"Not used", "Pressure sensor", "Temperature sensor", "Fuel flow sensor"}
+
+    ''' <summary>
+    ''' An AIN8 sensor's curve, by type: 0 none, 1 the user curve (Frm_curve8 edits it), 2 built in
+    ''' (PT100 resistance, or 4-20mA over the sensor's range).
+    ''' </summary>
+    Public AIN8_Temperature_C() As String = {"无", "自定义电阻型", "PT100"}
+    Public AIN8_Temperature_TW() As String = {"無", "自定義電阻型", "PT100"}
+    Public AIN8_Temperature_E() As String = {"None", "User resistive", "PT100"}
+    Public AIN8_Pressure_C() As String = {"无", "自定义电阻型", "4-20mA"}
+    Public AIN8_Pressure_TW() As String = {"無", "自定義電阻型", "4-20mA"}
+    Public AIN8_Pressure_E() As String = {"None", "User resistive", "4-20mA"}
+    Public AIN8_Flow_C() As String = {"无", "自定义电阻型", "4-20mA"}
+    Public AIN8_Flow_TW() As String = {"無", "自定義電阻型", "4-20mA"}
+    Public AIN8_Flow_E() As String = {"None", "User resistive", "4-20mA"}
+
 End Module
