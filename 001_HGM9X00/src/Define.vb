@@ -24,14 +24,14 @@ Module Define
     Public RealTimeData_AIN8(7) As UShort
     ''' <summary>
     ''' The configuration as read from the controller. AIN8 names end at 3305; the names of inputs
-    ''' 1 to 13 follow from Config_InputName.
+    ''' 1 to 13 follow from Config_InputName, then those of programmable sensors 1 and 2.
     ''' </summary>
-    Public ModConfig(3439) As UShort
+    Public ModConfig(3459) As UShort
     ''' <summary>
     ''' The configuration being edited. Pages store list indices, track bar values, Long values and
     ''' 1 / 0 in it.
     ''' </summary>
-    Public IndataConfig(3439) As Long
+    Public IndataConfig(3459) As Long
     ''' <summary>The controller does not answer.</summary>
     Public Com_Err As Boolean
     ''' <summary>The controller answers, but not with a valid reply.</summary>
@@ -96,6 +96,8 @@ Module Define
     Public Const Config_InputName As Integer = 3310
     ''' <summary>ModConfig index of the name of AIN8 sensor 1; each name is 10 words.</summary>
     Public Const Config_AIN8Name As Integer = 2880
+    ''' <summary>ModConfig index of the name of programmable sensor 1 (Frm_实时1); sensor 2's follows.</summary>
+    Public Const Config_SensorName As Integer = 3440
 
     ''' <summary>
     ''' The words of inputs 9 to 13 as offsets from IndataConfig(504): each input has a 15-word

@@ -393,10 +393,15 @@ Partial Public Class Frm_实时1
         GroupBox4.Visible = (ConName = "HGM9510" Or ConName = "HGM9520" Or ConName = "HGM9530" Or ConName = "HGM9540")
     End Sub
 
-    ''' <summary>Captions programmable sensor 1 or 2 (Label30 / Label31, as name ends) in the settings' language.</summary>
+    ''' <summary>
+    ''' Captions programmable sensor 1 or 2 (Label30 / Label31, as name ends) with its configured
+    ''' name, or without one with its plain caption in the settings' language. Name words never
+    ''' written decode to Chr(0).
+    ''' </summary>
     Private Sub SensorName(ByVal name As String)
         Dim n As Integer = CInt(Strings.Right(name, 1))
-        Dim s As String = SharedFun.GetLanString(0, {name}, {"可編程傳感器" & n}, {"Programmable sensor " & n})
+        Dim s As String = Trim(Replace(Frm_AIN8_Minitor.GetSensorName(Config_SensorName + 10 * (n - 1)), Chr(0), ""))
+        If s = "" Then s = SharedFun.GetLanString(0, {name}, {"可編程傳感器" & n}, {"Programmable sensor " & n})
         If n = 1 Then
             Label30.Text = s
         Else

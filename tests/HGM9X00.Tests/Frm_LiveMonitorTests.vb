@@ -86,6 +86,20 @@ Public Class Frm_LiveMonitorTests
     End Sub
 
     <Fact>
+    Public Sub ProgrammableSensors_CaptionedByTheirConfiguredName_ElseTheirPlainCaption()
+        Using f As Frm_实时1 = Open()
+            ModConfig(418) = 2
+            ModConfig(419) = 1
+            ModConfig(461) = 1
+            ModConfig(462) = 1
+            EncodeName("Fuel 压力").CopyTo(ModConfig, Config_SensorName)
+            Tick(f)
+            Assert.Equal("Fuel 压力", f.Label30.Text)
+            Assert.Equal("Programmable sensor 2", f.Label31.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub InputLamps_FollowRealTimeData35()
         Using f As Frm_实时1 = Open()
             RealTimeData(35) = &B1010
