@@ -14,10 +14,15 @@ export DISPLAY=:$(head -n1 "$dfile")
 rm -f "$dfile"
 rm -rf TestResults
 rc=0
+# Mono's file dialogs keep their last folder in ~/.mono/mwf_config and hang on one that is gone: the tests get a
+# home of their own, so no earlier run (or deleted clone) leaves one behind.
+export DOTNET_CLI_HOME="$HOME" NUGET_PACKAGES="${NUGET_PACKAGES:-$HOME/.nuget/packages}"
+testhome=$(mktemp -d)
 for p in tests/*/*.vbproj; do
-  timeout 1200 dotnet test "$p" --no-build -nologo --logger "trx;LogFileName=$(basename "$p" .vbproj).trx" --results-directory TestResults || rc=1
+  HOME="$testhome" timeout 1200 dotnet test "$p" --no-build -nologo --logger "trx;LogFileName=$(basename "$p" .vbproj).trx" --results-directory TestResults || rc=1
 done
 kill $xpid 2>/dev/null
+rm -rf "$testhome"
 python3 - <<'PY'
 import glob, re
 p = f = 0
