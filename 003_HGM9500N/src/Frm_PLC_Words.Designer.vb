@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Frm_PLC_Timer
+Partial Class Frm_PLC_Words
     Inherits System.Windows.Forms.Form
 
     'Form 重写 Dispose，以清理组件列表。
@@ -65,7 +65,7 @@ Partial Class Frm_PLC_Timer
         Me.Button2.Text = "Cancel"
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'Frm_PLC_Timer
+        'Frm_PLC_Words
         '
         Me.AcceptButton = Me.Button1
         Me.CancelButton = Me.Button2
@@ -76,7 +76,7 @@ Partial Class Frm_PLC_Timer
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "Frm_PLC_Timer"
+        Me.Name = "Frm_PLC_Words"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)
