@@ -7,8 +7,6 @@ Module Mod_Communication
 
     ''' <summary>The user connected and has not disconnected since.</summary>
     Public ComConnected As Boolean
-    ''' <summary>Words a request reads or writes at most.</summary>
-    Private Const BlockWords As Integer = 120
 
     ''' <summary>Connects as the settings say and reads the live registers once.</summary>
     Public Function ComConnect() As Boolean
@@ -29,7 +27,7 @@ Module Mod_Communication
         If Not ComConnected Then Exit Sub
         If Not ReadLive() Then Exit Sub
         If ComCmd.RModeConfig Then
-            If ReadBlock(ModConfig_Addr, ModConfig) Then ComCmd.RModeConfig = False
+            If LinkDone(Link_ReadBlock(ModConfig_Addr, ModConfig)) Then ComCmd.RModeConfig = False
         End If
         If ComCmd.ReadConfig Then
             ComCmd.ReadConfig = False
@@ -51,7 +49,7 @@ Module Mod_Communication
         If ComCmd.RemoteOut Then
             ' The output word is written back with the one bit changed; the controller switches the output.
             ComCmd.RemoteOut = False
-            WriteBlock(RealTimeData_Addr + 37, {SharedFun.BitSet(ComCmd.RemoteOutOn, RealTimeData(37), ComCmd.RemoteOutBit)})
+            LinkDone(Link_WriteBlock(RealTimeData_Addr + 37, {SharedFun.BitSet(ComCmd.RemoteOutOn, RealTimeData(37), ComCmd.RemoteOutBit)}))
         End If
     End Sub
 
@@ -59,7 +57,7 @@ Module Mod_Communication
     ''' Reads RealTimeData and RealTimeData_AIN8; the model's names follow RealTimeData(170).
     ''' </summary>
     Public Function ReadLive() As Boolean
-        If Not ReadBlock(RealTimeData_Addr, RealTimeData) OrElse Not ReadBlock(RealTimeData_AIN8_Addr, RealTimeData_AIN8) Then Return False
+        If Not LinkDone(Link_ReadBlock(RealTimeData_Addr, RealTimeData) AndAlso Link_ReadBlock(RealTimeData_AIN8_Addr, RealTimeData_AIN8)) Then Return False
         MonitoringControl.ConName = "HGM" & RealTimeData(170)
         InitValue(0) = MonitoringControl.ConName
         Return True
@@ -70,7 +68,7 @@ Module Mod_Communication
     ''' Frm_AIN8_Minitor.GetSensorName, into Config_string.
     ''' </summary>
     Public Function ReadConfig() As Boolean
-        If Not ReadBlock(ModConfig_Addr, ModConfig) Then Return False
+        If Not LinkDone(Link_ReadBlock(ModConfig_Addr, ModConfig)) Then Return False
         For i As Integer = 0 To ModConfig.Length - 1
             IndataConfig(i) = ModConfig(i)
         Next
@@ -102,7 +100,7 @@ Module Mod_Communication
         For i As Integer = 0 To v.Length - 1
             v(i) = CUShort(IndataConfig(i) And &HFFFF)
         Next
-        If Not WriteBlock(ModConfig_Addr, v) Then Return False
+        If Not LinkDone(Link_WriteBlock(ModConfig_Addr, v)) Then Return False
         v.CopyTo(ModConfig, 0)
         Return True
     End Function
@@ -127,7 +125,7 @@ Module Mod_Communication
     Public Function EncodeName(ByVal name As String) As UShort()
         Dim table As String = StrWord & OtherStrWord & LabelStrWord
         Dim b As New List(Of Byte)
-        For Each c As Char In If(name, "")
+        For Each c As Char In name
             Dim n As Integer = table.IndexOf(c)
             If n >= 0 AndAlso b.Count <= 18 Then
                 b.Add(CByte(250 + n \ 256))
@@ -146,36 +144,11 @@ Module Mod_Communication
         Return w
     End Function
 
-    ''' <summary>
-    ''' Reads values.Length registers from start in blocks; sets Com_Err on no answer, ComData_Err
-    ''' on a malformed one, and clears both when answered.
-    ''' </summary>
-    Private Function ReadBlock(ByVal start As Integer, ByVal values As UShort()) As Boolean
-        For p As Integer = 0 To values.Length - 1 Step BlockWords
-            Dim part As UShort() = Nothing
-            If Not Link_Read(CUShort(start + p), CUShort(Math.Min(BlockWords, values.Length - p)), part) Then Return LinkFailed()
-            part.CopyTo(values, p)
-        Next
-        Com_Err = False
-        ComData_Err = False
-        Return True
-    End Function
-
-    Private Function WriteBlock(ByVal start As Integer, ByVal values As UShort()) As Boolean
-        For p As Integer = 0 To values.Length - 1 Step BlockWords
-            Dim part(Math.Min(BlockWords, values.Length - p) - 1) As UShort
-            Array.Copy(values, p, part, 0, part.Length)
-            If Not Link_Write(CUShort(start + p), part) Then Return LinkFailed()
-        Next
-        Com_Err = False
-        ComData_Err = False
-        Return True
-    End Function
-
-    Private Function LinkFailed() As Boolean
-        ComData_Err = Link_DataError
-        Com_Err = Not Link_DataError
-        Return False
+    ''' <summary>Sets Com_Err on no answer, ComData_Err on a malformed one, and clears both when answered.</summary>
+    Private Function LinkDone(ByVal ok As Boolean) As Boolean
+        ComData_Err = Not ok AndAlso Link_DataError
+        Com_Err = Not ok AndAlso Not Link_DataError
+        Return ok
     End Function
 
 End Module

@@ -12,7 +12,7 @@ Public Module Mod_Link
     Public Link_TimeOut As Integer = 1500
     ''' <summary>Set when the last request was answered, but not as a Modbus reply to it.</summary>
     Public Link_DataError As Boolean
-    ''' <summary>Why the last request failed, in the current language where the cloud says it.</summary>
+    ''' <summary>Why the last request through the cloud failed, as the service said it, in the current language.</summary>
     Public Link_ErrorText As String = ""
     Private Link_TCP As ModbusTCP
     Private Link_YzID As Int32
@@ -24,12 +24,6 @@ Public Module Mod_Link
         YunMaoID = modemID
         If GuidStr = "" Then GuidStr = Guid.NewGuid.ToString
     End Sub
-
-    Public ReadOnly Property Link_Cloud As Boolean
-        Get
-            Return Cloud_Flag
-        End Get
-    End Property
 
     ''' <summary>
     ''' TCP: connects and waits up to Link_TimeOut. Cloud: nothing to open; the first request locks
@@ -46,12 +40,6 @@ Public Module Mod_Link
         End While
         Return Link_TCP.Connected
     End Function
-
-    Public ReadOnly Property Link_Connected As Boolean
-        Get
-            Return Cloud_Flag OrElse (Link_TCP IsNot Nothing AndAlso Link_TCP.Connected)
-        End Get
-    End Property
 
     ''' <summary>Closes the socket, or unlocks the cloud modem.</summary>
     Public Sub Link_Disconnect()
@@ -99,14 +87,10 @@ Public Module Mod_Link
         Link_DataError = False
         Link_ErrorText = ""
         If Cloud_Flag Then Return CloudRequest(frame)
-        If Link_TCP Is Nothing Then
-            Link_ErrorText = "Not connected"
-            Return Nothing
-        End If
+        If Link_TCP Is Nothing Then Return Nothing
         If Not Link_TCP.Connected Then
             ' The controller went away: try again from the next request on.
             If Not Link_TCP.AsynConnecting Then Link_TCP.Connect()
-            Link_ErrorText = "Not connected"
             Return Nothing
         End If
         Link_TCP.WriteAsyncData(0, 0, frame(1), frame)
@@ -114,10 +98,7 @@ Public Module Mod_Link
         While Not Link_TCP.ReadSuccess AndAlso Environment.TickCount - t < Link_TimeOut
             Threading.Thread.Sleep(2)
         End While
-        If Not Link_TCP.ReadSuccess OrElse Not Link_TCP.Connected Then
-            Link_ErrorText = "Time out"
-            Return Nothing
-        End If
+        If Not Link_TCP.ReadSuccess OrElse Not Link_TCP.Connected Then Return Nothing
         Return Link_TCP.ReadData
     End Function
 
@@ -137,7 +118,6 @@ Public Module Mod_Link
         If r.Length < 5 OrElse CRC16(r, r.Length - 2) <> (r(r.Length - 2) Or (CInt(r(r.Length - 1)) << 8)) _
             OrElse r(1) <> frame(1) Then
             Link_DataError = True
-            Link_ErrorText = "Bad reply"
             Return Nothing
         End If
         If r(1) = 3 Then
@@ -178,9 +158,24 @@ Public Module Mod_Link
         Return Link_Request(MakeFrame(16, body)) IsNot Nothing
     End Function
 
-    ''' <summary>Switches one coil by function 5.</summary>
-    Public Function Link_WriteCoil(ByVal address As UShort, ByVal state As Boolean) As Boolean
-        Return Link_Request(MakeFrame(5, {CByte(address >> 8), CByte(address And &HFF), If(state, CByte(&HFF), CByte(0)), 0})) IsNot Nothing
+    ''' <summary>Reads values.Length registers from start, at most 120 a request.</summary>
+    Public Function Link_ReadBlock(ByVal start As Integer, ByVal values As UShort()) As Boolean
+        For p As Integer = 0 To values.Length - 1 Step 120
+            Dim part As UShort() = Nothing
+            If Not Link_Read(CUShort(start + p), CUShort(Math.Min(120, values.Length - p)), part) Then Return False
+            part.CopyTo(values, p)
+        Next
+        Return True
+    End Function
+
+    ''' <summary>Writes values from start, at most 120 registers a request.</summary>
+    Public Function Link_WriteBlock(ByVal start As Integer, ByVal values As UShort()) As Boolean
+        For p As Integer = 0 To values.Length - 1 Step 120
+            Dim part(Math.Min(120, values.Length - p) - 1) As UShort
+            Array.Copy(values, p, part, 0, part.Length)
+            If Not Link_Write(CUShort(start + p), part) Then Return False
+        Next
+        Return True
     End Function
 
 End Module

@@ -42,25 +42,30 @@ Module Mod_Com_9500N
             ' timer, counter, function, communication, cycle timer and custom display data.
             Dim v(PLC_Count * 8) As UShort
             v(0) = CUShort(PLC_Count)
-            For i As Integer = 0 To PLC_Count * 16 - 1
-                v(1 + i \ 2) = v(1 + i \ 2) Or CUShort(PLC_Logic_Data(i \ 16, i Mod 16)) << If(i Mod 2 = 0, 8, 0)
+            For i As Integer = 0 To PLC_Count * 16 - 1 Step 2
+                v(1 + i \ 2) = CUShort(PLC_Logic_Data(i \ 16, i Mod 16)) << 8 Or PLC_Logic_Data(i \ 16, i Mod 16 + 1)
             Next
-            ok = WriteRegisters(Addr_PLC, v) AndAlso WriteRegisters(Addr_PLC_Timer, PLC_Timer_Data) AndAlso
-                WriteRegisters(Addr_PLC_Counter, PLC_Counter_Data) AndAlso WriteRegisters(Addr_PLC_Function, PLC_Function_Data) AndAlso
-                WriteRegisters(Addr_PLC_CommRT, PLC_CommRT_Data) AndAlso WriteRegisters(Addr_PLC_CycleTimer, ToRegisters(PLC_CycleTimer_Data)) AndAlso
-                WriteRegisters(Addr_PLC_CustomDis, ToRegisters(PLC_CustomDis_Data))
+            ok = Link_WriteBlock(Addr_PLC, v) AndAlso Link_WriteBlock(Addr_PLC_Timer, PLC_Timer_Data) AndAlso
+                Link_WriteBlock(Addr_PLC_Counter, PLC_Counter_Data) AndAlso Link_WriteBlock(Addr_PLC_Function, PLC_Function_Data) AndAlso
+                Link_WriteBlock(Addr_PLC_CommRT, PLC_CommRT_Data) AndAlso Link_WriteBlock(Addr_PLC_CycleTimer, ToRegisters(PLC_CycleTimer_Data)) AndAlso
+                Link_WriteBlock(Addr_PLC_CustomDis, ToRegisters(PLC_CustomDis_Data))
             ComCmd.WritePLC = False
         ElseIf ComCmd.ReadPLC Then
-            Dim n As UShort() = Nothing, rows As UShort() = Nothing, t As UShort() = Nothing, c As UShort() = Nothing, f As UShort() = Nothing, r As UShort() = Nothing, cycle As UShort() = Nothing, custom As UShort() = Nothing
-            ok = Link_Read(Addr_PLC, 1, n) AndAlso n(0) <= 690 AndAlso ReadRegisters(Addr_PLC + 1UI, n(0) * 8, rows) AndAlso
-                ReadRegisters(Addr_PLC_Timer, 20, t) AndAlso ReadRegisters(Addr_PLC_Counter, 20, c) AndAlso ReadRegisters(Addr_PLC_Function, 20, f) AndAlso
-                ReadRegisters(Addr_PLC_CommRT, 20, r) AndAlso ReadRegisters(Addr_PLC_CycleTimer, PLC_CycleTimer_Data.Length \ 2, cycle) AndAlso
-                ReadRegisters(Addr_PLC_CustomDis, PLC_CustomDis_Data.Length \ 2, custom)
+            Dim n As UShort() = Nothing, t(19) As UShort, c(19) As UShort, f(19) As UShort, r(19) As UShort
+            Dim cycle(PLC_CycleTimer_Data.Length \ 2 - 1) As UShort, custom(PLC_CustomDis_Data.Length \ 2 - 1) As UShort
+            ok = Link_Read(Addr_PLC, 1, n)
+            Dim rows(-1) As UShort
+            If ok Then ReDim rows(n(0) * 8 - 1)
+            ok = ok AndAlso Link_ReadBlock(Addr_PLC + 1UI, rows) AndAlso
+                Link_ReadBlock(Addr_PLC_Timer, t) AndAlso Link_ReadBlock(Addr_PLC_Counter, c) AndAlso Link_ReadBlock(Addr_PLC_Function, f) AndAlso
+                Link_ReadBlock(Addr_PLC_CommRT, r) AndAlso Link_ReadBlock(Addr_PLC_CycleTimer, cycle) AndAlso
+                Link_ReadBlock(Addr_PLC_CustomDis, custom)
             If ok Then
                 PLC_Logic_Data = New Byte(689, 15) {}
                 PLC_Count = n(0)
-                For i As Integer = 0 To PLC_Count * 16 - 1
-                    PLC_Logic_Data(i \ 16, i Mod 16) = CByte(If(i Mod 2 = 0, rows(i \ 2) >> 8, rows(i \ 2) And &HFF))
+                For i As Integer = 0 To PLC_Count * 16 - 1 Step 2
+                    PLC_Logic_Data(i \ 16, i Mod 16) = CByte(rows(i \ 2) >> 8)
+                    PLC_Logic_Data(i \ 16, i Mod 16 + 1) = CByte(rows(i \ 2) And &HFF)
                 Next
                 PLC_Timer_Data = t
                 PLC_Counter_Data = c
@@ -95,39 +100,19 @@ Module Mod_Com_9500N
         Com_Err = Not ok AndAlso Not ComData_Err
     End Sub
 
-    ''' <summary>Writes values from start, at most 120 registers a request.</summary>
-    Private Function WriteRegisters(ByVal start As UInteger, ByVal values As UShort()) As Boolean
-        For p As Integer = 0 To values.Length - 1 Step 120
-            Dim part(Math.Min(120, values.Length - p) - 1) As UShort
-            Array.Copy(values, p, part, 0, part.Length)
-            If Not Link_Write(CUShort(start + p), part) Then Return False
-        Next
-        Return True
-    End Function
-
-    ''' <summary>Reads count registers from start, at most 120 a request.</summary>
-    Private Function ReadRegisters(ByVal start As UInteger, ByVal count As Integer, ByRef values As UShort()) As Boolean
-        ReDim values(count - 1)
-        For p As Integer = 0 To count - 1 Step 120
-            Dim part As UShort() = Nothing
-            If Not Link_Read(CUShort(start + p), CUShort(Math.Min(120, count - p)), part) Then Return False
-            Array.Copy(part, 0, values, p, part.Length)
-        Next
-        Return True
-    End Function
-
     ''' <summary>Bytes two to a register, high byte first, as the ladder's rows.</summary>
     Private Function ToRegisters(ByVal b As Byte()) As UShort()
         Dim w(b.Length \ 2 - 1) As UShort
-        For i As Integer = 0 To b.Length - 1
-            w(i \ 2) = w(i \ 2) Or CUShort(b(i)) << If(i Mod 2 = 0, 8, 0)
+        For i As Integer = 0 To b.Length - 1 Step 2
+            w(i \ 2) = CUShort(b(i)) << 8 Or b(i + 1)
         Next
         Return w
     End Function
 
     Private Sub FromRegisters(ByVal w As UShort(), ByVal b As Byte())
-        For i As Integer = 0 To b.Length - 1
-            b(i) = CByte(If(i Mod 2 = 0, w(i \ 2) >> 8, w(i \ 2) And &HFF))
+        For i As Integer = 0 To b.Length - 1 Step 2
+            b(i) = CByte(w(i \ 2) >> 8)
+            b(i + 1) = CByte(w(i \ 2) And &HFF)
         Next
     End Sub
 
