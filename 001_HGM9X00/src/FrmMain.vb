@@ -9,6 +9,8 @@ Public Class FrmMain
 
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
+        ' Connect has the focus: a tree taking it would select, and so open, its first page before anything is read.
+        ActiveControl = Button1
         Timer1.Enabled = True
     End Sub
 
@@ -128,7 +130,8 @@ Public Class FrmMain
         If Not ComConnected Then
             Label2.Text = StatusText(0)
         ElseIf Com_Err Then
-            Label2.Text = StatusText(2)
+            ' Through the cloud, what the service said follows (a modem not registered, locked, ...).
+            Label2.Text = StatusText(2) & " " & Link_ErrorText
         ElseIf ComData_Err Then
             Label2.Text = StatusText(3)
         Else

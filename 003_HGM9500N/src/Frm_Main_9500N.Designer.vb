@@ -47,8 +47,8 @@ Partial Class Frm_Main_9500N
         '
         'Lbl_State
         '
-        Me.Lbl_State.AutoSize = True
         Me.Lbl_State.Location = New System.Drawing.Point(256, 21)
+        Me.Lbl_State.Size = New System.Drawing.Size(116, 110)
         Me.Lbl_State.Name = "Lbl_State"
         '
         'Btn_Calibrate

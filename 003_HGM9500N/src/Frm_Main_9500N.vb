@@ -17,13 +17,14 @@ Public Class Frm_Main_9500N
 
     ''' <summary>The language into NorleNix.Common.Language, the rest into the link.</summary>
     Public Sub ReadSettings()
-        Dim s As New Dictionary(Of String, String) From {{"Language", "0"}, {"IP", "127.0.0.1"}, {"Port", "5020"}, {"Cloud_Flag", "0"}, {"CloudServer_URL", ""}, {"YunMaoID", ""}}
-        If IO.File.Exists(SettingsFile) Then
-            For Each line As String In IO.File.ReadAllLines(SettingsFile)
-                Dim p As Integer = line.IndexOf("="c)
-                If p > 0 Then s(line.Substring(0, p).Trim) = line.Substring(p + 1).Trim
-            Next
-        End If
+        ' The defaults, then the file's lines over them.
+        Dim lines As New List(Of String)(New String() {"Language=0", "IP=127.0.0.1", "Port=5020", "Cloud_Flag=0", "CloudServer_URL=", "YunMaoID="})
+        If IO.File.Exists(SettingsFile) Then lines.AddRange(IO.File.ReadAllLines(SettingsFile))
+        Dim s As New Dictionary(Of String, String)
+        For Each line As String In lines
+            Dim p As Integer = line.IndexOf("="c)
+            If p > 0 Then s(line.Substring(0, p).Trim) = line.Substring(p + 1).Trim
+        Next
         Language = CType(Val(s("Language")), _Language)
         Link_IP = s("IP")
         Link_Port = CUShort(Val(s("Port")))
@@ -73,7 +74,12 @@ Public Class Frm_Main_9500N
     End Sub
 
     Private Sub ShowState()
-        Lbl_State.Text = Info(If(Com_Err Or ComData_Err, ParaSet_9500N.info_Text.未连接, ParaSet_9500N.info_Text.已连接))
+        If Com_Err Or ComData_Err Then
+            ' Through the cloud, what the service said follows (a modem not registered, locked, ...).
+            Lbl_State.Text = Info(ParaSet_9500N.info_Text.未连接) & " " & Link_ErrorText
+        Else
+            Lbl_State.Text = Info(ParaSet_9500N.info_Text.已连接)
+        End If
     End Sub
 
     Public Sub Linguister()

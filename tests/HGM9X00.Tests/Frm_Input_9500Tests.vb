@@ -7,24 +7,28 @@ Public Class Frm_Input_9500Tests
 
     Private ReadOnly ctl As New Controller("HGM9520")
     Private page As Frm_Input_9500
+    Private ReadOnly main As FrmMain = HGM9X00.My.MyProject.Forms.FrmMain
 
+    ''' <summary>As the user goes: the main window with no page on show, Connect, Read config, then the page.</summary>
     Public Sub New()
         InitValue(0) = "HGM9520"
         InitValue(1) = "0"
         Link_SetCloud(False, "", "")
         Link_IP = "127.0.0.1"
         Link_Port = CUShort(ctl.Start())
-        Assert.True(ComConnect())
         Config_string = New _Config_string
-        ComCmd.ReadConfig = True
-        ComTick()
-        page = New Frm_Input_9500
-        page.Show()
+        main.Show()
         Application.DoEvents()
+        Assert.Empty(main.OpenPages())
+        main.Button1.PerformClick()
+        main.Button3.PerformClick()
+        ComTick()
+        main.TreeView1.SelectedNode = main.TreeView1.Nodes("Frm_Input_9500")
+        page = main.OpenPages()(0)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        page.Close()
+        main.Close()
         ComDisconnect()
         ctl.Stop()
     End Sub

@@ -52,4 +52,31 @@ Public Class LinkTests
         Assert.Equal(EncodeName("Oil 压力"), name)
     End Sub
 
+    <Fact>
+    Public Sub Cloud_UnknownModem_StateLabelSaysWhy_UntilTheModemIsKnown()
+        InitValue(1) = "1"
+        NorleNix.Common.Language = NorleNix.Common._Language.English
+        Dim cloud As New CloudService(ctl, "10001")
+        Dim url As String = "http://127.0.0.1:" & cloud.Start() & "/"
+        Dim main As FrmMain = HGM9X00.My.MyProject.Forms.FrmMain
+        Try
+            Link_SetCloud(True, url, "99999")
+            main.Show()
+            main.Button1.PerformClick()
+            Dim t As Long = Environment.TickCount
+            While main.Label2.Text <> "No answer Modem is not registered " AndAlso Environment.TickCount - t < 5000
+                Application.DoEvents()
+            End While
+            Assert.Equal("No answer Modem is not registered ", main.Label2.Text)
+            Link_SetCloud(True, url, "10001")
+            While main.Label2.Text <> "Connected HGM9520" AndAlso Environment.TickCount - t < 10000
+                Application.DoEvents()
+            End While
+            Assert.Equal("Connected HGM9520", main.Label2.Text)
+        Finally
+            main.Close()
+            cloud.Stop()
+        End Try
+    End Sub
+
 End Class
