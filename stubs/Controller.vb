@@ -1,14 +1,12 @@
 ''' <summary>
 ''' Stand-in for the genset controller: a Modbus TCP server on 127.0.0.1. It keeps 65536 holding
-''' registers and coils as they are written and answers functions 3 and 4 (read registers), 5 (write
-''' one coil), 6 (write one register) and 16 (write registers), with exception replies for anything
-''' else. Its starting image comes from stubs/&lt;model&gt;.txt; its live registers change every second.
+''' registers as they are written and answers functions 3 (read registers), 6 (write one register)
+''' and 16 (write registers), with exception replies for anything else. Its starting image comes
+''' from stubs/&lt;model&gt;.txt; its live registers change every second.
 ''' </summary>
 Public Class Controller
 
     Public Registers(65535) As UShort
-    Public Coils(65535) As Boolean
-    Public ReadOnly Model As String
     Public Port As Integer
     Private listener As TcpListener
     Private ReadOnly clients As New List(Of TcpClient)
@@ -19,13 +17,12 @@ Public Class Controller
 
     ''' <summary>Loads stubs/&lt;model&gt;.txt from beside this program.</summary>
     Public Sub New(Optional ByVal model As String = "HGM9520")
-        Me.Model = model
         LoadImage(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, model & ".txt"))
     End Sub
 
     ''' <summary>
     ''' Lines "address = value ..." (decimal or &amp;H hex; several values fill the registers that
-    ''' follow), "coil address = 1", "live address = counter [wrap]" (back to 0 at wrap),
+    ''' follow), "live address = counter [wrap]" (back to 0 at wrap),
     ''' "live address = wander centre span"; '#' starts a comment.
     ''' </summary>
     Private Sub LoadImage(ByVal imageFile As String)
@@ -36,9 +33,7 @@ Public Class Controller
             Dim left As String() = parts(0).Trim().Split(" "c)
             Dim right As String() = parts(1).Trim().Split(New Char() {" "c, ","c}, StringSplitOptions.RemoveEmptyEntries)
             Dim address As Integer = CInt(Val(left(left.Length - 1)))
-            If left(0) = "coil" Then
-                Coils(address) = Val(right(0)) <> 0
-            ElseIf left(0) = "live" Then
+            If left(0) = "live" Then
                 live(address) = right
                 If right(0) = "wander" Then Registers(address) = CUShort(Val(right(1)) And &HFFFF)
             Else
@@ -153,7 +148,7 @@ Public Class Controller
         Dim value As Integer = pdu(3) * 256 + pdu(4)
         SyncLock Registers
             Select Case fn
-                Case 3, 4
+                Case 3
                     If value < 1 OrElse value > 125 Then Return {CByte(fn Or &H80), 3}
                     If address + value > 65536 Then Return {CByte(fn Or &H80), 2}
                     Dim r(1 + value * 2) As Byte
@@ -164,10 +159,6 @@ Public Class Controller
                         r(3 + 2 * i) = CByte(Registers(address + i) And &HFF)
                     Next
                     Return r
-                Case 5
-                    If value <> &HFF00 AndAlso value <> 0 Then Return {CByte(fn Or &H80), 3}
-                    Coils(address) = value = &HFF00
-                    Return pdu.Take(5).ToArray()
                 Case 6
                     Registers(address) = CUShort(value)
                     Return pdu.Take(5).ToArray()
