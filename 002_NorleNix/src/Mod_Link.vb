@@ -80,7 +80,7 @@ Public Module Mod_Link
 
     ''' <summary>
     ''' Sends one RTU request frame and waits for its reply. Returns the reply's data: the register
-    ''' bytes for function 3, the echoed value for 5 and 6, or Nothing on failure (Link_DataError
+    ''' bytes for function 3, the echoed count for 16, or Nothing on failure (Link_DataError
     ''' tells a malformed reply from none).
     ''' </summary>
     Public Function Link_Request(ByVal frame As Byte()) As Byte()
