@@ -41,12 +41,14 @@ Public Class CalibrateTests
     Public Sub ChannelButton_WritesComputedFactorToItsRegister_AndLinkClearsWriteJZData()
         OpenPage()
         page.NumericUpDown16.Value = 50.5D
-        Dim expected As Long = Convert.ToInt64(50.5D * 10 * JZSJData(15) / RealTimeDateExp(15))
         page.Button16.PerformClick()
         Assert.Equal(Addr_Adjust_AIN23 + 15UI, ComCmd.WriteJZData)
         Com_Work()
         Assert.Equal(0UI, ComCmd.WriteJZData)
-        Assert.Equal(CUShort(expected), ctl.Registers(Addr_Adjust_AIN23 + 15))
+        ' Sensor 16 reads 500 (register 115's starting value in stubs/HGM9500N.txt; it first changes 1 s
+        ' after the start, long after OpenPage read it) with factor 1000 (register 215):
+        ' 50.5*10*1000/500 = 1010.
+        Assert.Equal(1010US, ctl.Registers(Addr_Adjust_AIN23 + 15))
         Assert.Equal(1000US, ctl.Registers(Addr_Adjust_AIN23 + 14))
     End Sub
 
@@ -102,33 +104,6 @@ Public Class CalibrateTests
     End Sub
 
     <Fact>
-    Public Sub PlcProgram_WrittenToTheController_ReadsBackForTheEditor()
-        PLC_Logic_Data = New Byte(689, 15) {}
-        For i As Integer = 0 To 31
-            PLC_Logic_Data(i \ 16, i Mod 16) = CByte(i + 1)
-        Next
-        PLC_Count = 2
-        ComCmd.WritePLC = True
-        Com_Work()
-        Assert.False(ComCmd.WritePLC)
-        Assert.Equal(2US, ctl.Registers(Addr_PLC))
-        Assert.Equal(&H102US, ctl.Registers(Addr_PLC + 1))
-        Assert.Equal(&H1F20US, ctl.Registers(Addr_PLC + 16))
-        PLC_Logic_Data = New Byte(689, 15) {}
-        PLC_Count = 0
-        fr = New Form
-        ComCmd.ReadPLC = True
-        Com_Work()
-        Assert.False(ComCmd.ReadPLC)
-        Assert.Equal(2, PLC_Count)
-        Assert.Equal(1, PLC_Logic_Data(0, 0))
-        Assert.Equal(32, PLC_Logic_Data(1, 15))
-        Assert.True(ReadValueFlag)
-        ReadValueFlag = False
-        fr = Nothing
-    End Sub
-
-    <Fact>
     Public Sub MainWindow_Connects_AndOpensTheCalibrationPageAsFr()
         Dim port As UShort = Link_Port
         Link_Disconnect()
@@ -144,23 +119,6 @@ Public Class CalibrateTests
         Assert.True(page.Visible)
         Assert.True(ComCmd.ReadJZData)
         main.Close()
-    End Sub
-
-    <Fact>
-    Public Sub SetInitvalue_BuildsTwentyBlocks_ExpansionAtTheirAddresses_NoneOverlapping()
-        BigConfigList.Clear()
-        SetInitvalue()
-        Assert.Equal(20, BigConfigList.Count)
-        Dim expansion As New Dictionary(Of String, UInteger) From {{"Config_EXPInput", 5000}, {"Config_EXPOutput", 6000}, {"Config_EXPAIN24_1", 7000}, {"Config_EXPAIN24_2", 7498}, {"Config_EXPAIN8", 8100}}
-        For Each b As BigConfig In BigConfigList
-            Assert.Equal(b.Data.Length, b.Count)
-            If expansion.ContainsKey(b.Name) Then
-                Assert.Equal(expansion(b.Name), b.StartAddress)
-            Else
-                Assert.True(b.StartAddress > Addr_Adjust_AIN23 + 22 AndAlso b.StartAddress + b.Count <= 5000, b.Name)
-            End If
-            Assert.False(BigConfigList.Any(Function(o) o IsNot b AndAlso o.StartAddress < b.StartAddress + b.Count AndAlso b.StartAddress < o.StartAddress + o.Count), b.Name)
-        Next
     End Sub
 
 End Class

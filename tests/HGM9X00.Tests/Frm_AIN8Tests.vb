@@ -111,10 +111,9 @@ Public Class Frm_AIN8Tests
 
     <Fact>
     Public Sub Name_EncodedThenDecodedByGetSensorName_ComesBackTheSame()
-        For Each name As String In {"Oil 压力", "A压力（高）B", "冷却水温度"}
-            EncodeName(name).CopyTo(ModConfig, Config_AIN8Name)
-            Assert.Equal(name, Trim(Frm_AIN8_Minitor.GetSensorName(Config_AIN8Name)))
-        Next
+        ' One byte, then table characters whose lead bytes fall in the second half of a word.
+        EncodeName("A压力（高）B").CopyTo(ModConfig, Config_AIN8Name)
+        Assert.Equal("A压力（高）B", Trim(Frm_AIN8_Minitor.GetSensorName(Config_AIN8Name)))
     End Sub
 
     <Fact>

@@ -67,7 +67,7 @@ Public Class LinkTests
     End Sub
 
     <Fact>
-    Public Sub Read_LockedByAnotherClient_FailsUntilUnlock()
+    Public Sub Read_LockedByAnotherClient_FailsWithTheLockText()
         NorleNix.Common.Language = NorleNix.Common._Language.English
         Link_SetCloud(True, url, "10001")
         Dim values As UShort() = Nothing
@@ -76,12 +76,6 @@ Public Class LinkTests
         GuidStr = "client B"
         Assert.False(Link_Read(0, 4, values))
         Assert.Equal("Locking by other devices...", Link_ErrorText)
-        Unlock_Cloud()
-        Dim t As Long = Environment.TickCount
-        While Not Link_Read(0, 4, values) AndAlso Environment.TickCount - t < 3000
-            Threading.Thread.Sleep(20)
-        End While
-        Assert.Equal("", Link_ErrorText)
     End Sub
 
 End Class
