@@ -10,6 +10,7 @@ Public Class Controller
     Public Port As Integer
     Private listener As TcpListener
     Private ReadOnly clients As New List(Of TcpClient)
+    Private stopped As Boolean
     Private liveTimer As Timer
     ''' <summary>Live registers: address and what it does, "counter" or "wander centre span".</summary>
     Private ReadOnly live As New Dictionary(Of Integer, String())
@@ -74,6 +75,7 @@ Public Class Controller
         If liveTimer IsNot Nothing Then liveTimer.Dispose()
         If listener IsNot Nothing Then listener.Stop()
         SyncLock clients
+            stopped = True
             For Each c As TcpClient In clients
                 c.Close()
             Next
@@ -86,6 +88,11 @@ Public Class Controller
             While True
                 Dim c As TcpClient = listener.AcceptTcpClient()
                 SyncLock clients
+                    ' A client accepted as Stop ran is closed, not served.
+                    If stopped Then
+                        c.Close()
+                        Exit While
+                    End If
                     clients.Add(c)
                 End SyncLock
                 Dim t As New Thread(AddressOf Serve)

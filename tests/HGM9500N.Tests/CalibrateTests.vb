@@ -40,14 +40,15 @@ Public Class CalibrateTests
     <Fact>
     Public Sub ChannelButton_WritesComputedFactorToItsRegister_AndLinkClearsWriteJZData()
         OpenPage()
+        ' Sensor 16's reading wanders around 500 (register 115 in stubs/HGM9500N.txt): held at 500 here.
+        RealTimeDateExp(15) = 500
+        Pump(700)
         page.NumericUpDown16.Value = 50.5D
         page.Button16.PerformClick()
         Assert.Equal(Addr_Adjust_AIN23 + 15UI, ComCmd.WriteJZData)
         Com_Work()
         Assert.Equal(0UI, ComCmd.WriteJZData)
-        ' Sensor 16 reads 500 (register 115's starting value in stubs/HGM9500N.txt; it first changes 1 s
-        ' after the start, long after OpenPage read it) with factor 1000 (register 215):
-        ' 50.5*10*1000/500 = 1010.
+        ' Reading 500, factor 1000 (register 215): 50.5*10*1000/500 = 1010.
         Assert.Equal(1010US, ctl.Registers(Addr_Adjust_AIN23 + 15))
         Assert.Equal(1000US, ctl.Registers(Addr_Adjust_AIN23 + 14))
     End Sub

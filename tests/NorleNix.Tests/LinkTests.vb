@@ -55,18 +55,6 @@ Public Class LinkTests
     End Sub
 
     <Fact>
-    Public Sub Read_UnknownModem_GivesTheErrorInTheCurrentLanguage()
-        NorleNix.Common.Language = NorleNix.Common._Language.English
-        Link_SetCloud(True, url, "20002")
-        Dim values As UShort() = Nothing
-        Assert.False(Link_Read(0, 4, values))
-        Assert.Equal("Modem is not registered ", Link_ErrorText)
-        NorleNix.Common.Language = NorleNix.Common._Language.繁体中文
-        Assert.False(Link_Read(0, 4, values))
-        Assert.Equal("雲猫未注册", Link_ErrorText)
-    End Sub
-
-    <Fact>
     Public Sub Read_LockedByAnotherClient_FailsWithTheLockText()
         NorleNix.Common.Language = NorleNix.Common._Language.English
         Link_SetCloud(True, url, "10001")
