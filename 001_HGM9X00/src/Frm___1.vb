@@ -383,7 +383,11 @@ Partial Public Class Frm_实时1
             Next
         End If
         ' The list is refilled only when it changes, so the user's place in it stays.
-        If String.Join(vbLf, l) = String.Join(vbLf, ListBox1.Items.Cast(Of String)()) Then Exit Sub
+        Dim shown As New List(Of String)
+        For Each item As String In ListBox1.Items
+            shown.Add(item)
+        Next
+        If String.Join(vbLf, l) = String.Join(vbLf, shown) Then Exit Sub
         ListBox1.Items.Clear()
         ListBox1.Items.AddRange(l.ToArray())
     End Sub

@@ -6,11 +6,6 @@
 ''' </summary>
 Public Class Frm_curve8
 
-    ''' <summary>The built-in curves by name: x, value, x, value, ...; 4-20mA gives percent of the range.</summary>
-    Private ReadOnly BuiltIn As New Dictionary(Of String, Integer()) From {
-        {"PT100", {100, 0, 119, 50, 139, 100, 157, 150, 176, 200}},
-        {"4-20mA", {4, 0, 20, 100}}}
-
     ''' <summary>IndataConfig index of the user curve's first word for the sensor being edited.</summary>
     Private Function UserCurve() As Integer
         Return 2600 + 35 * FlexSensor8 + Curve_UserPoints
@@ -32,6 +27,10 @@ Public Class Frm_curve8
         Column1.HeaderText = "Ω"
         Column2.HeaderText = unit
         DataGridView1.Rows.Clear()
+        ' The built-in curves by name: x, value, x, value, ...; 4-20mA gives percent of the range.
+        Dim BuiltIn As New Dictionary(Of String, Integer())
+        BuiltIn("PT100") = New Integer() {100, 0, 119, 50, 139, 100, 157, 150, 176, 200}
+        BuiltIn("4-20mA") = New Integer() {4, 0, 20, 100}
         If Curve_CommBox.SelectedIndex = 1 Then
             For k As Integer = 0 To 7
                 Dim v As Long = IndataConfig(UserCurve() + 2 * k + 1) And &HFFFF
@@ -81,8 +80,14 @@ Public Class Frm_curve8
     Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles PictureBox1.Paint
         Dim p As List(Of PointF) = Points()
         If p.Count < 2 Then Exit Sub
-        Dim x0 As Single = p.Min(Function(q) q.X), x1 As Single = p.Max(Function(q) q.X)
-        Dim y0 As Single = p.Min(Function(q) q.Y), y1 As Single = p.Max(Function(q) q.Y)
+        Dim x0 As Single = p(0).X, x1 As Single = p(0).X
+        Dim y0 As Single = p(0).Y, y1 As Single = p(0).Y
+        For Each q As PointF In p
+            If q.X < x0 Then x0 = q.X
+            If q.X > x1 Then x1 = q.X
+            If q.Y < y0 Then y0 = q.Y
+            If q.Y > y1 Then y1 = q.Y
+        Next
         Dim w As Single = PictureBox1.ClientSize.Width - 20, h As Single = PictureBox1.ClientSize.Height - 20
         Dim s(p.Count - 1) As PointF
         For i As Integer = 0 To p.Count - 1

@@ -67,12 +67,20 @@ Module MonitoringControl
 
     ''' <summary>A lamp: lit while bit bit of RealTimeData(word) is set.</summary>
     Public Sub LedDisplayN1(ByVal pic As PictureBox, ByVal word As Integer, ByVal bit As Integer)
-        pic.Image = If(BitDataN(word, bit), My.Resources.Light, My.Resources.ULight)
+        If BitDataN(word, bit) Then
+            pic.Image = My.Resources.Light
+        Else
+            pic.Image = My.Resources.ULight
+        End If
     End Sub
 
     ''' <summary>An input's switch: closed while its bit of RealTimeData(word) is set.</summary>
     Public Sub DigitalDisplayN(ByVal pic As PictureBox, ByVal word As Integer, ByVal bit As JianKong36)
-        pic.Image = If(BitDataN(word, bit), My.Resources.开关_合, My.Resources.开关_断)
+        If BitDataN(word, bit) Then
+            pic.Image = My.Resources.开关_合
+        Else
+            pic.Image = My.Resources.开关_断
+        End If
     End Sub
 
 End Module

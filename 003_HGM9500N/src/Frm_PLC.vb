@@ -1118,7 +1118,13 @@ Public Class Frm_PLC
     ''' </summary>
     Private Sub SetGridBackground(ByVal sender As Object)
         For Each c As Control In FLPMain.Controls
-            If TypeOf c Is Panel Then c.BackColor = If(c Is sender, Color.LightSteelBlue, FLPMain.BackColor)
+            If TypeOf c Is Panel Then
+                If c Is sender Then
+                    c.BackColor = Color.LightSteelBlue
+                Else
+                    c.BackColor = FLPMain.BackColor
+                End If
+            End If
         Next
     End Sub
 

@@ -33,8 +33,13 @@ Public Class Frm_PLC_Condition
         Cbo_Compare.Items.Clear()
         Cbo_Compare.Items.AddRange(Str_Compare)
         Cbo_Compare.SelectedIndex = EditNode.NodeCompare
-        Nud_Value.Minimum = If(t = Enum_NodeConditionType.Time, 0, Integer.MinValue)
-        Nud_Value.Maximum = If(t = Enum_NodeConditionType.Time, 59, Integer.MaxValue)
+        If t = Enum_NodeConditionType.Time Then
+            Nud_Value.Minimum = 0
+            Nud_Value.Maximum = 59
+        Else
+            Nud_Value.Minimum = Integer.MinValue
+            Nud_Value.Maximum = Integer.MaxValue
+        End If
         Nud_Value.Value = Math.Max(Nud_Value.Minimum, Math.Min(Nud_Value.Maximum, EditNode.NodeValue))
         Lbl_Compare.Visible = PLC_Condition_Node.Compares(t)
         Cbo_Compare.Visible = Lbl_Compare.Visible

@@ -9,7 +9,9 @@ Public Class Frm_PLC_Function
 
     Private Sub Frm_PLC_Function_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         For i As Integer = 0 To 19
-            cbos(i) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 160}
+            cbos(i) = New ComboBox
+            cbos(i).DropDownStyle = ComboBoxStyle.DropDownList
+            cbos(i).Width = 160
             AddComboItem(cbos(i), Str_Function_C, Str_Function_TW, Str_Function_E)
             ' A number past the list (from a file) shows as the last action.
             cbos(i).SelectedIndex = Math.Min(CInt(PLC_Function_Data(i)), cbos(i).Items.Count - 1)

@@ -26,9 +26,19 @@ Public Class Frm_PLC_Test
         For g As Integer = 0 To 5
             For i As Integer = 0 To uses(g).Length - 1
                 If panels(g).Controls.Count <= i Then
-                    panels(g).Controls.Add(New Label With {.Text = CStr(i + 1), .Size = New Size(24, 20), .Margin = New Padding(2), .TextAlign = ContentAlignment.MiddleCenter, .BorderStyle = BorderStyle.FixedSingle})
+                    Dim lbl As New Label
+                    lbl.Text = CStr(i + 1)
+                    lbl.Size = New Size(24, 20)
+                    lbl.Margin = New Padding(2)
+                    lbl.TextAlign = ContentAlignment.MiddleCenter
+                    lbl.BorderStyle = BorderStyle.FixedSingle
+                    panels(g).Controls.Add(lbl)
                 End If
-                panels(g).Controls(i).BackColor = If(uses(g)(i), Color.LimeGreen, SystemColors.Control)
+                If uses(g)(i) Then
+                    panels(g).Controls(i).BackColor = Color.LimeGreen
+                Else
+                    panels(g).Controls(i).BackColor = SystemColors.Control
+                End If
             Next
         Next
     End Sub

@@ -142,9 +142,17 @@ Public Class PLC_Condition_Node
         If t = Enum_NodeConditionType.Parameter Then
             s = "P" & NodeIndex
         ElseIf t = Enum_NodeConditionType.Instrument Or t = Enum_NodeConditionType.Variable Or t = Enum_NodeConditionType.CommRT Or t = Enum_NodeConditionType.DayOfWeek Then
-            s = If(NodeIndex < items.Length, items(NodeIndex), CStr(NodeIndex))
+            If NodeIndex < items.Length Then
+                s = items(NodeIndex)
+            Else
+                s = CStr(NodeIndex)
+            End If
         ElseIf items.Length > 0 And t <> Enum_NodeConditionType.Time Then
-            s &= " " & If(NodeIndex < items.Length, items(NodeIndex), CStr(NodeIndex))
+            If NodeIndex < items.Length Then
+                s &= " " & items(NodeIndex)
+            Else
+                s &= " " & CStr(NodeIndex)
+            End If
         End If
         If t = Enum_NodeConditionType.Time Then
             s &= " " & Str_Compare(NodeCompare) & " " & Format(NodeIndex, "00") & ":" & Format(NodeValue, "00")
@@ -152,7 +160,11 @@ Public Class PLC_Condition_Node
             s &= " " & Str_Compare(NodeCompare) & " " & NodeValue
         End If
         LblTop.Text = s
-        LblPolarity.Text = If(NodePolarity = Enum_NodePolarity.NormallyOpen, "┤├", "┤/├")
+        If NodePolarity = Enum_NodePolarity.NormallyOpen Then
+            LblPolarity.Text = "┤├"
+        Else
+            LblPolarity.Text = "┤/├"
+        End If
     End Sub
 #End Region
 
@@ -227,7 +239,11 @@ Public Class PLC_Condition_Node
                 e.Effect = DragDropEffects.None
                 Exit Sub
             End If
-            e.Effect = If((e.AllowedEffect And DragDropEffects.Copy) = DragDropEffects.Copy, DragDropEffects.Copy, DragDropEffects.Move)
+            If (e.AllowedEffect And DragDropEffects.Copy) = DragDropEffects.Copy Then
+                e.Effect = DragDropEffects.Copy
+            Else
+                e.Effect = DragDropEffects.Move
+            End If
             If CoverNode IsNot Me Then MoveCoverDragNode()
             CoverNode = Me
             EnterOtherMove = True
@@ -279,7 +295,11 @@ Public Class PLC_Condition_Node
                 End If
             End If
             Dim inner As New PLC_Condition_Node
-            inner.NodeJoin = If(parallel, 2, 1)
+            If parallel Then
+                inner.NodeJoin = 2
+            Else
+                inner.NodeJoin = 1
+            End If
             inner.ParentNode = ParentNode
             If ParentNode IsNot Nothing Then
                 If ParentNode.LeftNode Is Me Then ParentNode.LeftNode = inner Else ParentNode.RightNode = inner
@@ -339,7 +359,12 @@ Public Class PLC_Condition_Node
             Exit Sub
         End If
         Dim P As PLC_Condition_Node = ParentNode
-        Dim S As PLC_Condition_Node = If(P.LeftNode Is Me, P.RightNode, P.LeftNode)
+        Dim S As PLC_Condition_Node
+        If P.LeftNode Is Me Then
+            S = P.RightNode
+        Else
+            S = P.LeftNode
+        End If
         Dim G As PLC_Condition_Node = P.ParentNode
         S.ParentNode = G
         If G IsNot Nothing Then
@@ -455,7 +480,11 @@ Public Class PLC_Condition_Node
         data(row, 2) = 1
         data(row, 3) = n.NodeJoin
         If n.NodeJoin <> 0 Then
-            tempStr &= If(n.NodeJoin = 1, "ANB", "ORB") & vbCrLf
+            If n.NodeJoin = 1 Then
+                tempStr &= "ANB" & vbCrLf
+            Else
+                tempStr &= "ORB" & vbCrLf
+            End If
             Exit Sub
         End If
         data(row, 4) = n.NodeConditionType
@@ -466,7 +495,11 @@ Public Class PLC_Condition_Node
         For i As Integer = 0 To 3
             data(row, 9 + i) = (n.NodeValue >> (8 * i)) And &HFF
         Next
-        tempStr &= If(n.NodePolarity = Enum_NodePolarity.NormallyOpen, "LD ", "LDN ") & n.LblTop.Text & vbCrLf
+        If n.NodePolarity = Enum_NodePolarity.NormallyOpen Then
+            tempStr &= "LD " & n.LblTop.Text & vbCrLf
+        Else
+            tempStr &= "LDN " & n.LblTop.Text & vbCrLf
+        End If
         Select Case n.NodeConditionType
             Case Enum_NodeConditionType.Flag
                 PLC_Debug_Use_Flag(n.NodeIndex) = True

@@ -283,7 +283,11 @@ Public Module PLC_Define
             b = TextEncoding.GetBytes(text)
         End While
         For i As Integer = 0 To count - 1
-            data(start + i) = If(i < b.Length, b(i), CByte(32))
+            If i < b.Length Then
+                data(start + i) = b(i)
+            Else
+                data(start + i) = 32
+            End If
         Next
     End Sub
 
@@ -294,7 +298,11 @@ Public Module PLC_Define
     Public Sub AddRows(ByVal panel As TableLayoutPanel, ByVal name As String, ByVal controls As Control())
         panel.Controls.Clear()
         For i As Integer = 0 To controls.Length - 1
-            panel.Controls.Add(New Label With {.Text = name & (i + 1), .AutoSize = True, .Anchor = AnchorStyles.Left}, (i \ 10) * 2, i Mod 10)
+            Dim lbl As New Label
+            lbl.Text = name & (i + 1)
+            lbl.AutoSize = True
+            lbl.Anchor = AnchorStyles.Left
+            panel.Controls.Add(lbl, (i \ 10) * 2, i Mod 10)
             panel.Controls.Add(controls(i), (i \ 10) * 2 + 1, i Mod 10)
         Next
     End Sub
@@ -305,7 +313,9 @@ Public Module PLC_Define
     Public Function WordEditors(ByVal data As UShort()) As NumericUpDown()
         Dim nums(data.Length - 1) As NumericUpDown
         For i As Integer = 0 To data.Length - 1
-            nums(i) = New NumericUpDown With {.Maximum = 65535, .Value = data(i)}
+            nums(i) = New NumericUpDown
+            nums(i).Maximum = 65535
+            nums(i).Value = data(i)
         Next
         Return nums
     End Function

@@ -58,8 +58,13 @@ Public Class PLC_OUT_Node
     End Sub
 
     Public Sub SetNodeColor(ByVal color As Enum_NodeColor)
-        BackColor = If(color = Enum_NodeColor.Red, System.Drawing.Color.MistyRose, System.Drawing.Color.White)
-        LblTop.ForeColor = If(color = Enum_NodeColor.Red, System.Drawing.Color.Red, System.Drawing.Color.Black)
+        If color = Enum_NodeColor.Red Then
+            BackColor = System.Drawing.Color.MistyRose
+            LblTop.ForeColor = System.Drawing.Color.Red
+        Else
+            BackColor = System.Drawing.Color.White
+            LblTop.ForeColor = System.Drawing.Color.Black
+        End If
     End Sub
 
     Private Sub OUT_Click(sender As Object, e As EventArgs) Handles Me.Click, LblTop.Click, PicOUT.Click

@@ -33,7 +33,11 @@ Public Class UC_PLC_CustomDis
         For i As Integer = 1 To count
             ComboBox3.Items.Add(CStr(i))
         Next
-        ComboBox3.SelectedIndex = If(sel >= 0 And sel < count, sel, 0)
+        If sel >= 0 And sel < count Then
+            ComboBox3.SelectedIndex = sel
+        Else
+            ComboBox3.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
