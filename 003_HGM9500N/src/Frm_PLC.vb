@@ -1175,7 +1175,6 @@ Public Class Frm_PLC
     ''' </summary>
     Public Sub DrawLadder(ByVal data(,) As Byte, ByVal rows As Integer)
         If rows < 0 Then rows = PLC_Count
-        rows = Math.Min(rows, data.GetLength(0))
         Dim old As New List(Of Control)
         For Each c As Control In FLPMain.Controls
             old.Add(c)
@@ -1197,8 +1196,8 @@ Public Class Frm_PLC
                 ' A label: byte 3 rows of six characters, high byte first.
                 Dim lbl As New PLC_Label
                 Dim s As String = ""
-                Dim k As Integer = Math.Max(1, CInt(data(i, 3)))
-                For r As Integer = i To Math.Min(i + k, rows) - 1
+                Dim k As Integer = data(i, 3)
+                For r As Integer = i To i + k - 1
                     For cc As Integer = 0 To 5
                         s &= ChrW((CInt(data(r, 4 + cc * 2)) << 8) Or data(r, 5 + cc * 2))
                     Next
@@ -1276,7 +1275,7 @@ Public Class Frm_PLC
                 End Select
                 o.SetCaption()
                 outs.Add(o)
-            ElseIf data(i, 3) = 9 And stack.Count > 0 Then
+            ElseIf data(i, 3) = 9 Then
                 Dim PNL As Panel = NewRung()
                 Dim frminfo As PLC_Information = PNL.Tag
                 FLPMain.Controls.Add(PNL)

@@ -22,7 +22,7 @@ Public Class Frm_PLC_Condition
         Cbo_Index.Items.AddRange(items)
         If items.Length > 0 Then
             Cbo_Index.DropDownStyle = ComboBoxStyle.DropDownList
-            Cbo_Index.SelectedIndex = Math.Min(CInt(EditNode.NodeIndex), items.Length - 1)
+            Cbo_Index.SelectedIndex = EditNode.NodeIndex
         Else
             Cbo_Index.DropDownStyle = ComboBoxStyle.DropDown
             Cbo_Index.Text = EditNode.NodeIndex
@@ -40,7 +40,7 @@ Public Class Frm_PLC_Condition
             Nud_Value.Minimum = Integer.MinValue
             Nud_Value.Maximum = Integer.MaxValue
         End If
-        Nud_Value.Value = Math.Max(Nud_Value.Minimum, Math.Min(Nud_Value.Maximum, EditNode.NodeValue))
+        Nud_Value.Value = EditNode.NodeValue
         Lbl_Compare.Visible = PLC_Condition_Node.Compares(t)
         Cbo_Compare.Visible = Lbl_Compare.Visible
         Nud_Value.Visible = Lbl_Compare.Visible
@@ -49,19 +49,14 @@ Public Class Frm_PLC_Condition
     Private Sub Btn_OK_Click(sender As Object, e As EventArgs) Handles Btn_OK.Click
         EditNode.NodePolarity = Cbo_Polarity.SelectedIndex
         If Cbo_Index.DropDownStyle = ComboBoxStyle.DropDownList Then
-            EditNode.NodeIndex = Math.Max(0, Cbo_Index.SelectedIndex)
+            EditNode.NodeIndex = Cbo_Index.SelectedIndex
         Else
-            EditNode.NodeIndex = Math.Min(65535, Val(Cbo_Index.Text))
+            EditNode.NodeIndex = Val(Cbo_Index.Text)
         End If
         EditNode.NodeCompare = Cbo_Compare.SelectedIndex
         EditNode.NodeValue = Nud_Value.Value
         EditNode.SetCaption()
         Me.DialogResult = DialogResult.OK
-    End Sub
-
-    Private Sub Cbo_Index_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Cbo_Index.KeyPress
-        ' A typed parameter address takes digits only.
-        If Not Char.IsDigit(e.KeyChar) And e.KeyChar <> vbBack Then e.Handled = True
     End Sub
 
     Private Sub Linguister()

@@ -13,8 +13,7 @@ Public Class Frm_PLC_Function
             cbos(i).DropDownStyle = ComboBoxStyle.DropDownList
             cbos(i).Width = 160
             AddComboItem(cbos(i), Str_Function_C, Str_Function_TW, Str_Function_E)
-            ' A number past the list (from a file) shows as the last action.
-            cbos(i).SelectedIndex = Math.Min(CInt(PLC_Function_Data(i)), cbos(i).Items.Count - 1)
+            cbos(i).SelectedIndex = PLC_Function_Data(i)
         Next
         Linguister()
     End Sub

@@ -13,7 +13,8 @@ Public Class PLC_Information
     Public PLC_OUT_NodeList As New List(Of PLC_OUT_Node)
 
     Public Sub InsertToInfoList(ByVal index As Integer)
-        InfoList.Insert(Math.Min(Math.Max(index, 0), InfoList.Count), Me)
+        ' The index counts FLPMain's labels and variables too, so it can pass the last rung.
+        InfoList.Insert(Math.Min(index, InfoList.Count), Me)
     End Sub
 
     ''' <summary>
