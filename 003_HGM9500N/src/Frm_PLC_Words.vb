@@ -2,7 +2,8 @@ Imports NorleNix.Common
 
 ''' <summary>
 ''' Editor of the 20 words of one PLC data array, Data of the dialog that inherits it, with its
-''' title and row caption in 简体, 繁體 and English. OK writes them; Cancel discards.
+''' title and row caption in 简体, 繁體 and English (one that edits them in other boxes overrides
+''' Editors and Save). OK writes them; Cancel discards.
 ''' </summary>
 Public Class Frm_PLC_Words
     Friend nums As NumericUpDown()
@@ -16,13 +17,23 @@ Public Class Frm_PLC_Words
         End Get
     End Property
 
-    Private Sub Frm_PLC_Words_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    ''' <summary>The editors of the rows, filled from the data: here a number for each word of Data.</summary>
+    Protected Overridable Function Editors() As Control()
         nums = WordEditors(Data)
-        Linguister()
+        Return nums
+    End Function
+
+    ''' <summary>Writes the editors back into the data.</summary>
+    Protected Overridable Sub Save()
+        SaveWords(nums, Data)
+    End Sub
+
+    Private Sub Frm_PLC_Words_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Linguister(Editors())
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
-        SaveWords(nums, Data)
+        Save()
         Close()
     End Sub
 
@@ -30,7 +41,7 @@ Public Class Frm_PLC_Words
         Close()
     End Sub
 
-    Private Sub Linguister()
+    Private Sub Linguister(ByVal rows As Control())
         Dim i As Integer
         If Language = _Language.chinesesimple Then
             i = 0
@@ -46,6 +57,6 @@ Public Class Frm_PLC_Words
             Button2.Text = "Cancel"
         End If
         Me.Text = Titles(i)
-        AddRows(TableLayoutPanel1, RowNames(i), nums)
+        AddRows(TableLayoutPanel1, RowNames(i), rows)
     End Sub
 End Class
