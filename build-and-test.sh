@@ -5,9 +5,10 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build HGM.slnx -c Debug -nologo -v q || exit 1
 # Xvfb picks a free display itself and writes its number once it accepts connections, so runs side by side
-# never share (and then lose) one server.
+# never share (and then lose) one server; -noreset keeps it from resetting as one test run's last client goes,
+# which the next run's first connection could meet and fail on.
 dfile=$(mktemp)
-Xvfb -displayfd 3 -nolisten tcp 3>"$dfile" >/dev/null 2>&1 &
+Xvfb -displayfd 3 -nolisten tcp -noreset 3>"$dfile" >/dev/null 2>&1 &
 xpid=$!
 for i in $(seq 100); do [ -s "$dfile" ] && break; sleep 0.2; done
 export DISPLAY=:$(head -n1 "$dfile")
