@@ -13,15 +13,7 @@ Module Common
     ''' and hands the link its settings.
     ''' </summary>
     Public Sub ReadInitValue()
-        If IO.File.Exists(SettingsFile) Then
-            For Each line As String In IO.File.ReadAllLines(SettingsFile)
-                Dim p As Integer = line.IndexOf("="c)
-                If p > 0 Then
-                    Dim i As Integer = Array.IndexOf(InitNames, line.Substring(0, p).Trim)
-                    If i >= 0 Then InitValue(i) = line.Substring(p + 1).Trim
-                End If
-            Next
-        End If
+        ReadSettingsFile(SettingsFile, InitNames, InitValue)
         NorleNix.Common.Language = CType(Val(InitValue(1)), NorleNix.Common._Language)
         InitValue(1) = CStr(CInt(NorleNix.Common.Language))
         Link_IP = InitValue(2)

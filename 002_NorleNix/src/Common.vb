@@ -23,4 +23,19 @@ Public Module Common
     ''' </summary>
     Public selectPic As Bitmap
 
+    ''' <summary>
+    ''' Reads a settings file of "name=value" lines: the value of each name in names goes into values
+    ''' at its index; the others keep theirs.
+    ''' </summary>
+    Public Sub ReadSettingsFile(ByVal file As String, ByVal names As String(), ByVal values As String())
+        If Not IO.File.Exists(file) Then Exit Sub
+        For Each line As String In IO.File.ReadAllLines(file)
+            Dim p As Integer = line.IndexOf("="c)
+            If p > 0 Then
+                Dim i As Integer = Array.IndexOf(names, line.Substring(0, p).Trim)
+                If i >= 0 Then values(i) = line.Substring(p + 1).Trim
+            End If
+        Next
+    End Sub
+
 End Module

@@ -17,18 +17,13 @@ Public Class Frm_Main_9500N
 
     ''' <summary>The language into NorleNix.Common.Language, the rest into the link.</summary>
     Public Sub ReadSettings()
-        ' The defaults, then the file's lines over them.
-        Dim lines As New List(Of String)(New String() {"Language=0", "IP=127.0.0.1", "Port=5020", "Cloud_Flag=0", "CloudServer_URL=", "YunMaoID="})
-        If IO.File.Exists(SettingsFile) Then lines.AddRange(IO.File.ReadAllLines(SettingsFile))
-        Dim s As New Dictionary(Of String, String)
-        For Each line As String In lines
-            Dim p As Integer = line.IndexOf("="c)
-            If p > 0 Then s(line.Substring(0, p).Trim) = line.Substring(p + 1).Trim
-        Next
-        Language = CType(Val(s("Language")), _Language)
-        Link_IP = s("IP")
-        Link_Port = CUShort(Val(s("Port")))
-        Link_SetCloud(s("Cloud_Flag") = "1", s("CloudServer_URL"), s("YunMaoID"))
+        ' The defaults, then the file's values over them.
+        Dim s As String() = {"0", "127.0.0.1", "5020", "0", "", ""}
+        ReadSettingsFile(SettingsFile, New String() {"Language", "IP", "Port", "Cloud_Flag", "CloudServer_URL", "YunMaoID"}, s)
+        Language = CType(Val(s(0)), _Language)
+        Link_IP = s(1)
+        Link_Port = CUShort(Val(s(2)))
+        Link_SetCloud(s(3) = "1", s(4), s(5))
     End Sub
 
     Private Sub Btn_Connect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Connect.Click
