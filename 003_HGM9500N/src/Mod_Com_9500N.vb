@@ -40,11 +40,10 @@ Module Mod_Com_9500N
         ElseIf ComCmd.WritePLC Then
             ' The row count, then each 16-byte row as 8 registers, high byte first; then the
             ' timer, counter, function, communication, cycle timer and custom display data.
-            Dim v(PLC_Count * 8) As UShort
+            Dim v(PLC_Count * 8) As UShort, b(PLC_Count * 16 - 1) As Byte
             v(0) = CUShort(PLC_Count)
-            For i As Integer = 0 To PLC_Count * 16 - 1 Step 2
-                v(1 + i \ 2) = CUShort(PLC_Logic_Data(i \ 16, i Mod 16)) << 8 Or PLC_Logic_Data(i \ 16, i Mod 16 + 1)
-            Next
+            Buffer.BlockCopy(PLC_Logic_Data, 0, b, 0, b.Length)
+            ToRegisters(b).CopyTo(v, 1)
             ok = Link_WriteBlock(Addr_PLC, v) AndAlso Link_WriteBlock(Addr_PLC_Timer, PLC_Timer_Data) AndAlso
                 Link_WriteBlock(Addr_PLC_Counter, PLC_Counter_Data) AndAlso Link_WriteBlock(Addr_PLC_Function, PLC_Function_Data) AndAlso
                 Link_WriteBlock(Addr_PLC_CommRT, PLC_CommRT_Data) AndAlso Link_WriteBlock(Addr_PLC_CycleTimer, ToRegisters(PLC_CycleTimer_Data)) AndAlso
@@ -63,10 +62,9 @@ Module Mod_Com_9500N
             If ok Then
                 PLC_Logic_Data = New Byte(689, 15) {}
                 PLC_Count = n(0)
-                For i As Integer = 0 To PLC_Count * 16 - 1 Step 2
-                    PLC_Logic_Data(i \ 16, i Mod 16) = CByte(rows(i \ 2) >> 8)
-                    PLC_Logic_Data(i \ 16, i Mod 16 + 1) = CByte(rows(i \ 2) And &HFF)
-                Next
+                Dim b(rows.Length * 2 - 1) As Byte
+                FromRegisters(rows, b)
+                Buffer.BlockCopy(b, 0, PLC_Logic_Data, 0, b.Length)
                 PLC_Timer_Data = t
                 PLC_Counter_Data = c
                 PLC_Function_Data = f
