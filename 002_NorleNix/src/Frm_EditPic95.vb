@@ -70,14 +70,16 @@ Public Class Frm_EditPic95
         Dim g As Graphics
         Dim i, j As Integer
 
-        g = Graphics.FromImage(BMP)
         i = X \ CellSize
         j = y \ CellSize
         If i > 239 Or j > 127 Then Exit Sub
+        g = Graphics.FromImage(BMP)
         Dim sb As New SolidBrush(SBColor)
         ' The fill starts one pixel inside the cell and is 3 × 3, so the dotted grid line at 4·i
         ' stays visible. For example, e.X = 10 gives i = 2 and fills pixels 9 to 11.
         g.FillRectangle(sb, CellSize * i + 1, CellSize * j + 1, CellSize - 1, CellSize - 1)
+        sb.Dispose()
+        g.Dispose()
 
         ' History is marked only when the cell actually changes colour, so clicks or drags that
         ' change nothing add no record on mouse up.
@@ -128,9 +130,11 @@ Public Class Frm_EditPic95
 
                 Dim sb As New SolidBrush(SBColor)
                 g.FillRectangle(sb, CellSize * i + 1, CellSize * j + 1, CellSize - 1, CellSize - 1)
+                sb.Dispose()
             Next
 
         Next
+        g.Dispose()
         PictureBox1.Image = BMP
     End Sub
 
@@ -148,6 +152,8 @@ Public Class Frm_EditPic95
         For i = CellSize To PicWidth Step CellSize
             g.DrawLine(p, i, 1, i, PicHeight)
         Next
+        p.Dispose()
+        g.Dispose()
         PictureBox1.Image = BMP
     End Sub
 
@@ -350,6 +356,10 @@ Public Class Frm_EditPic95
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        ' Like a shift, an inversion ends any undo browsing and is recorded, so undo and redo reach it.
+        CurrIndex = -1
+        Button8.Enabled = True
+        Button9.Enabled = False
         For i As Integer = 0 To PointArr.GetLength(0) - 1
             For j As Integer = 0 To PointArr.GetLength(1) - 1
                 If PointArr(i, j) = True Then
@@ -360,6 +370,7 @@ Public Class Frm_EditPic95
             Next
         Next
         DrawPic()
+        AddRecord()
     End Sub
 
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -378,9 +389,13 @@ Public Class Frm_EditPic95
         Next
 
         If sf.ShowDialog() = DialogResult.OK Then
-            ' ".bmp" is always added to the chosen name.
-            m.Save(sf.FileName & ".bmp", ImageFormat.Bmp)
+            ' ".bmp" is added to a chosen name that does not already end in it.
+            Dim fileName As String = sf.FileName
+            If Not fileName.ToLower.EndsWith(".bmp") Then fileName &= ".bmp"
+            m.Save(fileName, ImageFormat.Bmp)
         End If
+        m.Dispose()
+        sf.Dispose()
 
     End Sub
 

@@ -94,10 +94,9 @@ Module Mod_HTTP
     Public Function GetHTTPDataArrived(ByVal url As String, ByVal data As String) As String
         Dim request As HttpWebRequest = WebRequest.Create(url & "?" & data)
         request.Method = "GET"
-        Dim respone As WebResponse = request.GetResponse()
-        Dim stream As Stream = respone.GetResponseStream()
-        Dim reader As StreamReader = New StreamReader(stream)
-        Return reader.ReadToEnd
+        Using respone As WebResponse = request.GetResponse(), reader As New StreamReader(respone.GetResponseStream())
+            Return reader.ReadToEnd
+        End Using
     End Function
     ''' <summary>
     ''' Matches the WaitOrTimerCallback signature. state must be the HttpWebRequest to abort, and
@@ -150,10 +149,9 @@ Module Mod_HTTP
                 Dim postStream As Stream = request.GetRequestStream()
                 postStream.Write(postBytes, 0, postBytes.Length)
                 postStream.Close()
-                Dim response As WebResponse = request.GetResponse()
-                Dim responseStream As Stream = response.GetResponseStream()
-                Dim reader As StreamReader = New StreamReader(responseStream)
-                Return reader.ReadToEnd
+                Using response As WebResponse = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
+                    Return reader.ReadToEnd
+                End Using
             Catch ex As WebException
                 Return ex.Message
             Catch ex As Exception
@@ -211,12 +209,14 @@ Module Mod_HTTP
             If dicKeyValue IsNot Nothing Then
                 Dim sbHeader As StringBuilder = New StringBuilder
                 For Each key As String In dicKeyValue.Keys
+                    ' Each delimiter after the first starts with the CRLF that ends the previous
+                    ' value, as the file parts' and the closing delimiter do.
+                    If sbHeader.Length > 0 Then sbHeader.Append(vbCrLf)
                     sbHeader.Append("--" + boundary)
                     sbHeader.Append(vbCrLf)
                     sbHeader.Append("Content-Disposition: form-data; name= """ + key + """")
                     sbHeader.Append(vbCrLf + vbCrLf)
                     sbHeader.Append(dicKeyValue(key))
-                    sbHeader.Append(vbCrLf)
                 Next
                 Dim headerbytes As Byte() = System.Text.Encoding.UTF8.GetBytes(sbHeader.ToString())
                 ms.Write(headerbytes, 0, headerbytes.Length)
@@ -261,11 +261,9 @@ Module Mod_HTTP
             Dim dataStream As Stream = WebRequestt.GetRequestStream()
             dataStream.Write(fileContents, 0, fileContents.Length)
             dataStream.Close()
-            Dim webResponse As WebResponse = WebRequestt.GetResponse()
-            Dim stream As Stream = webResponse.GetResponseStream()
-
-            Dim reader As StreamReader = New StreamReader(stream)
-            Return reader.ReadToEnd
+            Using webResponse As WebResponse = WebRequestt.GetResponse(), reader As New StreamReader(webResponse.GetResponseStream())
+                Return reader.ReadToEnd
+            End Using
         Catch ex As Exception
             ' Any failure, including a null fileStream, comes back as this fixed text rather than
             ' an exception.

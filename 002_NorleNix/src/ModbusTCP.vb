@@ -51,7 +51,10 @@ Public Class ModbusTCP
                 CallReturnInfo(255, 255, InfoNum.Err_IP)
                 Return False
             End If
+            ' An earlier socket, from a failed attempt or before a reconnect, is closed, not left open.
+            If tcpAsyCl IsNot Nothing Then tcpAsyCl.Close()
             tcpAsyCl = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
+            Receiving = False
             ' These timeouts apply to synchronous Send and Receive only, not to BeginConnect or
             ' BeginReceive.
             tcpAsyCl.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.SendTimeout, _timeout)
@@ -73,7 +76,7 @@ Public Class ModbusTCP
             CallReturnInfo(255, 255, InfoNum.Ok_Connect)
             client.EndConnect(ar)
         Else
-            CallReturnInfo(InfoNum.Err_IP, 255, InfoNum.Err_ConErr)
+            CallReturnInfo(255, 255, InfoNum.Err_ConErr)
             Try
                 If client IsNot Nothing Then
                     client.EndConnect(ar)
@@ -166,7 +169,17 @@ Public Class ModbusTCP
             Try
 
                 ReDim tcpSyncClBuffer(ReadByteLen - 1)
-                tcpAsyCl.Receive(tcpSyncClBuffer, tcpSyncClBuffer.Length, SocketFlags.None)
+                ' The reply may come in more than one segment: received until its MBAP length is in.
+                Dim got As Integer = 0, n As Integer
+                Do
+                    n = tcpAsyCl.Receive(tcpSyncClBuffer, got, tcpSyncClBuffer.Length - got, SocketFlags.None)
+                    got += n
+                Loop While n > 0 AndAlso got < ReplyLength(tcpSyncClBuffer, got)
+                ' The connection closed first, or an exception reply (function + &H80): no data.
+                If got < ReplyLength(tcpSyncClBuffer, got) OrElse (tcpSyncClBuffer(7) And &H80) <> 0 Then
+                    CallReturnInfo(write_data(7), write_data(7), InfoNum.Err_ReadFail)
+                    Return False
+                End If
                 ReDim inData(DataByteLen - 1)
                 Array.Copy(tcpSyncClBuffer, StartByte, inData, 0, inData.Length)
                 Return True
@@ -183,10 +196,37 @@ Public Class ModbusTCP
     Public ReadData As Byte()
     Public ReadSuccess As Boolean = False
     Public RecTimes As Byte = 0
+    ''' <summary>
+    ''' One request of WriteAsyncData and its reply: its own transaction id, buffer and offsets, so a
+    ''' later request does not change them under the receive callback. Count is the bytes received.
+    ''' </summary>
+    Private Class ReplyState
+        Public Client As Socket
+        Public Id As UShort
+        Public Buffer() As Byte
+        Public StartByte As UShort
+        Public DataByteLen As UShort
+        Public Count As Integer
+    End Class
+    ''' <summary>The request now waiting for its reply.</summary>
+    Private Reply As ReplyState
+    ''' <summary>Set while a BeginReceive is outstanding; only one is, so bytes arrive in order.</summary>
+    Private Receiving As Boolean
+    Private LastId As UShort
+    ''' <summary>
+    ''' The length of the reply at the start of buf, of which count bytes are in: 6 plus the MBAP
+    ''' header's length, at most buf's length; buf's length until the header is in.
+    ''' </summary>
+    Private Shared Function ReplyLength(ByVal buf() As Byte, ByVal count As Integer) As Integer
+        If count < 6 Then Return buf.Length
+        Return Math.Min(buf.Length, 6 + (CInt(buf(4)) << 8 Or buf(5)))
+    End Function
     Public Sub WriteAsyncData(ByVal startAddress As UInt64, ByVal length As UInt16, ByVal FunNum As Byte, Optional ByVal dataBuf() As Byte = Nothing)
         ReadSuccess = False
         If (Not (tcpAsyCl Is Nothing) AndAlso tcpAsyCl.Connected) Then
-            write_data = CreateReadHeader(FunNum, startAddress, length, FunNum, dataBuf)
+            ' Each request has its own transaction id, so a late reply to an earlier one is told apart.
+            LastId = CUShort((LastId + 1) And &HFFFF)
+            write_data = CreateReadHeader(LastId, startAddress, length, FunNum, dataBuf)
             Try
                 ' Drops stale bytes, such as a late earlier reply, so they are not taken as the
                 ' answer to this request.
@@ -195,7 +235,7 @@ Public Class ModbusTCP
                     Dim recdata(rec - 1) As Byte
                     tcpAsyCl.Receive(recdata)
                 End While
-                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, Nothing)
+                tcpAsyCl.BeginSend(write_data, 0, write_data.Length, SocketFlags.None, AddressOf OnSend, tcpAsyCl)
                 ' Function 5 and 6 replies echo the request: 12 bytes, with the value at offsets
                 ' 10–11.
                 Select Case write_data(7)
@@ -221,14 +261,31 @@ Public Class ModbusTCP
                         DataByteLen = write_data(11) * 2
                 End Select
 
-                ReDim tcpSyncClBuffer(ReadByteLen - 1)
+                Dim st As New ReplyState
+                st.Client = tcpAsyCl
+                st.Id = LastId
+                ' At least 260 bytes, the largest Modbus TCP reply, so a late reply to an earlier
+                ' request fits too.
+                ReDim st.Buffer(Math.Max(260, ReadByteLen) - 1)
                 ' Zeroed so any bytes not received read as 0.
-                For i As Int32 = 0 To ReadByteLen - 1
-                    tcpSyncClBuffer(i) = 0
+                For i As Int32 = 0 To st.Buffer.Length - 1
+                    st.Buffer(i) = 0
                 Next
+                st.StartByte = StartByte
+                st.DataByteLen = DataByteLen
                 RecTimes = 0
-                tcpAsyCl.BeginReceive(tcpSyncClBuffer, 0, tcpSyncClBuffer.Length, SocketFlags.None, AddressOf OnReceive, tcpAsyCl)
+                SyncLock Me
+                    Reply = st
+                    ReadSuccess = False
+                    ' A receive still outstanding for an earlier request takes this reply and hands
+                    ' it on (OnReceive).
+                    If Not Receiving Then
+                        tcpAsyCl.BeginReceive(st.Buffer, 0, st.Buffer.Length, SocketFlags.None, AddressOf OnReceive, st)
+                        Receiving = True
+                    End If
+                End SyncLock
             Catch ex As Exception
+                CallReturnInfo(FunNum, FunNum, InfoNum.Err_SendFail)
 
                 ' Reconnects only if the failure left the socket disconnected.
                 If Not tcpAsyCl.Connected Then
@@ -238,34 +295,70 @@ Public Class ModbusTCP
         End If
     End Sub
     Private Sub OnSend(ByVal result As IAsyncResult)
-        If Not result.IsCompleted Then
+        Try
+            CType(result.AsyncState, Socket).EndSend(result)
+        Catch ex As Exception
             CallReturnInfo(255, 255, InfoNum.Err_SendFail)
-        End If
+        End Try
     End Sub
     ''' <summary>
-    ''' ReadData is cut from the offsets set by the last WriteAsyncData. ReadSuccess is set after
-    ''' it, and callers poll that flag.
+    ''' ReadData is cut from the reply with the offsets of the request it answers. ReadSuccess is set
+    ''' after it, and callers poll that flag.
     ''' </summary>
     Private Sub OnReceive(ByVal result As IAsyncResult)
+        Dim st As ReplyState = CType(result.AsyncState, ReplyState)
         If Not result.IsCompleted Then
             ReadSuccess = False
             CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
         Else
-            ' A receive that ends with no bytes is the controller closing the connection, not a
-            ' reply: the socket is closed so that Connected turns False.
+            ' A receive that ends with no bytes, or fails, is the controller closing or resetting
+            ' the connection, not a reply: the socket is closed so that Connected turns False.
             Dim n As Integer = 0
             Try
-                n = CType(result.AsyncState, Socket).EndReceive(result)
+                n = st.Client.EndReceive(result)
             Catch ex As Exception
             End Try
-            If n = 0 Then
-                CType(result.AsyncState, Socket).Close()
-                CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
-                Exit Sub
-            End If
-            ReDim ReadData(DataByteLen - 1)
-            Array.Copy(tcpSyncClBuffer, StartByte, ReadData, 0, ReadData.Length)
-            ReadSuccess = True
+            SyncLock Me
+                ' A socket since closed or replaced by Connect.
+                If st.Client IsNot tcpAsyCl Then Exit Sub
+                Receiving = False
+                If n = 0 Then
+                    st.Client.Close()
+                    CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
+                    Exit Sub
+                End If
+                ' The bytes go to the request now waiting, which may be newer than st.
+                Dim cur As ReplyState = Reply
+                If cur IsNot st Then
+                    n = Math.Min(n, cur.Buffer.Length - cur.Count)
+                    Array.Copy(st.Buffer, st.Count, cur.Buffer, cur.Count, n)
+                End If
+                cur.Count += n
+                Dim len As Integer = ReplyLength(cur.Buffer, cur.Count)
+                While cur.Count >= len AndAlso (CInt(cur.Buffer(0)) << 8 Or cur.Buffer(1)) <> cur.Id
+                    ' A late reply to an earlier request: dropped, and what follows it kept.
+                    cur.Count -= len
+                    Array.Copy(cur.Buffer, len, cur.Buffer, 0, cur.Buffer.Length - len)
+                    Array.Clear(cur.Buffer, cur.Buffer.Length - len, len)
+                    len = ReplyLength(cur.Buffer, cur.Count)
+                End While
+                If cur.Count < len Then
+                    ' The reply comes in more than one segment: the rest is received.
+                    Try
+                        cur.Client.BeginReceive(cur.Buffer, cur.Count, cur.Buffer.Length - cur.Count, SocketFlags.None, AddressOf OnReceive, cur)
+                        Receiving = True
+                    Catch ex As Exception
+                        CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
+                    End Try
+                ElseIf (cur.Buffer(7) And &H80) <> 0 Then
+                    ' An exception reply (function + &H80): the controller refused the request.
+                    CallReturnInfo(255, 255, InfoNum.Err_ReadFail)
+                Else
+                    ReDim ReadData(cur.DataByteLen - 1)
+                    Array.Copy(cur.Buffer, cur.StartByte, ReadData, 0, ReadData.Length)
+                    ReadSuccess = True
+                End If
+            End SyncLock
         End If
     End Sub
     Public Sub DisConnect()

@@ -342,6 +342,7 @@ Public Class SharedFun
         Catch ex As Exception
             Com.DropDownWidth = CInt(CurrentDropWidth)
         End Try
+        g.Dispose()
 
     End Sub
 

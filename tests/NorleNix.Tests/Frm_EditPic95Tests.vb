@@ -45,6 +45,21 @@ Public Class Frm_EditPic95Tests
     End Sub
 
     <Fact>
+    Public Sub Invert_IsUndone_AndRedone()
+        Dim f = Open(Nothing)
+        f.Button10.PerformClick()
+        f.Button8.PerformClick()
+        f.Button2.PerformClick()
+        Assert.False(IsBlack(0, 0))
+        f = Open(Nothing)
+        f.Button10.PerformClick()
+        f.Button8.PerformClick()
+        f.Button9.PerformClick()
+        f.Button2.PerformClick()
+        Assert.True(IsBlack(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub Cancel_LeavesSelectPic()
         Dim pic = OnePixel(3, 4)
         Dim f = Open(pic)

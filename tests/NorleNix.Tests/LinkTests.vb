@@ -66,4 +66,33 @@ Public Class LinkTests
         Assert.Equal("Locking by other devices...", Link_ErrorText)
     End Sub
 
+    <Fact>
+    Public Sub HttpUploadFile_SendsEachFieldsValueAsItIs()
+        Dim listener As New Net.HttpListener
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim at As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        free.Stop()
+        listener.Prefixes.Add(at)
+        listener.Start()
+        Dim body As String = Nothing, boundary As String = Nothing
+        Dim serve As New Threading.Thread(Sub()
+                                              Dim c As Net.HttpListenerContext = listener.GetContext()
+                                              boundary = c.Request.ContentType.Split("="c)(1)
+                                              body = New IO.StreamReader(c.Request.InputStream).ReadToEnd()
+                                              Dim ok As Byte() = Text.Encoding.UTF8.GetBytes("ok")
+                                              c.Response.OutputStream.Write(ok, 0, ok.Length)
+                                              c.Response.Close()
+                                          End Sub)
+        serve.Start()
+        Dim fields As New Dictionary(Of String, String)
+        fields.Add("a", "1")
+        fields.Add("b", "2")
+        Assert.Equal("ok", HttpUploadFile(at, fields, Nothing))
+        serve.Join()
+        listener.Stop()
+        Assert.Contains(vbCrLf & vbCrLf & "1" & vbCrLf & "--" & boundary & vbCrLf, body)
+        Assert.EndsWith(vbCrLf & vbCrLf & "2" & vbCrLf & "--" & boundary & "--" & vbCrLf, body)
+    End Sub
+
 End Class

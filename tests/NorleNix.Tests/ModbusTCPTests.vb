@@ -3,7 +3,7 @@ Public Class ModbusTCPTests
     Implements IDisposable
 
     Private ReadOnly ctl As New Controller("HGM9520")
-    Private ReadOnly port As Integer = ctl.Start()
+    Private port As Integer = ctl.Start()
     Private ReadOnly infos As New List(Of Byte)
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -91,6 +91,71 @@ Public Class ModbusTCPTests
         Assert.True(tcp.WriteSyncData(0, 4, 3))
         Assert.True(tcp.ReadSyncData(data))
         Assert.Equal(RegisterBytes(0, 4), data)
+        tcp.DisConnect()
+    End Sub
+
+    ''' <summary>
+    ''' A controller on a free port that answers function 3 with registers of value address + i,
+    ''' each reply in two segments 100 ms apart; with holdFirst, the first reply waits for the
+    ''' second request and goes just before its reply, as a late reply does.
+    ''' </summary>
+    Private Shared Function SlowController(ByVal holdFirst As Boolean) As Integer
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim serve As New Threading.Thread(Sub()
+                                              Using c As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+                                                  Dim s As Net.Sockets.NetworkStream = c.GetStream()
+                                                  Dim req(11) As Byte, held As Byte() = Nothing
+                                                  While s.Read(req, 0, 12) = 12
+                                                      Dim reply(8 + req(11) * 2) As Byte
+                                                      Array.Copy(req, reply, 7)
+                                                      reply(5) = CByte(3 + req(11) * 2)
+                                                      reply(7) = 3
+                                                      reply(8) = CByte(req(11) * 2)
+                                                      For i As Integer = 0 To req(11) - 1
+                                                          reply(10 + 2 * i) = CByte(req(9) + i)
+                                                      Next
+                                                      If holdFirst AndAlso held Is Nothing Then
+                                                          held = reply
+                                                          Continue While
+                                                      End If
+                                                      If held IsNot Nothing Then s.Write(held, 0, held.Length)
+                                                      s.Write(reply, 0, 5)
+                                                      Threading.Thread.Sleep(100)
+                                                      s.Write(reply, 5, reply.Length - 5)
+                                                  End While
+                                              End Using
+                                              listener.Stop()
+                                          End Sub)
+        serve.IsBackground = True
+        serve.Start()
+        Return CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+    End Function
+
+    <Fact>
+    Public Sub ReplyInTwoSegments_IsReadWhole_ByBothReads()
+        port = SlowController(False)
+        Dim tcp As ModbusTCP = Connected()
+        tcp.WriteAsyncData(10, 2, 3)
+        Assert.True(WaitFor(Function() tcp.ReadSuccess))
+        Assert.Equal(New Byte() {0, 10, 0, 11}, tcp.ReadData)
+        Dim data As Byte() = Nothing
+        Assert.True(tcp.WriteSyncData(20, 2, 3))
+        Assert.True(tcp.ReadSyncData(data))
+        Assert.Equal(New Byte() {0, 20, 0, 21}, data)
+        tcp.DisConnect()
+    End Sub
+
+    <Fact>
+    Public Sub LateReplyToAnEarlierRequest_IsNotTakenForTheNextOne()
+        port = SlowController(True)
+        Dim tcp As ModbusTCP = Connected()
+        tcp.WriteAsyncData(10, 4, 3)
+        Threading.Thread.Sleep(300)
+        Assert.False(tcp.ReadSuccess)
+        tcp.WriteAsyncData(20, 2, 3)
+        Assert.True(WaitFor(Function() tcp.ReadSuccess))
+        Assert.Equal(New Byte() {0, 20, 0, 21}, tcp.ReadData)
         tcp.DisConnect()
     End Sub
 
