@@ -309,7 +309,9 @@ Public Class Frm_AIN8_Minitor
                 ' Combines the carried lead byte with this word's first byte, using the same index
                 ' rule as a lead byte found in the first half.
                 index = (tempL - 250) * 256 + (tempH >> 8)
-                If index >= Len(StrWord) + Len(OtherStrWord) Then
+                If index >= Len(StrWord) + Len(OtherStrWord) + Len(LabelStrWord) Then
+                    GetSensorName = GetSensorName & "  "
+                ElseIf index >= Len(StrWord) + Len(OtherStrWord) Then
                     index = index - Len(StrWord) - Len(OtherStrWord)
                     GetSensorName = GetSensorName & Mid(LabelStrWord, index + 1, 1)
                 ElseIf index >= Len(StrWord) Then

@@ -15,6 +15,11 @@ Public Class Frm_EXPSensorAIN8
     ''' This numbering is separate from Curve_Type in Button1_Click.
     ''' </summary>
     Private Curve_Type_Loc As Integer
+    ''' <summary>
+    ''' Set when the last ReadValue failed part way: the controls then do not hold the table, so
+    ''' WriteValue leaves it as it is until a load succeeds.
+    ''' </summary>
+    Private ReadValueFailed As Boolean
 
     ''' <summary>
     ''' Fires on both enable and disable. ReadWriteFlag, not the new Enabled state, decides whether
@@ -233,11 +238,12 @@ Public Class Frm_EXPSensorAIN8
     ''' <summary>
     ''' Loads this sensor's block into the controls. Any failure shows one message and abandons the
     ''' rest of the load, including the panel sync at the end. Controls set before the failure keep
-    ''' their new values.
+    ''' their new values, and WriteValue then stores nothing.
     ''' </summary>
     Private Sub ReadValue()
 
         Dim name As String = "", textname As String = ""
+        ReadValueFailed = False
         Try
 
             ' Order is required. The type comes first so Sensor_select builds the matching curve
@@ -248,8 +254,7 @@ Public Class Frm_EXPSensorAIN8
             EditConfig_1.CValue = IndataConfig(2603 + FlexSensor8 * 35)
             Sensor_select()
             ComboBox2.SelectedIndex = IndataConfig(2601 + FlexSensor8 * 35)
-            ' Offset +4 is not read here; the second entry is selected on every load.
-            ComboBox3.SelectedIndex = 1
+            ComboBox3.SelectedIndex = IndataConfig(2604 + FlexSensor8 * 35)
             ' TrackBar8 accepts 0 to 200. A stored value outside that range throws and ends the
             ' load at this point.
             TrackBar8.Value = IndataConfig(2602 + FlexSensor8 * 35)
@@ -302,6 +307,7 @@ Public Class Frm_EXPSensorAIN8
             End If
 
         Catch ex As Exception
+            ReadValueFailed = True
             MsgBox(Me.Text & "   " & Common.Info(info_Text.读取配置数据错误))
             Exit Sub
         End Try
@@ -320,6 +326,7 @@ Public Class Frm_EXPSensorAIN8
     ''' shown, and entries written before it stay written.
     ''' </summary>
     Public Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Dim temp_string As String = "", temp_string1 As String = ""
         Dim u16High100 As UShort = 511
         Dim u16Low100 As UShort = 511
@@ -481,6 +488,7 @@ Public Class Frm_EXPSensorAIN8
             ' The delay editors 3, 4, 6 and 10 are never rescaled and keep 0 to 3600 s.
             Select Case Curve_Type_Loc
                 Case 2
+                    EditConfig_1.CNumPoint = 0
                     EditConfig_2.CNumPoint = 0
                     EditConfig_5.CNumPoint = 0
                     EditConfig_7.CNumPoint = 0
@@ -569,6 +577,7 @@ Public Class Frm_EXPSensorAIN8
                     End If
                     Panel10.Visible = True
                 Case 1
+                    EditConfig_1.CNumPoint = 0
                     EditConfig_2.CNumPoint = 0
                     EditConfig_5.CNumPoint = 0
                     EditConfig_7.CNumPoint = 0

@@ -8,6 +8,11 @@ Friend Class Frm_Input_9500
     Inherits System.Windows.Forms.Form
 
     Dim selectindex(4) As Integer
+    ''' <summary>
+    ''' Set when the last ReadValue failed part way: the controls then do not hold the table, so
+    ''' WriteValue leaves it as it is until a load succeeds.
+    ''' </summary>
+    Private ReadValueFailed As Boolean
 
     Private Sub Frm_Input_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' True reloads the controls from the configuration, and False writes them into it. The
@@ -167,7 +172,9 @@ Friend Class Frm_Input_9500
         Dim inputactatcount As Integer = 8
         Dim inputdelaycount As Integer = 8
         ' Any failure, such as a stored value beyond the item list, stops reading at that point.
-        ' Controls already set keep their new values, and only a message is shown.
+        ' Controls already set keep their new values; a message is shown and WriteValue then
+        ' stores nothing.
+        ReadValueFailed = False
         Try
             For Each c As ComboBox In ComBox
                 If k1 Mod 10 = 2 Or k1 Mod 10 = 7 Then
@@ -212,6 +219,7 @@ Friend Class Frm_Input_9500
             Label9.Text = Format(TrackBar5.Value / 10, "0.0") + "s"
 
         Catch ex As Exception
+            ReadValueFailed = True
             MsgBox(Me.Text + "   " + Info(ParaSet.info_Text.读取配置数据错误))
         End Try
 
@@ -260,6 +268,7 @@ Friend Class Frm_Input_9500
     End Sub
 
     Public Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Dim k1 As Integer = 1
         Dim ComBox() As ComboBox = {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8, ComboBox9, ComboBox10, ComboBox11, ComboBox12, ComboBox13, ComboBox14, ComboBox15, ComboBox16, ComboBox17, ComboBox18, ComboBox19, ComboBox20, ComboBox21, ComboBox22, ComboBox23, ComboBox24, ComboBox25}
         Dim TrackBarDelay() As TrackBar = {TrackBar1, TrackBar2, TrackBar3, TrackBar4, TrackBar5}

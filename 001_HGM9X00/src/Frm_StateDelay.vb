@@ -1,4 +1,9 @@
 Public Class Frm_StateDelay
+    ''' <summary>
+    ''' Set when the last ReadValue failed part way: the controls then do not hold the table, so
+    ''' WriteValue leaves it as it is until a load succeeds.
+    ''' </summary>
+    Private ReadValueFailed As Boolean
 
     ''' <summary>
     ''' Toggling Enabled drives the sync. With ReadWriteFlag set the page reloads from IndataConfig;
@@ -197,10 +202,10 @@ Public Class Frm_StateDelay
     End Sub
     ''' <summary>
     ''' Assigning an out-of-range TrackBar value throws, and the Catch then skips every later
-    ''' assignment. Those controls keep what they showed before, and WriteValue later stores them as
-    ''' they are.
+    ''' assignment. Those controls keep what they showed before, so WriteValue then stores nothing.
     ''' </summary>
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
 
             TrackBar1.Value = IndataConfig(26)
@@ -234,12 +239,14 @@ Public Class Frm_StateDelay
                 TrackBar15.Value = IndataConfig(2499)
             End If
         Catch ex As Exception
+            ReadValueFailed = True
             MsgBox(Me.Text + "   " + Info(info_Text.读取配置数据错误))
             Exit Sub
         End Try
 
     End Sub
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
 
         ' Indices 26 to 38 follow the slider numbers in order: TrackBar1 is 26 and TrackBar13 is
         ' 38.

@@ -12,7 +12,7 @@ Public Class Frm_UpDate
     
     '此测试软件下载地址
     Dim httpURL_XML As String = "http://192.168.10.93/vendor/File/iGMP6.xml"
-    Dim httpURL_Exe As String = "http://192.168.10.93/vendor/File/iGMP6V1.0.0.7.exe"
+    Dim httpURL_Exe As String = "http://192.168.10.93/vendor/File/iGMP6V"
     Dim httpIP_Ping As String = "192.168.0.151"
     Dim xmlDoc As XmlDocument = New XmlDocument()
     Dim xmlNode As XmlNode
@@ -170,7 +170,11 @@ Public Class Frm_UpDate
     '下载完成
     Private Sub WebClient1_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClient1.DownloadFileCompleted
         PictureBox2.Visible = False
-        MsgBox("下载成功", MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            MsgBox("下载失败", MsgBoxStyle.Exclamation, Common.Info(ParaSet.info_Text.错误))
+        Else
+            MsgBox("下载成功", MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
+        End If
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Define.Click_OnLineUpdate = False Then
@@ -359,13 +363,14 @@ Public Class Frm_UpDate
         Catch ex As Exception
             Return ReturnInfo.网络连接失败
         Finally
+            If rp IsNot Nothing Then rp.Close()
             myWebClient.Dispose()
         End Try
     End Function
 
     Public ChkType_Result() As String = {"有最新版本是否更新?", "您的测试软件已经是最新版本!", "您的版本号有误，请通知厂商！", "版本号有误，请通知厂商！"}
     Public Function ChkVersionType(ByVal Ver1 As String, ByVal Ver2 As String) As Byte
-        Dim regex As String = "^(\d\.){3}\d$"
+        Dim regex As String = "^(\d+\.){3}\d+$"
         Dim reg As New Regex(regex)
         Ver1 = Trim(Ver1.Replace("V", ""))
         Ver1 = Trim(Ver1.Replace("v", ""))

@@ -347,7 +347,7 @@ Partial Public Class Frm_实时1
                 If RealTimeData(97) = 0 Or RealTimeData(97) >= 32 Then
                     Label12.Text = "無信號"
                 ElseIf RealTimeData(97) >= 24 And RealTimeData(97) < 32 Then
-                    Label12.Text = "强"
+                    Label12.Text = "強"
                 ElseIf (RealTimeData(97) > 8) And (RealTimeData(97) < 24) Then
                     Label12.Text = "中"
                 Else

@@ -71,6 +71,7 @@ Public Class Frm_AIN8Tests
         English()
         IndataConfig(2600 + 35 * 2) = 1
         IndataConfig(2600 + 35 * 3) = 2
+        IndataConfig(2600 + 35 * 3 + 4) = 0
         Dim main As FrmMain = HGM9X00.My.MyProject.Forms.FrmMain
         main.Show()
         Application.DoEvents()
@@ -81,6 +82,8 @@ Public Class Frm_AIN8Tests
         main.TreeView1.SelectedNode = main.TreeView1.Nodes("Frm_EXPSensorAIN83")
         Assert.Equal(1L, IndataConfig(2600 + 35 * 2))
         Assert.Equal(2L, IndataConfig(2600 + 35 * 3))
+        ' Its open-circuit action, 0 (no action), is shown and kept.
+        Assert.Equal(0L, IndataConfig(2600 + 35 * 3 + 4))
         main.Close()
     End Sub
 

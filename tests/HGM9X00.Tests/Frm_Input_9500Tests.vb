@@ -41,7 +41,7 @@ Public Class Frm_Input_9500Tests
     End Sub
 
     ''' <summary>Runs act and returns the text of the message box it shows, closing it.</summary>
-    Private Function MessageOf(ByVal act As Action) As String
+    Friend Shared Function MessageOf(ByVal act As Action) As String
         Dim shown As String = Nothing
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
@@ -88,6 +88,15 @@ Public Class Frm_Input_9500Tests
         Assert.Equal(Info(info_Text.输入显示内容), page.ComboBox11.Text)
         Save()
         Assert.Equal("", Config_string.开关量输入口11显示字符串)
+    End Sub
+
+    <Fact>
+    Public Sub StoredValueBeyondItsList_IsShownAsAReadError_AndNothingIsSavedOverTheTable()
+        IndataConfig(504 + 137) = 99
+        ReadWriteFlag = True
+        Assert.Equal(page.Text & "   " & Info(info_Text.读取配置数据错误), MessageOf(Sub() page.Enabled = Not page.Enabled))
+        Save()
+        Assert.Equal(99L, IndataConfig(504 + 137))
     End Sub
 
     <Fact>

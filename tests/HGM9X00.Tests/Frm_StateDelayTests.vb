@@ -46,6 +46,17 @@ Public Class Frm_StateDelayTests
     End Sub
 
     <Fact>
+    Public Sub StoredValueBeyondASlider_IsShownAsAReadError_AndNothingIsSavedOverTheTable()
+        IndataConfig(27) = 5000
+        IndataConfig(38) = 7
+        Dim page As New Frm_StateDelay
+        Assert.Contains(Info(info_Text.读取配置数据错误), Frm_Input_9500Tests.MessageOf(Sub() page.Show()))
+        page.Close()
+        Assert.Equal(5000L, IndataConfig(27))
+        Assert.Equal(7L, IndataConfig(38))
+    End Sub
+
+    <Fact>
     Public Sub DisTime_GivesSecondsMinutesAndHours()
         Assert.Equal("0s", DisTime(0))
         Assert.Equal("59s", DisTime(59))

@@ -17,7 +17,7 @@ Public Class UpdateTests
     <InlineData("1.0.1.0", "1.0.0.9", 1)>
     <InlineData("V1.0.0.7", "1.0.0.7", 1)>
     <InlineData("1.0.0.7+abc", "1.0.0.8", 2)>
-    <InlineData("1.0.0.7", "1.0.10.0", 3)>
+    <InlineData("1.0.0.7", "1.0.0", 3)>
     Public Sub ChkVersionType_OlderNewerEqualMalformed(ByVal local As String, ByVal remote As String, ByVal expected As Byte)
         Using f As New Frm_UpDate
             Assert.Equal(expected, f.ChkVersionType(local, remote))
@@ -25,12 +25,12 @@ Public Class UpdateTests
     End Sub
 
     ''' <summary>The dialog on demand (it stays open), in English, reading the given file.</summary>
-    Private Function Dialog(ByVal file As String) As Frm_UpDate
+    Private Function Dialog(ByVal file As String, Optional ByVal package As String = "iGMP6V") As Frm_UpDate
         Define.Click_OnLineUpdate = True
         Define.InitValue(1) = "1"
         Define.InitValue(6) = "1"
         Define.InitValue(8) = "http://127.0.0.1:" & port & "/vendor/File/" & file
-        Define.InitValue(9) = "http://127.0.0.1:" & port & "/vendor/File/iGMP6V"
+        Define.InitValue(9) = "http://127.0.0.1:" & port & "/vendor/File/" & package
         Define.InitValue(10) = "127.0.0.1"
         Dim f As New Frm_UpDate
         f.Show()
@@ -58,6 +58,39 @@ Public Class UpdateTests
             Assert.Equal(Frm_UpDate.ReturnInfo.文件格式错误, f.ReadInformation())
             Assert.False(f.Button1.Enabled)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Upgrade_WithoutTheShell_OffersToSave_AndAFailedDownloadSaysSo()
+        Dim target As String = IO.Path.Combine(IO.Path.GetTempPath(), "pkg" & Guid.NewGuid().ToString("N") & ".rar")
+        Dim shown As String = Nothing
+        Using f As Frm_UpDate = Dialog("iGMP6.xml", "Missing")
+            ' The save dialog is answered with target, the message box after the download closed.
+            Dim answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each d As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                            If d Is f Then Continue For
+                                            Dim t = d.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                            If t IsNot Nothing Then
+                                                shown = t.GetValue(d)
+                                            Else
+                                                d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = target
+                                                d.AcceptButton.PerformClick()
+                                            End If
+                                            d.Close()
+                                        Next
+                                    End Sub
+            answer.Start()
+            f.Button1.PerformClick()
+            Dim until As Date = Now.AddSeconds(5)
+            While shown Is Nothing AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+            answer.Stop()
+        End Using
+        IO.File.Delete(target)
+        Assert.Equal("下载失败", shown)
     End Sub
 
     <Fact>
