@@ -221,6 +221,13 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(9) = Convert.ToInt64(((Me.NumericUpDown10.Value * 100 * RXishu.SensorR(9)) / (Math.Abs(RValue.Sensor(9) - 1) + 1)))
             Define_9500N.JZDataBuf(10) = Convert.ToInt64(((Me.NumericUpDown11.Value * 100 * RXishu.SensorR(10)) / (Math.Abs(RValue.Sensor(10) - 1) + 1)))
             Define_9500N.JZDataBuf(11) = Convert.ToInt64(((Me.NumericUpDown12.Value * 100 * RXishu.SensorR(11)) / (Math.Abs(RValue.Sensor(11) - 1) + 1)))
+            ' Nothing is written unless every factor lies in the single buttons' range, 800 to 1400.
+            For i As Integer = 0 To 11
+                If Define_9500N.JZDataBuf(i) < (1000 * 1 - 200 * 1) Or Define_9500N.JZDataBuf(i) > (1000 * 1 + 400 * 1) Then
+                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
+                    Exit Sub
+                End If
+            Next
             ComCmd.WriteJZData = 0 + Mod_Enum_9500N.Addr_Adjust_AIN23
         Catch ex As Exception
             MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
@@ -255,6 +262,13 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(0) = Convert.ToInt64(((Me.NumericUpDown13.Value * 10 * RXishu.SensorR(12)) / (Math.Abs(RValue.Sensor(12) - 1) + 1)))
             Define_9500N.JZDataBuf(1) = Convert.ToInt64(((Me.NumericUpDown14.Value * 10 * RXishu.SensorR(13)) / (Math.Abs(RValue.Sensor(13) - 1) + 1)))
             Define_9500N.JZDataBuf(2) = Convert.ToInt64(((Me.NumericUpDown15.Value * 10 * RXishu.SensorR(14)) / (Math.Abs(RValue.Sensor(14) - 1) + 1)))
+            ' Nothing is written unless every factor lies in the single buttons' range, 700 to 1300.
+            For i As Integer = 0 To 2
+                If Define_9500N.JZDataBuf(i) < (800 * 1 - 100 * 1) Or Define_9500N.JZDataBuf(i) > (800 * 1 + 500 * 1) Then
+                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
+                    Exit Sub
+                End If
+            Next
             ComCmd.WriteJZData = 12 + Mod_Enum_9500N.Addr_Adjust_AIN23
 
         Catch ex As Exception
@@ -278,6 +292,13 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(5) = Convert.ToInt64(((Me.NumericUpDown21.Value * 10 * RXishu.SensorR(20)) / (Math.Abs(RValue.Sensor(20) - 1) + 1)))
             Define_9500N.JZDataBuf(6) = Convert.ToInt64(((Me.NumericUpDown22.Value * 10 * RXishu.SensorR(21)) / (Math.Abs(RValue.Sensor(21) - 1) + 1)))
             Define_9500N.JZDataBuf(7) = Convert.ToInt64(((Me.NumericUpDown23.Value * 10 * RXishu.SensorR(22)) / (Math.Abs(RValue.Sensor(22) - 1) + 1)))
+            ' Nothing is written unless every factor lies in the single buttons' range, 800 to 1400.
+            For i As Integer = 0 To 7
+                If Define_9500N.JZDataBuf(i) < (1000 * 1 - 200 * 1) Or Define_9500N.JZDataBuf(i) > (1000 * 1 + 400 * 1) Then
+                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
+                    Exit Sub
+                End If
+            Next
             ComCmd.WriteJZData = 15 + Mod_Enum_9500N.Addr_Adjust_AIN23
         Catch ex As Exception
             MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))

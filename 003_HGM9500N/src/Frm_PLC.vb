@@ -267,7 +267,7 @@ Public Class Frm_PLC
                             var.OUTType = Enum_OutType.CommRT
                     End Select
 
-                    dropEffect = PLC_FlagTest.DoDragDrop(var, DragDropEffects.Copy)
+                    dropEffect = CType(sender, ToolStripButton).DoDragDrop(var, DragDropEffects.Copy)
                     If dropEffect = DragDropEffects.None Then
                         PLC_Condition_Node.EnterOtherMove = False
                         PLC_Condition_Node.DragNode = Nothing
@@ -371,13 +371,12 @@ Public Class Frm_PLC
         End If
 
         If Not FLPMain.Equals(sender) Then
-            WillInsertOBJ = sender
-
             ' Hovering over the dragged control itself would place it relative to itself, so the
-            ' marker is left where it was.
-            If WillInsertOBJ Is var Then
+            ' marker and the insertion target are left where they were.
+            If sender Is var Then
                 Exit Sub
             End If
+            WillInsertOBJ = sender
 
             clientPoint = WillInsertOBJ.PointToClient(New Point(e.X, e.Y))
             ' Which half of the hovered control the cursor is in decides whether the marker goes
@@ -398,11 +397,11 @@ Public Class Frm_PLC
 
             If clientPointFLP.Y > FLPMain.Height - 30 Then
                 If FLPMain.VerticalScroll.Value < FLPMain.VerticalScroll.Maximum Then
-                    FLPMain.VerticalScroll.Value += FLPMain.VerticalScroll.SmallChange
+                    FLPMain.VerticalScroll.Value = Math.Min(FLPMain.VerticalScroll.Value + FLPMain.VerticalScroll.SmallChange, FLPMain.VerticalScroll.Maximum)
                 End If
             ElseIf clientPointFLP.Y < 30 Then
                 If FLPMain.VerticalScroll.Value > FLPMain.VerticalScroll.Minimum Then
-                    FLPMain.VerticalScroll.Value -= FLPMain.VerticalScroll.SmallChange
+                    FLPMain.VerticalScroll.Value = Math.Max(FLPMain.VerticalScroll.Value - FLPMain.VerticalScroll.SmallChange, FLPMain.VerticalScroll.Minimum)
                 End If
             End If
 
@@ -413,11 +412,11 @@ Public Class Frm_PLC
 
             If FLPPoint.X > FLPMain.Width - 30 Then
                 If FLPMain.HorizontalScroll.Value < FLPMain.HorizontalScroll.Maximum Then
-                    FLPMain.HorizontalScroll.Value += FLPMain.HorizontalScroll.SmallChange
+                    FLPMain.HorizontalScroll.Value = Math.Min(FLPMain.HorizontalScroll.Value + FLPMain.HorizontalScroll.SmallChange, FLPMain.HorizontalScroll.Maximum)
                 End If
             ElseIf FLPPoint.X < 30 Then
                 If FLPMain.HorizontalScroll.Value > FLPMain.HorizontalScroll.Minimum Then
-                    FLPMain.HorizontalScroll.Value -= FLPMain.HorizontalScroll.SmallChange
+                    FLPMain.HorizontalScroll.Value = Math.Max(FLPMain.HorizontalScroll.Value - FLPMain.HorizontalScroll.SmallChange, FLPMain.HorizontalScroll.Minimum)
                 End If
             End If
 
@@ -454,7 +453,7 @@ Public Class Frm_PLC
                     ' The panel and its PLC_Information are inserted at the same position, so the
                     ' order of FLPMain and the order of the info list stay in step.
                     FLPMain.Controls.SetChildIndex(PNL, FLPMain.Controls.IndexOf(WillInsertOBJ) + InsertLocation)
-                    frminfo.InsertToInfoList(FLPMain.Controls.IndexOf(WillInsertOBJ) + InsertLocation)
+                    frminfo.InsertToInfoList(FLPMain.Controls.GetChildIndex(PNL))
                 End If
 
 
@@ -488,6 +487,10 @@ Public Class Frm_PLC
             Dim MoveLabel As PLC_Label = e.Data.GetData(GetType(PLC_Label))
             MoveLabel.Margin = New Padding(0)
             MoveLabel.AllowDrop = True
+            ' A label moved again already has these handlers: each is attached once.
+            RemoveHandler MoveLabel.DragOver, AddressOf FLPMain_DragOver
+            RemoveHandler MoveLabel.DragDrop, AddressOf FLPMain_DragDrop
+            RemoveHandler MoveLabel.DragLeave, AddressOf FLPMain_DragLeave
             AddHandler MoveLabel.DragOver, AddressOf FLPMain_DragOver
             AddHandler MoveLabel.DragDrop, AddressOf FLPMain_DragDrop
             AddHandler MoveLabel.DragLeave, AddressOf FLPMain_DragLeave
@@ -533,6 +536,9 @@ Public Class Frm_PLC
             Dim MoveVariable As PLC_Variable = e.Data.GetData(GetType(PLC_Variable))
             MoveVariable.Margin = New Padding(0)
             MoveVariable.AllowDrop = True
+            RemoveHandler MoveVariable.DragOver, AddressOf FLPMain_DragOver
+            RemoveHandler MoveVariable.DragDrop, AddressOf FLPMain_DragDrop
+            RemoveHandler MoveVariable.DragLeave, AddressOf FLPMain_DragLeave
             AddHandler MoveVariable.DragOver, AddressOf FLPMain_DragOver
             AddHandler MoveVariable.DragDrop, AddressOf FLPMain_DragDrop
             AddHandler MoveVariable.DragLeave, AddressOf FLPMain_DragLeave
@@ -644,7 +650,7 @@ Public Class Frm_PLC
                     AddHandler newLabel.PicMove.MouseDown, AddressOf PLC_Block_MouseDown
                     AddHandler newLabel.PicMove.MouseMove, AddressOf PLC_Block_MouseMove
                     AddHandler newLabel.PicMove.MouseUp, AddressOf PLC_Block_MouseUp
-                    dropEffect = PLC_FlagTest.DoDragDrop(newLabel, DragDropEffects.Copy)
+                    dropEffect = PLC_NewLabel.DoDragDrop(newLabel, DragDropEffects.Copy)
                     If dropEffect = DragDropEffects.None Then
                         If newLabel IsNot Nothing Then
                             newLabel.Dispose()
@@ -691,7 +697,7 @@ Public Class Frm_PLC
                     AddHandler newVariable.PicMove.MouseDown, AddressOf PLC_Block_MouseDown
                     AddHandler newVariable.PicMove.MouseMove, AddressOf PLC_Block_MouseMove
                     AddHandler newVariable.PicMove.MouseUp, AddressOf PLC_Block_MouseUp
-                    dropEffect = PLC_FlagTest.DoDragDrop(newVariable, DragDropEffects.Copy)
+                    dropEffect = PLC_NewVariable.DoDragDrop(newVariable, DragDropEffects.Copy)
                     If dropEffect = DragDropEffects.None Then
                         If newVariable IsNot Nothing Then
                             newVariable.Dispose()
@@ -1044,9 +1050,11 @@ Public Class Frm_PLC
                 Next
             End If
             ' PLC_Count is set only after the whole loop succeeds. If an exception is caught, it
-            ' keeps its previous value while PLC_Logic_Data has already been partly rewritten.
+            ' keeps its previous value while PLC_Logic_Data has already been partly rewritten, so a
+            ' write to the controller asked for with this encoding is called off.
             PLC_Count = j + 1S
         Catch ex As Exception
+            ComCmd.WritePLC = False
             If j >= 690 Then
                 MsgBox("More than 690")
             Else : MsgBox(ex.ToString)
@@ -1367,7 +1375,7 @@ Public Class Frm_PLC
     End Sub
     ''' <summary>
     ''' Loads timers, counters, functions and ladder rows from one of three file layouts, detected
-    ''' in a first pass over the file. Any exception is swallowed, and the file number is closed in
+    ''' in a first pass over the file. Any exception is shown, and the file number is closed in
     ''' Finally.
     ''' </summary>
     Private Sub TSBOpen_Click(sender As System.Object, e As System.EventArgs) Handles TSBOpen.Click
@@ -1511,7 +1519,7 @@ Public Class Frm_PLC
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         Finally
             FileClose(f)
         End Try

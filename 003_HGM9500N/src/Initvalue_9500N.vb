@@ -565,11 +565,11 @@ Module Initvalue_9500N
         InitValue_Config_Sensor(15) = 75
         InitValue_Config_Sensor(16) = 5
         InitValue_Config_Sensor(17) = 1
-        InitValue_Config_Sensor(13) = 0
-        InitValue_Config_Sensor(14) = 70
-        InitValue_Config_Sensor(15) = 75
-        InitValue_Config_Sensor(16) = 5
-        InitValue_Config_Sensor(17) = 1
+        InitValue_Config_Sensor(18) = 0
+        InitValue_Config_Sensor(19) = 70
+        InitValue_Config_Sensor(20) = 75
+        InitValue_Config_Sensor(21) = 5
+        InitValue_Config_Sensor(22) = 1
         ' Indices 23 to 38 carry the same 16 values as 182 to 197. The run from 24 to 38 also
         ' recurs in every expansion analogue channel.
         InitValue_Config_Sensor(23) = 0

@@ -72,6 +72,13 @@ Public Class CalibrateTests
         closer.Stop()
         Assert.Equal(Info(ParaSet_9500N.info_Text.提示), shown)
         Assert.Equal(0UI, ComCmd.WriteJZData)
+        ' The button for sensors 1 to 12 refuses it too.
+        shown = ""
+        closer.Start()
+        page.Button38.PerformClick()
+        closer.Stop()
+        Assert.Equal(Info(ParaSet_9500N.info_Text.提示), shown)
+        Assert.Equal(0UI, ComCmd.WriteJZData)
         Com_Work()
         Assert.Equal(1000US, ctl.Registers(Addr_Adjust_AIN23 + 1))
     End Sub
