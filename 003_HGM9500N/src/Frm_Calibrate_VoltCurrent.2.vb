@@ -188,6 +188,20 @@ Partial Public Class Frm_Calibrate_VoltCurrent
 
 
     ''' <summary>
+    ''' True when every factor in JZDataBuf lies between low and high; otherwise the error message
+    ''' is shown.
+    ''' </summary>
+    Private Function FactorsInRange(ByVal low As Long, ByVal high As Long) As Boolean
+        For Each factor As Long In Define_9500N.JZDataBuf
+            If factor < low Or factor > high Then
+                MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Resets the factors of sensors 1 to 12 at once. JZDataBuf(i) goes with offset i, the same
     ''' offset that sensor's single button uses.
     ''' </summary>
@@ -222,12 +236,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(10) = Convert.ToInt64(((Me.NumericUpDown11.Value * 100 * RXishu.SensorR(10)) / (Math.Abs(RValue.Sensor(10) - 1) + 1)))
             Define_9500N.JZDataBuf(11) = Convert.ToInt64(((Me.NumericUpDown12.Value * 100 * RXishu.SensorR(11)) / (Math.Abs(RValue.Sensor(11) - 1) + 1)))
             ' Nothing is written unless every factor lies in the single buttons' range, 800 to 1400.
-            For i As Integer = 0 To 11
-                If Define_9500N.JZDataBuf(i) < (1000 * 1 - 200 * 1) Or Define_9500N.JZDataBuf(i) > (1000 * 1 + 400 * 1) Then
-                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
-                    Exit Sub
-                End If
-            Next
+            If Not FactorsInRange(1000 * 1 - 200 * 1, 1000 * 1 + 400 * 1) Then Exit Sub
             ComCmd.WriteJZData = 0 + Mod_Enum_9500N.Addr_Adjust_AIN23
         Catch ex As Exception
             MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
@@ -263,12 +272,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(1) = Convert.ToInt64(((Me.NumericUpDown14.Value * 10 * RXishu.SensorR(13)) / (Math.Abs(RValue.Sensor(13) - 1) + 1)))
             Define_9500N.JZDataBuf(2) = Convert.ToInt64(((Me.NumericUpDown15.Value * 10 * RXishu.SensorR(14)) / (Math.Abs(RValue.Sensor(14) - 1) + 1)))
             ' Nothing is written unless every factor lies in the single buttons' range, 700 to 1300.
-            For i As Integer = 0 To 2
-                If Define_9500N.JZDataBuf(i) < (800 * 1 - 100 * 1) Or Define_9500N.JZDataBuf(i) > (800 * 1 + 500 * 1) Then
-                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
-                    Exit Sub
-                End If
-            Next
+            If Not FactorsInRange(800 * 1 - 100 * 1, 800 * 1 + 500 * 1) Then Exit Sub
             ComCmd.WriteJZData = 12 + Mod_Enum_9500N.Addr_Adjust_AIN23
 
         Catch ex As Exception
@@ -293,12 +297,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
             Define_9500N.JZDataBuf(6) = Convert.ToInt64(((Me.NumericUpDown22.Value * 10 * RXishu.SensorR(21)) / (Math.Abs(RValue.Sensor(21) - 1) + 1)))
             Define_9500N.JZDataBuf(7) = Convert.ToInt64(((Me.NumericUpDown23.Value * 10 * RXishu.SensorR(22)) / (Math.Abs(RValue.Sensor(22) - 1) + 1)))
             ' Nothing is written unless every factor lies in the single buttons' range, 800 to 1400.
-            For i As Integer = 0 To 7
-                If Define_9500N.JZDataBuf(i) < (1000 * 1 - 200 * 1) Or Define_9500N.JZDataBuf(i) > (1000 * 1 + 400 * 1) Then
-                    MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
-                    Exit Sub
-                End If
-            Next
+            If Not FactorsInRange(1000 * 1 - 200 * 1, 1000 * 1 + 400 * 1) Then Exit Sub
             ComCmd.WriteJZData = 15 + Mod_Enum_9500N.Addr_Adjust_AIN23
         Catch ex As Exception
             MsgBox(Info(ParaSet_9500N.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_9500N.info_Text.提示))
