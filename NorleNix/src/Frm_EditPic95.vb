@@ -157,7 +157,7 @@ Public Class Frm_EditPic95
         PictureBox1.Image = BMP
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_EditPic95_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
 
         If selectPic IsNot Nothing Then
