@@ -342,13 +342,13 @@ Module Mod_HTTP
         ' Arguments reach the worker thread through these shared fields, not as thread parameters.
         SendDataBuf = dataBuf
         SendTCPYzID = YzID
-        t = New System.Threading.Thread(AddressOf Request_CloudData_1)
+        t = New System.Threading.Thread(AddressOf Request_CloudData_Worker)
         t.Start()
 
     End Sub
 
 
-    Public Sub Request_CloudData_1()
+    Public Sub Request_CloudData_Worker()
         Dim bufStr As String = ""
         ' Two uppercase hex digits per byte; {1, 3, 0, &H0A} becomes "0103000A".
         For Each buf As Byte In SendDataBuf
@@ -433,11 +433,11 @@ Ok:
             End If
         End If
 
-        t1 = New System.Threading.Thread(AddressOf Unlock_Cloud_1)
+        t1 = New System.Threading.Thread(AddressOf Unlock_Cloud_Worker)
         t1.Start()
     End Sub
 
-    Public Sub Unlock_Cloud_1()
+    Public Sub Unlock_Cloud_Worker()
 
         ' YunMaoID is inserted without JSON escaping, so it must contain no quote or backslash.
         Dim send_cmd As String = "{""hostid"":""" & YunMaoID & """,""method"":""unlock""}"
