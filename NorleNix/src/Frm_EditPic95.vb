@@ -32,8 +32,6 @@ Public Class Frm_EditPic95
     Dim firstDraw As Boolean
 
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
-        Dim X As Integer = e.X \ CellSize
-        Dim Y As Integer = e.Y \ CellSize
         If e.Button = Windows.Forms.MouseButtons.Left Then
             SBColor = Color.Black
         ElseIf e.Button = Windows.Forms.MouseButtons.Right Then

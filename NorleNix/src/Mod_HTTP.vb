@@ -187,7 +187,7 @@ Module Mod_HTTP
         Dim myParas As PostCallBackParas
         myParas.request = request
         myParas.bys = postBytes
-        Dim result As IAsyncResult = request.BeginGetRequestStream(de_Callback, myParas)
+        request.BeginGetRequestStream(de_Callback, myParas)
     End Sub
     ''' <summary>
     ''' 发送文件到php等服务端
@@ -442,7 +442,7 @@ Ok:
         ' YunMaoID is inserted without JSON escaping, so it must contain no quote or backslash.
         Dim send_cmd As String = "{""hostid"":""" & YunMaoID & """,""method"":""unlock""}"
 
-        Dim RequestStr As String = PostHTTPData(CloudServer_URL, send_cmd)
+        PostHTTPData(CloudServer_URL, send_cmd)
 
     End Sub
 #End Region
