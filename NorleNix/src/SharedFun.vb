@@ -333,7 +333,7 @@ Public Class SharedFun
         Try
             For Each s As String In Com.Items
                 If s Is Nothing Then Continue For
-                maxWidth = g.MeasureString(s.ToString.Trim, drawFont).Width + vertScrollBarWidth
+                maxWidth = g.MeasureString(s.Trim, drawFont).Width + vertScrollBarWidth
                 If CurrentDropWidth < maxWidth Then
                     CurrentDropWidth = maxWidth
                 End If
