@@ -242,7 +242,7 @@ Public Class Frm_EXPSensorAIN8
     ''' </summary>
     Private Sub ReadValue()
 
-        Dim name As String = "", textname As String = ""
+        Dim textname As String = ""
         ReadValueFailed = False
         Try
 
@@ -327,13 +327,7 @@ Public Class Frm_EXPSensorAIN8
     ''' </summary>
     Public Sub WriteValue()
         If ReadValueFailed Then Exit Sub
-        Dim temp_string As String = "", temp_string1 As String = ""
-        Dim u16High100 As UShort = 511
-        Dim u16Low100 As UShort = 511
-        Dim u16UserConfig As UShort = 511
-        Dim u16Char As UShort = 0
-        Dim u16TempData As UShort = 0
-        Dim s32Data_cal As String = ""
+        Dim textname As String = ""
 
         Try
             IndataConfig(2600 + FlexSensor8 * 35) = ComboBox1.SelectedIndex
@@ -360,31 +354,31 @@ Public Class Frm_EXPSensorAIN8
             ' The placeholder in any of the three languages counts as no name, so a placeholder
             ' from a different language is never saved as the name.
             If (Not (TextBox1.Text = info_Text_C(info_Text.输入传感器名称)) And (Not TextBox1.Text = info_Text_TW(info_Text.输入传感器名称)) And (Not TextBox1.Text = info_Text_E(info_Text.输入传感器名称))) Then
-                temp_string1 = Trim(TextBox1.Text)
+                textname = Trim(TextBox1.Text)
                 ' The trimmed name is also written back into the textbox.
-                TextBox1.Text = temp_string1
+                TextBox1.Text = textname
             Else
-                temp_string1 = ""
+                textname = ""
             End If
 
             ' A FlexSensor8 outside the eight cases saves no name.
             Select Case FlexSensor8
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器1
-                    Config_string.扩展AIN8模块可编程传感器1显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器1显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器2
-                    Config_string.扩展AIN8模块可编程传感器2显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器2显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器3
-                    Config_string.扩展AIN8模块可编程传感器3显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器3显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器4
-                    Config_string.扩展AIN8模块可编程传感器4显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器4显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器5
-                    Config_string.扩展AIN8模块可编程传感器5显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器5显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器6
-                    Config_string.扩展AIN8模块可编程传感器6显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器6显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器7
-                    Config_string.扩展AIN8模块可编程传感器7显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器7显示字符串 = textname
                 Case FlexibleSensor_Num8.扩展AIN8模块可编程传感器8
-                    Config_string.扩展AIN8模块可编程传感器8显示字符串 = temp_string1
+                    Config_string.扩展AIN8模块可编程传感器8显示字符串 = textname
             End Select
 
         Catch ex As Exception
@@ -745,7 +739,7 @@ Public Class Frm_EXPSensorAIN8
     ''' percentage and that share of configuration entry 41, rounded; for example, entry 41 = 1500
     ''' at 90 gives "90%(1350r/min)".
     ''' </summary>
-    Private Sub TrackBarNum_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar8.ValueChanged
+    Private Sub TrackBar8_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar8.ValueChanged
         Dim tb As TrackBar = CType(sender, TrackBar)
         Select Case tb.Name
             Case "TrackBar8"
