@@ -5,7 +5,7 @@ Public Class Frm_AIN8_Minitor
     ''' Holds the designer captions of the eight name labels. A channel with no configured name
     ''' shows its caption.
     ''' </summary>
-    Dim tempStr1(7) As String
+    Dim LoadNames(7) As String
 
     ''' <summary>
     ''' The captions must be captured before the timer starts, because each tick overwrites the name
@@ -27,45 +27,45 @@ Public Class Frm_AIN8_Minitor
         ' use one block of 43 words per channel, with the type word first and the name 33 words
         ' after it.
         If RealTimeData(170) = 9530 Or RealTimeData(170) = 9540 Then
-            SetValue_15_24_2(Label1, Label2, 2962, 2995, tempStr1(0), 0)
-            SetValue_15_24_2(Label3, Label4, 3005, 3038, tempStr1(1), 1)
-            SetValue_15_24_2(Label5, Label6, 3048, 3081, tempStr1(2), 2)
-            SetValue_15_24_2(Label7, Label8, 3091, 3124, tempStr1(3), 3)
-            SetValue_15_24_2(Label9, Label10, 3134, 3167, tempStr1(4), 4)
-            SetValue_15_24_2(Label11, Label12, 3177, 3210, tempStr1(5), 5)
-            SetValue_15_24_2(Label13, Label14, 3220, 3253, tempStr1(6), 6)
-            SetValue_15_24_2(Label15, Label16, 3263, 3296, tempStr1(7), 7)
+            SetValue_15_24_2(Label1, Label2, 2962, 2995, LoadNames(0), 0)
+            SetValue_15_24_2(Label3, Label4, 3005, 3038, LoadNames(1), 1)
+            SetValue_15_24_2(Label5, Label6, 3048, 3081, LoadNames(2), 2)
+            SetValue_15_24_2(Label7, Label8, 3091, 3124, LoadNames(3), 3)
+            SetValue_15_24_2(Label9, Label10, 3134, 3167, LoadNames(4), 4)
+            SetValue_15_24_2(Label11, Label12, 3177, 3210, LoadNames(5), 5)
+            SetValue_15_24_2(Label13, Label14, 3220, 3253, LoadNames(6), 6)
+            SetValue_15_24_2(Label15, Label16, 3263, 3296, LoadNames(7), 7)
         ElseIf RealTimeData(170) = 9311 Or RealTimeData(170) = 9321 Then
-            SetValue_15_24_3(Label1, Label2, 2600, 2880, tempStr1(0), 0)
-            SetValue_15_24_3(Label3, Label4, 2635, 2890, tempStr1(1), 1)
-            SetValue_15_24_3(Label5, Label6, 2670, 2900, tempStr1(2), 2)
-            SetValue_15_24_3(Label7, Label8, 2705, 2910, tempStr1(3), 3)
-            SetValue_15_24_3(Label9, Label10, 2740, 2920, tempStr1(4), 4)
-            SetValue_15_24_3(Label11, Label12, 2775, 2930, tempStr1(5), 5)
-            SetValue_15_24_3(Label13, Label14, 2810, 2940, tempStr1(6), 6)
-            SetValue_15_24_3(Label15, Label16, 2845, 2950, tempStr1(7), 7)
+            SetValue_15_24_3(Label1, Label2, 2600, 2880, LoadNames(0), 0)
+            SetValue_15_24_3(Label3, Label4, 2635, 2890, LoadNames(1), 1)
+            SetValue_15_24_3(Label5, Label6, 2670, 2900, LoadNames(2), 2)
+            SetValue_15_24_3(Label7, Label8, 2705, 2910, LoadNames(3), 3)
+            SetValue_15_24_3(Label9, Label10, 2740, 2920, LoadNames(4), 4)
+            SetValue_15_24_3(Label11, Label12, 2775, 2930, LoadNames(5), 5)
+            SetValue_15_24_3(Label13, Label14, 2810, 2940, LoadNames(6), 6)
+            SetValue_15_24_3(Label15, Label16, 2845, 2950, LoadNames(7), 7)
         Else
             ' Default layout: type words at 2600, 35 apart, and 10-word names at 2880, 10 apart.
-            SetValue_15_24(Label1, Label2, 2600, 2880, tempStr1(0), 0)
-            SetValue_15_24(Label3, Label4, 2635, 2890, tempStr1(1), 1)
-            SetValue_15_24(Label5, Label6, 2670, 2900, tempStr1(2), 2)
-            SetValue_15_24(Label7, Label8, 2705, 2910, tempStr1(3), 3)
-            SetValue_15_24(Label9, Label10, 2740, 2920, tempStr1(4), 4)
-            SetValue_15_24(Label11, Label12, 2775, 2930, tempStr1(5), 5)
-            SetValue_15_24(Label13, Label14, 2810, 2940, tempStr1(6), 6)
-            SetValue_15_24(Label15, Label16, 2845, 2950, tempStr1(7), 7)
+            SetValue_15_24(Label1, Label2, 2600, 2880, LoadNames(0), 0)
+            SetValue_15_24(Label3, Label4, 2635, 2890, LoadNames(1), 1)
+            SetValue_15_24(Label5, Label6, 2670, 2900, LoadNames(2), 2)
+            SetValue_15_24(Label7, Label8, 2705, 2910, LoadNames(3), 3)
+            SetValue_15_24(Label9, Label10, 2740, 2920, LoadNames(4), 4)
+            SetValue_15_24(Label11, Label12, 2775, 2930, LoadNames(5), 5)
+            SetValue_15_24(Label13, Label14, 2810, 2940, LoadNames(6), 6)
+            SetValue_15_24(Label15, Label16, 2845, 2950, LoadNames(7), 7)
         End If
 
     End Sub
     Private Sub GetLoadName()
-        tempStr1(0) = Label1.Text
-        tempStr1(1) = Label3.Text
-        tempStr1(2) = Label5.Text
-        tempStr1(3) = Label7.Text
-        tempStr1(4) = Label9.Text
-        tempStr1(5) = Label11.Text
-        tempStr1(6) = Label13.Text
-        tempStr1(7) = Label15.Text
+        LoadNames(0) = Label1.Text
+        LoadNames(1) = Label3.Text
+        LoadNames(2) = Label5.Text
+        LoadNames(3) = Label7.Text
+        LoadNames(4) = Label9.Text
+        LoadNames(5) = Label11.Text
+        LoadNames(6) = Label13.Text
+        LoadNames(7) = Label15.Text
 
     End Sub
     Private Sub InitLabel()
@@ -89,13 +89,13 @@ Public Class Frm_AIN8_Minitor
     ByVal Index_Word1 As UShort, _
     ByVal InitName As String, _
     ByVal Index_MonitorValue As UShort)
-        Dim tempst As String
-        tempst = Trim(GetSensorName(Index_Word1))
+        Dim StoredName As String
+        StoredName = Trim(GetSensorName(Index_Word1))
         ' An empty or all-blank stored name falls back to the designer caption.
-        If Len(tempst) = 0 Then
+        If Len(StoredName) = 0 Then
             LblName.Text = InitName
         Else
-            LblName.Text = tempst
+            LblName.Text = StoredName
         End If
 
         If ModConfig(Index_SensorType) = 0 Then
@@ -152,12 +152,12 @@ Public Class Frm_AIN8_Minitor
             ByVal Index_Word1 As UShort, _
             ByVal InitName As String, _
             ByVal Index_MonitorValue As UShort)
-        Dim tempst As String
-        tempst = Trim(GetSensorName(Index_Word1))
-        If Len(tempst) = 0 Then
+        Dim StoredName As String
+        StoredName = Trim(GetSensorName(Index_Word1))
+        If Len(StoredName) = 0 Then
             LblName.Text = InitName
         Else
-            LblName.Text = tempst
+            LblName.Text = StoredName
         End If
 
         If ModConfig(Index_SensorType) = 0 Then
@@ -209,12 +209,12 @@ Public Class Frm_AIN8_Minitor
     ByVal Index_Word1 As UShort, _
     ByVal InitName As String, _
     ByVal Index_MonitorValue As UShort)
-        Dim tempst As String
-        tempst = Trim(GetSensorName(Index_Word1))
-        If Len(tempst) = 0 Then
+        Dim StoredName As String
+        StoredName = Trim(GetSensorName(Index_Word1))
+        If Len(StoredName) = 0 Then
             LblName.Text = InitName
         Else
-            LblName.Text = tempst
+            LblName.Text = StoredName
         End If
 
         If ModConfig(Index_SensorType) = 0 Then
