@@ -39,8 +39,6 @@ Friend Class Frm_Input_9500
 
     Private Sub Frm_Input_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim i As Integer
-        Dim k As Integer
         InputFlag = False
         Dim ComBox() As ComboBox = {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7, ComboBox8, ComboBox9, ComboBox10, ComboBox11, ComboBox12, ComboBox13, ComboBox14, ComboBox15, ComboBox16, ComboBox17, ComboBox18, ComboBox19, ComboBox20, ComboBox21, ComboBox22, ComboBox23, ComboBox24, ComboBox25}
         Dim ComBox2() As ComboBox = {ComboBox1, ComboBox6, ComboBox11, ComboBox16, ComboBox21}
@@ -230,10 +228,7 @@ Friend Class Frm_Input_9500
     ''' shown in black.
     ''' </summary>
     Private Sub ReadValue(ByRef ComBox As ComboBox, ByVal inputindex As Integer)
-        Dim inputfunc As UShort = 0
-        Dim inputvalidtype As UShort = 0
         Dim string_type As String
-        Dim inputativeaction As UShort = 0
         string_type = ""
         Select Case inputindex
             Case 1
@@ -320,7 +315,7 @@ Friend Class Frm_Input_9500
 
         ' Text equal to entry 47 of any of the three language tables is saved as an empty string.
         ' Otherwise only leading spaces are removed, and the box is updated to match.
-        If ComBox.Text <> info_Text_C(47) And ComBox.Text <> info_Text_TW(47) And ComBox.Text <> info_Text_E(47) Then
+        If ComBox.Text <> info_Text_C(info_Text.输入显示内容) And ComBox.Text <> info_Text_TW(info_Text.输入显示内容) And ComBox.Text <> info_Text_E(info_Text.输入显示内容) Then
             string_type = LTrim(ComBox.Text)
             ComBox.Text = string_type
         Else
