@@ -198,7 +198,7 @@ Public Class Frm_UpDate
     
     Private Sub CheckForUpdate()
         Dim loVer As String
-        loVer = Application.ProductVersion.ToString()
+        loVer = Application.ProductVersion
         If Define.Click_OnLineUpdate = False Then
             ' At startup every outcome except a newer remote version goes straight to FrmMain
             ' without a message.
