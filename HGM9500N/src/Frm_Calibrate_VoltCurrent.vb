@@ -48,7 +48,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
 
-    Private Sub Frm_Calibrate_MultiSet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Calibrate_VoltCurrent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The timer is stopped first so that no tick runs against the closed form.
         Timer1.Enabled = False
         ' This clears the flag that the load handler set, so it is only on while this screen is
@@ -56,7 +56,7 @@ Partial Public Class Frm_Calibrate_VoltCurrent
         ComCmd.ReadJZData = False
     End Sub
 
-    Private Sub Frm_Calibrate_MultiSet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         '调整参数
         ReadModdataCount = 5
         ' This flag is set before the timer starts in LoadData, so the first tick comes after it

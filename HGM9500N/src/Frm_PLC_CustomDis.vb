@@ -6,7 +6,7 @@ Public Class Frm_PLC_CustomDis
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
-    Private Sub Frm_PLC_Function_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_PLC_CustomDis_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Dim I As Integer
         ' On tabs 2-4 the highest-numbered control sits at the top of the page, so those controls
         ' are listed in reverse. The array position, not the control name, sets the entry number

@@ -4,7 +4,7 @@ Imports NorleNix.Common
 Public Class Frm_PLC_CycleTimer
     Dim nums() As NumericUpDown
     Dim nums1() As NumericUpDown
-    Private Sub Frm_PLC_Timer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_PLC_CycleTimer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         nums = New NumericUpDown() {NumericUpDown1, NumericUpDown2, NumericUpDown3, NumericUpDown4, NumericUpDown5, NumericUpDown6, NumericUpDown7, NumericUpDown8, NumericUpDown9, NumericUpDown10, NumericUpDown11, NumericUpDown12, NumericUpDown13, NumericUpDown14, NumericUpDown15, NumericUpDown16, NumericUpDown17, NumericUpDown18, NumericUpDown19, NumericUpDown20}
         ' Not in numeric order: the odd-numbered controls are the pulse column for timers 1-10 and
