@@ -1298,12 +1298,12 @@ Public Class Frm_PLC
         FLPMain.ResumeLayout()
     End Sub
 #End Region
-    Private Sub ToolStripButton22_Click(sender As System.Object, e As System.EventArgs) Handles TSBCounter.Click
+    Private Sub TSBCounter_Click(sender As System.Object, e As System.EventArgs) Handles TSBCounter.Click
         Frm_PLC_Counter.ShowDialog()
         Frm_PLC_Counter.Close()
     End Sub
 
-    Private Sub ToolStripButton23_Click(sender As System.Object, e As System.EventArgs) Handles TSBTimer.Click
+    Private Sub TSBTimer_Click(sender As System.Object, e As System.EventArgs) Handles TSBTimer.Click
         Frm_PLC_Timer.ShowDialog()
         Frm_PLC_Timer.Close()
     End Sub
@@ -1722,12 +1722,12 @@ Public Class Frm_PLC
         FLPMain.Focus()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CycleTimer.Click
+    Private Sub TSB_CycleTimer_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CycleTimer.Click
         Frm_PLC_CycleTimer.ShowDialog()
         Frm_PLC_CycleTimer.Close()
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CommRT.Click
+    Private Sub TSB_CommRT_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CommRT.Click
         Frm_PLC_CommRT.ShowDialog()
         Frm_PLC_CommRT.Close()
     End Sub
