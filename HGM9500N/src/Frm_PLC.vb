@@ -44,20 +44,20 @@ Public Class Frm_PLC
             Frm_PLC_Test.Close()
         End If
 
-        Dim abcd As ToolStripButton
-        For Each abcd In ToolStrip1.Items
-            RemoveHandler abcd.MouseDown, AddressOf PLC_FlagTest_MouseDown
-            RemoveHandler abcd.MouseMove, AddressOf PLC_FlagTest_MouseMove
-            RemoveHandler abcd.MouseUp, AddressOf PLC_FlagTest_MouseUp
-            RemoveHandler abcd.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
-            RemoveHandler abcd.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
+        Dim tsb As ToolStripButton
+        For Each tsb In ToolStrip1.Items
+            RemoveHandler tsb.MouseDown, AddressOf PLC_FlagTest_MouseDown
+            RemoveHandler tsb.MouseMove, AddressOf PLC_FlagTest_MouseMove
+            RemoveHandler tsb.MouseUp, AddressOf PLC_FlagTest_MouseUp
+            RemoveHandler tsb.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
+            RemoveHandler tsb.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
         Next
-        For Each abcd In ToolStrip2.Items
-            RemoveHandler abcd.MouseDown, AddressOf PLC_OUT_MouseDown
-            RemoveHandler abcd.MouseMove, AddressOf PLC_OUT_MouseMove
-            RemoveHandler abcd.MouseUp, AddressOf PLC_OUT_MouseUp
-            RemoveHandler abcd.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
-            RemoveHandler abcd.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
+        For Each tsb In ToolStrip2.Items
+            RemoveHandler tsb.MouseDown, AddressOf PLC_OUT_MouseDown
+            RemoveHandler tsb.MouseMove, AddressOf PLC_OUT_MouseMove
+            RemoveHandler tsb.MouseUp, AddressOf PLC_OUT_MouseUp
+            RemoveHandler tsb.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
+            RemoveHandler tsb.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
         Next
     End Sub
     ''' <summary>
@@ -67,23 +67,23 @@ Public Class Frm_PLC
         Define_9500N.ComCmd_Loc.EditPLC = True
 
         Call Linguister()
-        Dim abcd As ToolStripButton
-        For Each abcd In ToolStrip1.Items
-            abcd.AllowDrop = True
-            AddHandler abcd.MouseDown, AddressOf PLC_FlagTest_MouseDown
-            AddHandler abcd.MouseMove, AddressOf PLC_FlagTest_MouseMove
-            AddHandler abcd.MouseUp, AddressOf PLC_FlagTest_MouseUp
-            AddHandler abcd.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
-            AddHandler abcd.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
+        Dim tsb As ToolStripButton
+        For Each tsb In ToolStrip1.Items
+            tsb.AllowDrop = True
+            AddHandler tsb.MouseDown, AddressOf PLC_FlagTest_MouseDown
+            AddHandler tsb.MouseMove, AddressOf PLC_FlagTest_MouseMove
+            AddHandler tsb.MouseUp, AddressOf PLC_FlagTest_MouseUp
+            AddHandler tsb.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
+            AddHandler tsb.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
         Next
 
-        For Each abcd In ToolStrip2.Items
-            abcd.AllowDrop = True
-            AddHandler abcd.MouseDown, AddressOf PLC_OUT_MouseDown
-            AddHandler abcd.MouseMove, AddressOf PLC_OUT_MouseMove
-            AddHandler abcd.MouseUp, AddressOf PLC_OUT_MouseUp
-            AddHandler abcd.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
-            AddHandler abcd.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
+        For Each tsb In ToolStrip2.Items
+            tsb.AllowDrop = True
+            AddHandler tsb.MouseDown, AddressOf PLC_OUT_MouseDown
+            AddHandler tsb.MouseMove, AddressOf PLC_OUT_MouseMove
+            AddHandler tsb.MouseUp, AddressOf PLC_OUT_MouseUp
+            AddHandler tsb.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
+            AddHandler tsb.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
         Next
 
         PLC_NewLabel.AllowDrop = True
@@ -236,42 +236,42 @@ Public Class Frm_PLC
 
 
                     Dim dropEffect As DragDropEffects
-                    Dim var As New PLC_OUT_Node
+                    Dim newOut As New PLC_OUT_Node
                     Select Case sender.name
                         Case SetFlag.Name
-                            var.OUTType = Enum_OutType.SetFlag
+                            newOut.OUTType = Enum_OutType.SetFlag
                         Case ResetFlag.Name
-                            var.OUTType = Enum_OutType.ResetFlag
+                            newOut.OUTType = Enum_OutType.ResetFlag
                         Case ToggleFlag.Name
-                            var.OUTType = Enum_OutType.ToggleFlag
+                            newOut.OUTType = Enum_OutType.ToggleFlag
                         Case DriveFlag.Name
-                            var.OUTType = Enum_OutType.DriveFlag
+                            newOut.OUTType = Enum_OutType.DriveFlag
                         Case IncrementCounter.Name
-                            var.OUTType = Enum_OutType.IncrementCounter
+                            newOut.OUTType = Enum_OutType.IncrementCounter
                         Case DecrementCounter.Name
-                            var.OUTType = Enum_OutType.DecrementCounter
+                            newOut.OUTType = Enum_OutType.DecrementCounter
                         Case ResetCounter.Name
-                            var.OUTType = Enum_OutType.ResetCounter
+                            newOut.OUTType = Enum_OutType.ResetCounter
                         Case Delay.Name
-                            var.OUTType = Enum_OutType.TimerDelay
+                            newOut.OUTType = Enum_OutType.TimerDelay
                         Case TriggerFunction.Name
-                            var.OUTType = Enum_OutType.TriggerFunction
+                            newOut.OUTType = Enum_OutType.TriggerFunction
                         Case ResetAlarm.Name
-                            var.OUTType = Enum_OutType.ResetAlarm
+                            newOut.OUTType = Enum_OutType.ResetAlarm
 
                         Case Out_Parameter.Name
-                            var.OUTType = Enum_OutType.Parameter
+                            newOut.OUTType = Enum_OutType.Parameter
                         Case Out_CycleTimer.Name
-                            var.OUTType = Enum_OutType.CycleTimer
+                            newOut.OUTType = Enum_OutType.CycleTimer
                         Case Out_CommRT.Name
-                            var.OUTType = Enum_OutType.CommRT
+                            newOut.OUTType = Enum_OutType.CommRT
                     End Select
 
-                    dropEffect = CType(sender, ToolStripButton).DoDragDrop(var, DragDropEffects.Copy)
+                    dropEffect = CType(sender, ToolStripButton).DoDragDrop(newOut, DragDropEffects.Copy)
                     If dropEffect = DragDropEffects.None Then
                         PLC_Condition_Node.EnterOtherMove = False
                         PLC_Condition_Node.DragNode = Nothing
-                        var.Dispose()
+                        newOut.Dispose()
                         PicLine.Visible = False
                     End If
 
@@ -329,15 +329,15 @@ Public Class Frm_PLC
         Dim clientPoint As Point, clientPointFLP As Point, FLPPoint As Point
 
 
-        Dim var As Object
+        Dim dragged As Object
         If e.Data.GetDataPresent(GetType(PLC_Condition_Node)) Then
-            var = e.Data.GetData(GetType(PLC_Condition_Node))
+            dragged = e.Data.GetData(GetType(PLC_Condition_Node))
         ElseIf e.Data.GetDataPresent(GetType(PLC_Label)) Then
-            var = e.Data.GetData(GetType(PLC_Label))
+            dragged = e.Data.GetData(GetType(PLC_Label))
         ElseIf e.Data.GetDataPresent(GetType(PLC_Variable)) Then
-            var = e.Data.GetData(GetType(PLC_Variable))
+            dragged = e.Data.GetData(GetType(PLC_Variable))
         ElseIf e.Data.GetDataPresent(GetType(Panel)) Then
-            var = e.Data.GetData(GetType(Panel))
+            dragged = e.Data.GetData(GetType(Panel))
         Else : Exit Sub
         End If
 
@@ -373,7 +373,7 @@ Public Class Frm_PLC
         If Not FLPMain.Equals(sender) Then
             ' Hovering over the dragged control itself would place it relative to itself, so the
             ' marker and the insertion target are left where they were.
-            If sender Is var Then
+            If sender Is dragged Then
                 Exit Sub
             End If
             WillInsertOBJ = sender
