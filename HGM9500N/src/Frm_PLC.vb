@@ -751,8 +751,7 @@ Public Class Frm_PLC
                     ' The output rows below follow whatever LaddertoI writes for this rung's
                     ' condition tree, starting from its root node.
                     PLC_Condition_Node.LaddertoI(INFO.FirstLeafNode.RootNode, PLC_Logic_Data, j)
-                    Dim lst As List(Of PLC_OUT_Node) = INFO.PLC_OUT_NodeList
-                    For Each m As PLC_OUT_Node In lst
+                    For Each m As PLC_OUT_Node In INFO.PLC_OUT_NodeList
                         j += 1S
                         ' The row number is j + 1 split into two bytes. For example, j = 299 gives
                         ' row 300 = &H12C, stored as 44 then 1.
@@ -1552,8 +1551,7 @@ Public Class Frm_PLC
         xmlNode = xmlDoc.SelectSingleNode("//Fun")
         If xmlNode IsNot Nothing Then
             For Each secNode As System.Xml.XmlNode In xmlNode.ChildNodes
-                tempStr = secNode.Attributes("Value").Value
-                PLC_Function_Data(i) = Val(tempStr)
+                PLC_Function_Data(i) = Val(secNode.Attributes("Value").Value)
                 i += 1
             Next
         End If
