@@ -151,20 +151,20 @@ Public Class Frm_PLC_CycleTimer
 
             str = (CLng(result) \ (60 * 24)) & "d"
             ' The remainder of a division by 1440 is always below 1440, so it fits UShort.
-            Dim tmp1 As UShort = result Mod (60 * 24)
-            If tmp1 = 0 Then
+            Dim rest As UShort = result Mod (60 * 24)
+            If rest = 0 Then
                 Return str
             End If
-            If tmp1 \ 60 = 0 Then
+            If rest \ 60 = 0 Then
                 str += ""
             Else
-                str += " " & (tmp1 \ 60) & "h"
+                str += " " & (rest \ 60) & "h"
             End If
-            tmp1 = tmp1 Mod 60
-            If tmp1 = 0 Then
+            rest = rest Mod 60
+            If rest = 0 Then
                 Return str
             Else
-                str += " " & tmp1 & "min"
+                str += " " & rest & "min"
             End If
             Return str
 
