@@ -1621,7 +1621,7 @@ Public Class Frm_PLC
     ''' resources stay.
     ''' </summary>
     Private Sub Linguister()
-        If Language = 0 Then
+        If Language = _Language.CN Then
             PLC_FlagTest.ToolTipText = "标志"
             PLC_Counter.ToolTipText = "计数器"
             PLC_Timer.ToolTipText = "定时器"
@@ -1667,7 +1667,7 @@ Public Class Frm_PLC
             TSB_CycleTimer.Text = "周期定时器"
             TSB_CommRT.Text = "通信量"
             TSB_CustomDis.ToolTipText = "自定义显示"
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.TW Then
             PLC_FlagTest.ToolTipText = "標誌"
             PLC_Counter.ToolTipText = "計數器"
             PLC_Timer.ToolTipText = "定時器"
