@@ -44,20 +44,20 @@ Public Class Frm_PLC
             Frm_PLC_Test.Close()
         End If
 
-        Dim abcd As ToolStripButton
-        For Each abcd In ToolStrip1.Items
-            RemoveHandler abcd.MouseDown, AddressOf PLC_FlagTest_MouseDown
-            RemoveHandler abcd.MouseMove, AddressOf PLC_FlagTest_MouseMove
-            RemoveHandler abcd.MouseUp, AddressOf PLC_FlagTest_MouseUp
-            RemoveHandler abcd.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
-            RemoveHandler abcd.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
+        Dim tsb As ToolStripButton
+        For Each tsb In ToolStrip1.Items
+            RemoveHandler tsb.MouseDown, AddressOf PLC_FlagTest_MouseDown
+            RemoveHandler tsb.MouseMove, AddressOf PLC_FlagTest_MouseMove
+            RemoveHandler tsb.MouseUp, AddressOf PLC_FlagTest_MouseUp
+            RemoveHandler tsb.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
+            RemoveHandler tsb.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
         Next
-        For Each abcd In ToolStrip2.Items
-            RemoveHandler abcd.MouseDown, AddressOf PLC_OUT_MouseDown
-            RemoveHandler abcd.MouseMove, AddressOf PLC_OUT_MouseMove
-            RemoveHandler abcd.MouseUp, AddressOf PLC_OUT_MouseUp
-            RemoveHandler abcd.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
-            RemoveHandler abcd.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
+        For Each tsb In ToolStrip2.Items
+            RemoveHandler tsb.MouseDown, AddressOf PLC_OUT_MouseDown
+            RemoveHandler tsb.MouseMove, AddressOf PLC_OUT_MouseMove
+            RemoveHandler tsb.MouseUp, AddressOf PLC_OUT_MouseUp
+            RemoveHandler tsb.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
+            RemoveHandler tsb.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
         Next
     End Sub
     ''' <summary>
@@ -67,23 +67,23 @@ Public Class Frm_PLC
         Define_9500N.ComCmd_Loc.EditPLC = True
 
         Call Linguister()
-        Dim abcd As ToolStripButton
-        For Each abcd In ToolStrip1.Items
-            abcd.AllowDrop = True
-            AddHandler abcd.MouseDown, AddressOf PLC_FlagTest_MouseDown
-            AddHandler abcd.MouseMove, AddressOf PLC_FlagTest_MouseMove
-            AddHandler abcd.MouseUp, AddressOf PLC_FlagTest_MouseUp
-            AddHandler abcd.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
-            AddHandler abcd.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
+        Dim tsb As ToolStripButton
+        For Each tsb In ToolStrip1.Items
+            tsb.AllowDrop = True
+            AddHandler tsb.MouseDown, AddressOf PLC_FlagTest_MouseDown
+            AddHandler tsb.MouseMove, AddressOf PLC_FlagTest_MouseMove
+            AddHandler tsb.MouseUp, AddressOf PLC_FlagTest_MouseUp
+            AddHandler tsb.GiveFeedback, AddressOf PLC_FlagTest_GiveFeedback
+            AddHandler tsb.QueryContinueDrag, AddressOf PLC_FlagTest_QueryContinueDrag
         Next
 
-        For Each abcd In ToolStrip2.Items
-            abcd.AllowDrop = True
-            AddHandler abcd.MouseDown, AddressOf PLC_OUT_MouseDown
-            AddHandler abcd.MouseMove, AddressOf PLC_OUT_MouseMove
-            AddHandler abcd.MouseUp, AddressOf PLC_OUT_MouseUp
-            AddHandler abcd.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
-            AddHandler abcd.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
+        For Each tsb In ToolStrip2.Items
+            tsb.AllowDrop = True
+            AddHandler tsb.MouseDown, AddressOf PLC_OUT_MouseDown
+            AddHandler tsb.MouseMove, AddressOf PLC_OUT_MouseMove
+            AddHandler tsb.MouseUp, AddressOf PLC_OUT_MouseUp
+            AddHandler tsb.GiveFeedback, AddressOf PLC_OUT_GiveFeedback
+            AddHandler tsb.QueryContinueDrag, AddressOf PLC_OUT_QueryContinueDrag
         Next
 
         PLC_NewLabel.AllowDrop = True
@@ -236,42 +236,42 @@ Public Class Frm_PLC
 
 
                     Dim dropEffect As DragDropEffects
-                    Dim var As New PLC_OUT_Node
+                    Dim newOut As New PLC_OUT_Node
                     Select Case sender.name
                         Case SetFlag.Name
-                            var.OUTType = Enum_OutType.SetFlag
+                            newOut.OUTType = Enum_OutType.SetFlag
                         Case ResetFlag.Name
-                            var.OUTType = Enum_OutType.ResetFlag
+                            newOut.OUTType = Enum_OutType.ResetFlag
                         Case ToggleFlag.Name
-                            var.OUTType = Enum_OutType.ToggleFlag
+                            newOut.OUTType = Enum_OutType.ToggleFlag
                         Case DriveFlag.Name
-                            var.OUTType = Enum_OutType.DriveFlag
+                            newOut.OUTType = Enum_OutType.DriveFlag
                         Case IncrementCounter.Name
-                            var.OUTType = Enum_OutType.IncrementCounter
+                            newOut.OUTType = Enum_OutType.IncrementCounter
                         Case DecrementCounter.Name
-                            var.OUTType = Enum_OutType.DecrementCounter
+                            newOut.OUTType = Enum_OutType.DecrementCounter
                         Case ResetCounter.Name
-                            var.OUTType = Enum_OutType.ResetCounter
+                            newOut.OUTType = Enum_OutType.ResetCounter
                         Case Delay.Name
-                            var.OUTType = Enum_OutType.TimerDelay
+                            newOut.OUTType = Enum_OutType.TimerDelay
                         Case TriggerFunction.Name
-                            var.OUTType = Enum_OutType.TriggerFunction
+                            newOut.OUTType = Enum_OutType.TriggerFunction
                         Case ResetAlarm.Name
-                            var.OUTType = Enum_OutType.ResetAlarm
+                            newOut.OUTType = Enum_OutType.ResetAlarm
 
                         Case Out_Parameter.Name
-                            var.OUTType = Enum_OutType.Parameter
+                            newOut.OUTType = Enum_OutType.Parameter
                         Case Out_CycleTimer.Name
-                            var.OUTType = Enum_OutType.CycleTimer
+                            newOut.OUTType = Enum_OutType.CycleTimer
                         Case Out_CommRT.Name
-                            var.OUTType = Enum_OutType.CommRT
+                            newOut.OUTType = Enum_OutType.CommRT
                     End Select
 
-                    dropEffect = CType(sender, ToolStripButton).DoDragDrop(var, DragDropEffects.Copy)
+                    dropEffect = CType(sender, ToolStripButton).DoDragDrop(newOut, DragDropEffects.Copy)
                     If dropEffect = DragDropEffects.None Then
                         PLC_Condition_Node.EnterOtherMove = False
                         PLC_Condition_Node.DragNode = Nothing
-                        var.Dispose()
+                        newOut.Dispose()
                         PicLine.Visible = False
                     End If
 
@@ -329,15 +329,15 @@ Public Class Frm_PLC
         Dim clientPoint As Point, clientPointFLP As Point, FLPPoint As Point
 
 
-        Dim var As Object
+        Dim dragged As Object
         If e.Data.GetDataPresent(GetType(PLC_Condition_Node)) Then
-            var = e.Data.GetData(GetType(PLC_Condition_Node))
+            dragged = e.Data.GetData(GetType(PLC_Condition_Node))
         ElseIf e.Data.GetDataPresent(GetType(PLC_Label)) Then
-            var = e.Data.GetData(GetType(PLC_Label))
+            dragged = e.Data.GetData(GetType(PLC_Label))
         ElseIf e.Data.GetDataPresent(GetType(PLC_Variable)) Then
-            var = e.Data.GetData(GetType(PLC_Variable))
+            dragged = e.Data.GetData(GetType(PLC_Variable))
         ElseIf e.Data.GetDataPresent(GetType(Panel)) Then
-            var = e.Data.GetData(GetType(Panel))
+            dragged = e.Data.GetData(GetType(Panel))
         Else : Exit Sub
         End If
 
@@ -373,7 +373,7 @@ Public Class Frm_PLC
         If Not FLPMain.Equals(sender) Then
             ' Hovering over the dragged control itself would place it relative to itself, so the
             ' marker and the insertion target are left where they were.
-            If sender Is var Then
+            If sender Is dragged Then
                 Exit Sub
             End If
             WillInsertOBJ = sender
@@ -751,8 +751,7 @@ Public Class Frm_PLC
                     ' The output rows below follow whatever LaddertoI writes for this rung's
                     ' condition tree, starting from its root node.
                     PLC_Condition_Node.LaddertoI(INFO.FirstLeafNode.RootNode, PLC_Logic_Data, j)
-                    Dim lst As List(Of PLC_OUT_Node) = INFO.PLC_OUT_NodeList
-                    For Each m As PLC_OUT_Node In lst
+                    For Each m As PLC_OUT_Node In INFO.PLC_OUT_NodeList
                         j += 1S
                         ' The row number is j + 1 split into two bytes. For example, j = 299 gives
                         ' row 300 = &H12C, stored as 44 then 1.
@@ -1298,12 +1297,12 @@ Public Class Frm_PLC
         FLPMain.ResumeLayout()
     End Sub
 #End Region
-    Private Sub ToolStripButton22_Click(sender As System.Object, e As System.EventArgs) Handles TSBCounter.Click
+    Private Sub TSBCounter_Click(sender As System.Object, e As System.EventArgs) Handles TSBCounter.Click
         Frm_PLC_Counter.ShowDialog()
         Frm_PLC_Counter.Close()
     End Sub
 
-    Private Sub ToolStripButton23_Click(sender As System.Object, e As System.EventArgs) Handles TSBTimer.Click
+    Private Sub TSBTimer_Click(sender As System.Object, e As System.EventArgs) Handles TSBTimer.Click
         Frm_PLC_Timer.ShowDialog()
         Frm_PLC_Timer.Close()
     End Sub
@@ -1552,8 +1551,7 @@ Public Class Frm_PLC
         xmlNode = xmlDoc.SelectSingleNode("//Fun")
         If xmlNode IsNot Nothing Then
             For Each secNode As System.Xml.XmlNode In xmlNode.ChildNodes
-                tempStr = secNode.Attributes("Value").Value
-                PLC_Function_Data(i) = Val(tempStr)
+                PLC_Function_Data(i) = Val(secNode.Attributes("Value").Value)
                 i += 1
             Next
         End If
@@ -1623,7 +1621,7 @@ Public Class Frm_PLC
     ''' resources stay.
     ''' </summary>
     Private Sub Linguister()
-        If Language = 0 Then
+        If Language = _Language.CN Then
             PLC_FlagTest.ToolTipText = "标志"
             PLC_Counter.ToolTipText = "计数器"
             PLC_Timer.ToolTipText = "定时器"
@@ -1669,7 +1667,7 @@ Public Class Frm_PLC
             TSB_CycleTimer.Text = "周期定时器"
             TSB_CommRT.Text = "通信量"
             TSB_CustomDis.ToolTipText = "自定义显示"
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.TW Then
             PLC_FlagTest.ToolTipText = "標誌"
             PLC_Counter.ToolTipText = "計數器"
             PLC_Timer.ToolTipText = "定時器"
@@ -1722,12 +1720,12 @@ Public Class Frm_PLC
         FLPMain.Focus()
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CycleTimer.Click
+    Private Sub TSB_CycleTimer_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CycleTimer.Click
         Frm_PLC_CycleTimer.ShowDialog()
         Frm_PLC_CycleTimer.Close()
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CommRT.Click
+    Private Sub TSB_CommRT_Click(sender As System.Object, e As System.EventArgs) Handles TSB_CommRT.Click
         Frm_PLC_CommRT.ShowDialog()
         Frm_PLC_CommRT.Close()
     End Sub
